@@ -243,8 +243,8 @@ Module BasFonctions
         SiteAct.Clignote = LectParamB(RecParam, 240)
         SiteAct.CoordX = LectParamI(RecParam, 260)
         SiteAct.CoordY = LectParamI(RecParam, 261)
-        PoliceImg = New Font(LectParamS(RecParam, 280), LectParamI(RecParam, 282), LectParamS(RecParam, 284))
-        PolicePha = New Font(LectParamS(RecParam, 290), LectParamI(RecParam, 292), LectParamS(RecParam, 294))
+        PoliceImg = New Font(LectParamS(RecParam, 280), LectParamI(RecParam, 282), CType(LectParamI(RecParam, 284), FontStyle))
+        PolicePha = New Font(LectParamS(RecParam, 290), LectParamI(RecParam, 292), CType(LectParamI(RecParam, 294), FontStyle))
         Inversion = LectParamI(RecParam, 310)
         Latitude = LectParamI(RecParam, 320)
         Longitude = LectParamI(RecParam, 321)
@@ -861,8 +861,8 @@ Module BasFonctions
             FenCartes.PictCarte.Image = Nothing
         End Try
         'Mise à jour des dimensions d'origine de la zone
-        CarteAct.LargeurOriZone = FenCartes.PictCarte.Width
-        CarteAct.HauteurOriZone = FenCartes.PictCarte.Height
+        CarteAct.LargeurOriZone = FenCartes.PictCarte.PreferredSize.Width
+        CarteAct.HauteurOriZone = FenCartes.PictCarte.PreferredSize.Height
         'Zoom avec AutoSize sur stretch
         FenCartes.PictCarte.SizeMode = PictureBoxSizeMode.StretchImage
         'Carte
@@ -959,8 +959,8 @@ Module BasFonctions
             FenImages.PictImage.Image = Nothing
         End Try
         'Mise à jour des dimensions d'origine de la zone
-        ImageAct.LargeurOriZone = FenImages.PictImage.Width
-        ImageAct.HauteurOriZone = FenImages.PictImage.Height
+        ImageAct.LargeurOriZone = FenImages.PictImage.PreferredSize.Width
+        ImageAct.HauteurOriZone = FenImages.PictImage.PreferredSize.Height
         'Zoom avec AutoSize sur stretch
         FenImages.PictImage.SizeMode = PictureBoxSizeMode.StretchImage
         ' Size covered by the full image width, in the unit of EchLong: bar length per bar
@@ -1210,7 +1210,7 @@ Module BasFonctions
             FenPhases.ImgLune.Image = Nothing
         End Try
         'Recup de la dimension d'origine de la zone (duplicata pour AutoSize)
-        PhaseAct.TailleImg = FenPhases.ImgLune.Height
+        PhaseAct.TailleImg = FenPhases.ImgLune.PreferredSize.Height
         'Zoom avec AutoSize sur stretch
         FenPhases.ImgLune.SizeMode = PictureBoxSizeMode.StretchImage
         ChangeTaillePhase(I)
@@ -2062,8 +2062,8 @@ Module BasFonctions
             Compression()
             ' Backup of the compacted file, replacing the previous one.
             My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName + ".mdb", "Recup\" + My.Application.Info.AssemblyName + ".mdb", True)
-            ' End stops the process even if forms are still open.
-            Application.Exit()
+            ' End stops the process even if forms are still open. Application.Exit is not called:
+            ' under Mono it disposes FenPrincipal, whose Disposed would run Quitter again.
             End
         End If
     End Sub

@@ -206,9 +206,9 @@ Friend Class FenImages
 				' Horizontal line from PX to CoordX at height PY, with 6-pixel ticks at both ends.
 				' The text is centred 8 pixels below the midpoint; for PX 20 and CoordX 120 it
 				' sits at x 70.
-				GraphImages.DrawLine(StlCoul, .PX, .PY, .CoordX, .PY)
+				GraphImages.DrawLine(StlCoul, .PX, .PY, CInt(.CoordX), .PY)
 				GraphImages.DrawLine(StlCoul, .PX, .PY - 3, .PX, .PY + 3)
-				GraphImages.DrawLine(StlCoul, .CoordX, .PY - 3, .CoordX, .PY + 3)
+				GraphImages.DrawLine(StlCoul, CInt(.CoordX), .PY - 3, CInt(.CoordX), .PY + 3)
 				GraphImages.DrawString(.Texte, PoliceImg, BrsCoul, (.PX + .CoordX) / 2, .PY + 8, StlP)
 			End With
 		End If

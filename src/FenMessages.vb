@@ -177,6 +177,8 @@ Friend Class FenMessages
         Me.BtnModifier.Enabled = True
     End Sub
     Private Sub LstNum_ValueChanged(ByVal sender As Object, ByVal eventArgs As System.EventArgs) Handles LstNum.ValueChanged
+        ' Mono raises ValueChanged when InitializeComponent sets Minimum, before the list is filled.
+        If Messages.Items.Count = 0 Then Exit Sub
         ChangeMsg()
     End Sub
 End Class
