@@ -157,7 +157,8 @@ Public Module Programme
         Return Dossier
     End Function
 
-    ' Hides the windows of the UI thread and ends it; the database is closed.
+    ' Hides the windows of the UI thread and closes the database. The thread is left to itself:
+    ' ending it would dispose FenPrincipal, whose Disposed runs Quitter.
     Public Sub Arrete()
         If Fil Is Nothing Then Exit Sub
         SurUI(Sub()
@@ -166,9 +167,7 @@ Public Module Programme
                   Next
                   If Lunatlas.DB IsNot Nothing Then Lunatlas.DB.Close()
                   Lunatlas.DB = Nothing
-                  Application.ExitThread()
               End Sub)
-        Fil.Join()
         Fil = Nothing
     End Sub
 
