@@ -470,7 +470,7 @@ Module BasFonctions
             If FenImages.Visible Then
                 .ToolTip.SetToolTip(.BtnImages, Msg(117))
             Else
-                .ToolTip.SetToolTip(.BtnImages, Msg(225))
+                .ToolTip.SetToolTip(.BtnImages, Msg(117))
             End If
             If FiltrageAuteur Then
                 .ToolTip.SetToolTip(.BtnAuteurs, Msg(230))
@@ -1122,6 +1122,7 @@ Module BasFonctions
             .ListViewItemSorter = New ListViewItemComparer(ColTriSites, .Sorting)
         End With
         FenSites.ListeSites.Visible = True
+        FenSites.ListeSites.BeginUpdate() : FenSites.ListeSites.EndUpdate()    ' for Mono: the headers vanish when a shown list is hidden and shown again
         LectureTableSites()
         LectureListeImages()
         FenSites.Cursor = Cursors.Default
@@ -1875,19 +1876,20 @@ Module BasFonctions
         Select Case FenActive
             Case 1
                 If Not AfficheTextesPhase Then
-                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesImages, Msg(10))
+                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesPhases, Msg(9))
                 Else
-                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesImages, Msg(9))
+                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesPhases, Msg(10))
                 End If
             Case 2
                 If Not AfficheTextesImage Then
-                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesImages, Msg(10))
+                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesImages, Msg(312))
                 Else
-                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesImages, Msg(9))
+                    FenPrincipal.ToolTip.SetToolTip(FenPrincipal.BtnTextesImages, Msg(313))
                 End If
         End Select
         AffichagePhase()                                'ligne de la phase en cours
         If FenImages.Visible Then AffichageImage()      'rafraichissement avec textes dans la nouvelle langue (déclenche CalculTextesImages)
+        If FenCartes.Visible Then AffichageCarte()      'lettres des directions dans la nouvelle langue
     End Sub
 #End Region
 
