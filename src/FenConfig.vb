@@ -38,6 +38,7 @@ Friend Class FenConfig
         InitMsgConfig()
         'Init inc/dec
         Dim Cpt As Int16
+        ListeIncDec.Items.Clear()
         ' Offers the values 10 to 90 in steps of 10. For example Cpt = 3 adds "30" at index 2. If
         ' TailleIncDec is not one of these values, nothing is preselected.
         For Cpt = 1 To 9
@@ -48,6 +49,7 @@ Friend Class FenConfig
         DefDateMajData.Value = DateMajData
         'Init Liste des auteurs
         Dim RsAut As New ADODB.Recordset
+        ListeAuteurs.Items.Clear()
         RsAut.Open("Auteurs", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do While Not RsAut.EOF
             If Val(RsAut.Fields("Num").Value) <> 0 Then
@@ -309,9 +311,9 @@ Friend Class FenConfig
         If Langue <> ListeLangues.Text Then
             Langue = ListeLangues.Text
             ChangeLangue()
-            ' The pointer list holds translated texts that 883 compares against Msg. It must
-            ' therefore be refilled after every language change.
-            InitMsgConfig()
+            ' The pointer list holds translated texts that 883 compares against Msg, and the
+            ' author list shows Msg(228). They must therefore be refilled after every language change.
+            FenConfigInit()
         End If
     End Sub
     Private Sub ListePointeurs_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListePointeurs.SelectedIndexChanged
