@@ -58,11 +58,15 @@ Public Class DemarrageTests
     End Sub
 
     <Fact>
-    Public Sub AfterACrashTheResetPutsTheDefaultsBack()
+    Public Sub ACrashIsWrittenDownAndTheNextStartResetsTheParameters()
         Dim D As String = NouveauDossier()
-        Sqlite(Path.Combine(D, "Lunatlas.mdb"), "Update Parametres Set Parametre = '99' Where Num = 140;")
-        File.WriteAllText(Path.Combine(D, "LunAtlas.Err"), "01/01/2026" & vbCrLf & "Erreur")
+        ' Day 30 has no Phases row: the start fails.
+        Sqlite(Path.Combine(D, "Lunatlas.mdb"), "Update Parametres Set Parametre = '30' Where Num = 50; Update Parametres Set Parametre = '99' Where Num = 140;")
         Dim P As Process = Lance(D)
+        Repond("Return", "LunAtlas - .*")
+        AttendFin(P)
+        Assert.True(File.Exists(Path.Combine(D, "LunAtlas.Err")))
+        P = Lance(D)
         Repond("Return")          ' correct the problem: yes
         Repond("Return")          ' reset the parameters: yes
         Fenetre(FenetrePhase)

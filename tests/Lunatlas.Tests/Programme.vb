@@ -102,8 +102,8 @@ Public Module Programme
     Public Const TitreMsg As String = "Lunatlas"
 
     ' Waits for a message box of the program and answers it with the key given.
-    Public Sub Repond(Touches As String)
-        Touche(Fenetre(TitreMsg), Touches)
+    Public Sub Repond(Touches As String, Optional Titre As String = TitreMsg)
+        Touche(Fenetre(Titre), Touches)
     End Sub
 
     Public Sub AttendFin(P As Process, Optional Secondes As Integer = 30)
