@@ -9,6 +9,11 @@ Public Class DemarrageTests
     Private Const Toolbar As String = "LunAtlas"
     Private Const FenetrePhase As String = ".* 0 .* %"
 
+    ' The windows of an in-process test would be found by their titles.
+    Public Sub New()
+        Arrete()
+    End Sub
+
     Private Shared Function Parametre(Dossier As String, Num As Integer) As String
         Return Sqlite(Path.Combine(Dossier, "Lunatlas.mdb"), "Select Parametre From Parametres Where Num = " & Num & ";")
     End Function
