@@ -14,6 +14,7 @@ Namespace ADODB
         Private Lignes As New List(Of Object())
         Private RowIds As New List(Of Long)
         Private Modifiees As New HashSet(Of Integer)
+        Private Booleens As New List(Of Boolean)    ' The columns declared BOOLEAN (Jet's Yes/No).
         Private Nouvelle As Boolean
         Private Pos As Integer
         Public ReadOnly Property Fields As New Fields(Me)
@@ -34,8 +35,10 @@ Namespace ADODB
             Using Cmd As New SqliteCommand(Sql, Conn), R As SqliteDataReader = Cmd.ExecuteReader()
                 Dim Premier As Integer = If(Table Is Nothing, 0, 1)
                 Fields.Noms.Clear()
+                Booleens.Clear()
                 For I As Integer = Premier To R.FieldCount - 1
                     Fields.Noms.Add(R.GetName(I))
+                    Booleens.Add(String.Equals(R.GetDataTypeName(I), "BOOLEAN", StringComparison.OrdinalIgnoreCase))
                 Next
                 While R.Read()
                     Dim Ligne(R.FieldCount - 1 - Premier) As Object
@@ -130,7 +133,8 @@ Namespace ADODB
                 For I As Integer = 0 To Cols.Count - 1
                     Noms.Add("[" & Fields.Noms(Cols(I)) & "]")
                     Dim V As Object = Lignes(Pos)(Cols(I))
-                    ' Jet's True and False.
+                    ' Jet's True and False; Jet also converts the text "True" or "False" written to a Yes/No column.
+                    If Booleens(Cols(I)) AndAlso TypeOf V Is String Then V = CBool(V)
                     If TypeOf V Is Boolean Then V = If(CBool(V), -1, 0)
                     Cmd.Parameters.AddWithValue("@p" & I, V)
                 Next

@@ -73,6 +73,21 @@ Public Class StubTests
     End Sub
 
     <Fact>
+    Public Sub TextTrueOrFalseIsWrittenAsJetTrueOnlyInAYesNoColumn()
+        Dim R As Recordset = Ouvre("Select * From Icones Where Icone = 'BtnAide'")
+        R.Fields("Visible").Value = "False"
+        R.Update()
+        Assert.Equal("0", Sqlite(Base, "Select Visible From Icones Where Icone = 'BtnAide';"))
+        R.Fields("Visible").Value = "True"
+        R.Update()
+        Assert.Equal("-1", Sqlite(Base, "Select Visible From Icones Where Icone = 'BtnAide';"))
+        R = Ouvre("Select * From Auteurs Where Num = 0")
+        R.Fields("Nom").Value = "True"
+        R.Update()
+        Assert.Equal("True", Sqlite(Base, "Select Nom From Auteurs Where Num = 0;"))
+    End Sub
+
+    <Fact>
     Public Sub ExecuteTakesJetDeleteAndAlter()
         Cnx.Execute("Delete * From TextesPhases")
         Cnx.Execute("ALTER TABLE Messages ADD [Deutsch] Text(255);")
