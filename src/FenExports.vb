@@ -33,7 +33,8 @@ Friend Class FenExports
             Try
                 ' An export never writes into an existing folder. A name already in use only
                 ' brings up the message below.
-                If .DirectoryExists("ImpExp\" & NomExport.Text) = False Then
+                ' Mono's DirectoryExists misses a relative path with only \ separators: given from the current folder.
+                If .DirectoryExists(CurDir() & "\ImpExp\" & NomExport.Text) = False Then
                     .CreateDirectory("ImpExp\" & NomExport.Text)
                     ' The picture subfolders are created only for the sections that copy pictures
                     ' into them.
@@ -45,6 +46,8 @@ Friend Class FenExports
                     ' and the chosen option's label. Codes used: 1 none, 2 all, 3 selection, 4
                     ' sites included, 5 primary, 6 secondary, 7 by author, 8 images.
                     Dim FichierInfo As StreamWriter = .OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Export.exp", False)
+                    ' Mono ends WriteLine with vbLf: the .exp lines end with vbCrLf as on Windows (the import splits on it).
+                    FichierInfo.NewLine = vbCrLf
                     FichierInfo.WriteLine(Msg(234) & " " & My.Application.Info.AssemblyName)
                     FichierInfo.WriteLine("V.3.0")
                     FichierInfo.WriteLine(Now)
@@ -132,6 +135,7 @@ Friend Class FenExports
             StatusBar.Refresh()
             FenRapport.Rapport.Text &= Msg(172) & vbCrLf
             Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Messages.exp", False)
+            FichierMessages.NewLine = vbCrLf ' Mono
             Dim I As Integer
             If OptMessagesTous.Checked = True Then
                 For I = 0 To ListeLangues.Items.Count - 1
@@ -157,6 +161,7 @@ Friend Class FenExports
         StatusBar.Refresh()
         FenRapport.Rapport.Text &= vbTab & L & vbCrLf
         Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Messages_" & L & ".exp", False)
+        FichierMessage.NewLine = vbCrLf ' Mono
         Dim DbColl As New Recordset
         ' L is a column name of Messages taken from the field list at load. Each language is one
         ' column and each row one text, and the lines in the file follow the row order of the
@@ -177,6 +182,7 @@ Friend Class FenExports
             StatusBar.Refresh()
             Dim DbParam As New Recordset
             Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Parametres.exp", False)
+            FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Parametres", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(44) & vbTab & DbParam.RecordCount & vbCrLf
             Do Until DbParam.EOF()
@@ -190,6 +196,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(317)
             StatusBar.Refresh()
             FichierParam = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Icones.exp", False)
+            FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Icones", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(317) & vbTab & vbTab & DbParam.RecordCount & vbCrLf
             Do Until DbParam.EOF()
@@ -207,6 +214,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(195)
             StatusBar.Refresh()
             Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Phases.exp", False)
+            FichierPhases.NewLine = vbCrLf ' Mono
             Dim DbPhases As Recordset
             Dim NbrImages As Integer
             If OptPhasesTous.Checked = True Then
@@ -258,6 +266,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(195)
             StatusBar.Refresh()
             Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\TextesPhases.exp", False)
+            FichierTxtPhases.NewLine = vbCrLf ' Mono
             Dim DbTxt As New Recordset
             DbTxt.Open("ListeTextesPhases", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(174) & " / " & Msg(195) & vbTab & DbTxt.RecordCount & vbCrLf
@@ -281,6 +290,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(229)
             StatusBar.Refresh()
             Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Cartes.exp", False)
+            FichierCartes.NewLine = vbCrLf ' Mono
             Dim DbCartes As Recordset
             Dim NbrImages As Integer
             If OptCartesTous.Checked = True Then
@@ -340,7 +350,9 @@ Friend Class FenExports
                 StatusBar.Refresh()
                 Dim DbSite As Recordset
                 Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", False)
+                FichierSitesPri.NewLine = vbCrLf ' Mono
                 Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", False)
+                FichierSitesSec.NewLine = vbCrLf ' Mono
                 ProgressBar.Maximum = ListeSites.SelectedItems.Count
                 ProgressBar.Value = 0
                 For I As Integer = 0 To ListeSites.SelectedItems.Count - 1
@@ -401,6 +413,7 @@ Friend Class FenExports
         ProgressBar.Maximum = ExportSiteReq
         ProgressBar.Value = 0
         Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\" & NomFich & ".exp", False)
+        FichierSitesPri.NewLine = vbCrLf ' Mono
         Do Until DbSite.EOF()
             ProgressBar.Value += 1
             StatusBar.Items(2).Text = NomSiteComplet(DbSite)
@@ -418,6 +431,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(160)
             StatusBar.Refresh()
             Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Images.exp", False)
+            FichierImages.NewLine = vbCrLf ' Mono
             Dim DbImages As Recordset
             Dim NbrImages As Integer
             If OptImagesTous.Checked = True Then
@@ -497,6 +511,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(160)
             StatusBar.Refresh()
             Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\TextesImages.exp", False)
+            FichierTxtImages.NewLine = vbCrLf ' Mono
             ' "All" exports every row of the ListeImagesParSite query, whatever is chosen in the
             ' image section.
             If OptTxtImagesTous.Checked = True Then NbrImages = TraitementExportTxtImages("ListeImagesParSite", FichierTxtImages)
@@ -569,6 +584,7 @@ Friend Class FenExports
         Next
         If Trouve = False Then
             Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & F & ".exp", True)
+            FSite.NewLine = vbCrLf ' Mono
             FSite.WriteLine(C & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
             FSite.Close()
             ' Sites added here count in the same totals that BtnExport_Click reports after all

@@ -410,7 +410,7 @@ Friend Class FenImports
 		NbrSPA = 0
 		NbrSPM = 0
 		Try
-			If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\SitesPrimaires.exp") Then
+			If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\SitesPrimaires.exp") Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(248)
 				SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\SitesPrimaires.exp"), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
@@ -450,7 +450,7 @@ Friend Class FenImports
 			NbrSSA = 0
 			NbrSSM = 0
 			NbrSSI = 0
-			If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\SitesSecondaires.exp") Then
+			If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\SitesSecondaires.exp") Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(249)
 				ImpStatusBar.Items(1).text = ""
 				SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\SitesSecondaires.exp"), vbCrLf)
@@ -770,6 +770,9 @@ Friend Class FenImports
 	
 	Private Function DansDossier(ByVal Dossier As String, ByVal Nom As String) As Boolean
 		Try
+			' Mono: \ is no separator for GetFullPath; both parts take the system's separator.
+			Dossier = Dossier.Replace("\"c, IO.Path.DirectorySeparatorChar)
+			Nom = Nom.Replace("\"c, IO.Path.DirectorySeparatorChar)
 			Dim Base As String = IO.Path.GetFullPath(Dossier)
 			If Not Base.EndsWith(IO.Path.DirectorySeparatorChar.ToString) Then Base &= IO.Path.DirectorySeparatorChar
 			Dim Chemin As String = IO.Path.GetFullPath(IO.Path.Combine(Dossier, Nom))
@@ -785,7 +788,7 @@ Friend Class FenImports
 		
 		ListeLangues.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\Messages.exp") Then
+		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Messages.exp") Then ' Mono
 			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages.exp"), vbCrLf)
             For i = 0 To SrcLibMsg.Length - 2
                 ListeLangues.Items.Add(SrcLibMsg(i))
@@ -803,7 +806,7 @@ Friend Class FenImports
 		
 		ListePhases.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\Phases.exp") Then
+		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Phases.exp") Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Phases.exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Phase = Split(SrcRead(i), "²")
@@ -822,7 +825,7 @@ Friend Class FenImports
 		
 		ListeCartes.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\Cartes.exp") Then
+		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Cartes.exp") Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Cartes.exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Carte = Split(SrcRead(i), "²")
@@ -841,7 +844,7 @@ Friend Class FenImports
 		
 		ListeImages.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\Images.exp") Then
+		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Images.exp") Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Images.exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Image = Split(SrcRead(i), "²")
@@ -869,7 +872,7 @@ Friend Class FenImports
         Dim SrcRead() As String
         Dim NomSite, TypePrim As String
         
-        If My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & FichSites & ".exp") Then
+        If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & FichSites & ".exp") Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & FichSites & ".exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Site = Split(SrcRead(i), "²")
@@ -1080,7 +1083,8 @@ Friend Class FenImports
 		DefTxtImages.text = ""
 		TxtListe.text = ""
 		
-		If Not My.Computer.FileSystem.FileExists("ImpExp\" & LstExports.Text & "\Export.exp") Then
+		' Mono's FileExists misses a relative path with only \ separators: given from the current folder.
+		If Not My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Export.exp") Then
 			MsgBox(Msg(255), MsgBoxStyle.Critical)
 		Else
 			FbExport = My.Computer.FileSystem.OpenTextFileReader("ImpExp\" & LstExports.Text & "\Export.exp")
