@@ -144,7 +144,7 @@ Friend Class FenImports
 			End If
 		Next 
         TxtRapport.Text = TxtRapport.Text & vbCrLf
-		If NumLangue(Langue) = 0 Then LangueSelect = RecMsg.Fields(1).Name
+		If NumLangue(Langue) = 0 Then Langue = RecMsg.Fields(1).Name
 		
 		LectureMessages()
 		MajEtiqu()
