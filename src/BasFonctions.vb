@@ -1000,10 +1000,12 @@ Module BasFonctions
         ' 10, so cells fall on multiples of 10: "077.7" gives 78, then index 780. When two
         ' sites share a cell, the later row wins. The stored values are row positions, which
         ' change whenever the list is reloaded or resorted, so this has to run again after
-        ' that.
+        ' that. A cell holds the row + 1, 0 being an empty cell, and the cells of the
+        ' previous list are emptied first.
+        Array.Clear(TableSites, 0, TableSites.Length)
         With FenSites.ListeSites
             For I = 0 To .Items.Count - 1
-                TableSites(CInt(.Items(I).SubItems(2).Text) * 10, CInt(.Items(I).SubItems(4).Text) * 10) = I
+                TableSites(CInt(.Items(I).SubItems(2).Text) * 10, CInt(.Items(I).SubItems(4).Text) * 10) = I + 1
             Next
         End With
     End Sub
@@ -1137,7 +1139,7 @@ Module BasFonctions
         With TmpImg
             If FiltrageAuteur Then
                 RecImages.Open("Select * From ListeImagesParSite Where Site = " & SiteAct.NumSite _
-                               + " And Auteur = " & FiltreAuteur, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                               & " And Auteur = " & FiltreAuteur, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             Else
                 RecImages.Open("Select * From ListeImagesParSite Where Site = " & SiteAct.NumSite, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
@@ -1365,8 +1367,8 @@ Module BasFonctions
             'Tour de la lune
             If CercleLune Then
                 GraphPhases.DrawEllipse(New Pen(ColorTranslator.FromOle(Couleurs(CouleurTourLune))), _
-                    CInt(10 + PhaseAct.MargeHaute * (.Width / PhaseAct.TailleImg) - .Left), _
-                    CInt(10 + PhaseAct.MargeGauche * (.Width / PhaseAct.TailleImg) - .Top), _
+                    CInt(10 + PhaseAct.MargeGauche * (.Width / PhaseAct.TailleImg) - .Left), _
+                    CInt(10 + PhaseAct.MargeHaute * (.Width / PhaseAct.TailleImg) - .Top), _
                     CInt(PhaseAct.DiamLune * (.Width / PhaseAct.TailleImg)), _
                     CInt(PhaseAct.DiamLune * (.Width / PhaseAct.TailleImg)))
             End If
@@ -1950,7 +1952,7 @@ Module BasFonctions
                 'Calcul site le plus proche (CPX, CPY en coord celeste (pas projection))
                 Proxim()
                 'Val et ajout de l'info du site la barre d'état
-                Dim ItmSite As ListViewItem = FenSites.ListeSites.Items(TableSites(CPX * 10 + 900, CPY * 10 + 900))
+                Dim ItmSite As ListViewItem = FenSites.ListeSites.Items(TableSites(CPX * 10 + 900, CPY * 10 + 900) - 1)
                 Dim TmpSite As String = ItmSite.SubItems(7).Text + " " + ItmSite.SubItems(11).Text
                 ' The phase picture is redrawn only when the site under the pointer changes.
                 If FenPhases.BarrEtatPhases.Items(2).Text <> TmpSite Then
@@ -1964,7 +1966,7 @@ Module BasFonctions
     'Spirale position à jour de Lx et Ly (en coord vraies)
     Public Sub Proxim()
         ' Square spiral search in TableSites, in tenths of a degree around (CPX, CPY), for the
-        ' first cell holding a non-zero row index. The loop only ends once such a cell is hit,
+        ' first cell holding a site (its row + 1). The loop only ends once such a cell is hit,
         ' so the table must hold at least one. On return CPX and CPY hold the found cell
         ' rounded to whole degrees.
         Dim Trouve As Boolean = False

@@ -43,10 +43,12 @@ Friend Class FenChoixPhase
                       ADODB.CursorTypeEnum.adOpenStatic,
                       ADODB.LockTypeEnum.adLockOptimistic)
         While Not rsPhases.EOF
-            itmx = Me.ListePhases.Items.Add("")
+            ' The hidden column holds the day too, so that the list's sort keeps the days in order
+            ' (Mono does not keep the order of equal texts).
+            itmx = Me.ListePhases.Items.Add(Format(rsPhases.Fields("Jour").Value, "00"))
             itmx.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(rsPhases.Fields("Jour").Value, "00")))
-            ' The stored value drops its sign and is divided by 100, e.g. -4567 shows as "45.67".
-            itmx.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(Math.Abs(CInt(rsPhases.Fields("Phase").Value)) / 100, "0.00")))
+            ' The stored value is a whole percent and drops its sign, e.g. -45 shows as "45".
+            itmx.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(Math.Abs(CInt(rsPhases.Fields("Phase").Value)), "0")))
             rsPhases.MoveNext()
         End While
         rsPhases.Close()

@@ -62,7 +62,8 @@ Friend Class FenPhases
                     CurDate = NbrJours(CurAnnee, CurMois, CurJour) - CurZone / 24 + (CurHeures + CurMinutes / 60) / 24
                     ' The same shifted date goes to CalcPhase and into the subtraction, so Jour is
                     ' the gap between the two values. Both expressions must change together.
-                    PhaseAct.Jour = CDbl(CurDate + 2444238.5) - CalcPhase(CDbl(CurDate + 2444238.5), 0)
+                    ' Mod 30: an age rounded to 30 days is the new moon of day 0 (there is no day 30).
+                    PhaseAct.Jour = CInt(CDbl(CurDate + 2444238.5) - CalcPhase(CDbl(CurDate + 2444238.5), 0)) Mod 30
                     Call AffichagePhase()
             End Select
         End If
@@ -77,41 +78,44 @@ Friend Class FenPhases
         Select Case Evt.Button
             Case MouseButtons.Right
                 Dim RsCarte As RecZone, LunXAbs As Integer, LunYAbs As Integer
-                ' Adding the margins turns the click position into coordinates on the full Moon
-                ' image, which the zone bounds use.
-                LunXAbs = Evt.X + PhaseAct.MargeGauche
-                LunYAbs = Evt.Y + PhaseAct.MargeHaute
+                ' Adding the picture's origin turns the click position into form coordinates,
+                ' which the zone bounds (from TransCoord) use.
+                LunXAbs = Evt.X + ImgLuneLeft
+                LunYAbs = Evt.Y + ImgLuneTop
                 RsCarte = CarteAct
                 Dim RecS As New ADODB.Recordset
                 RecS.Open("Cartes", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' -1 means no zone was found. The loop stops at the first zone whose inclusive
                 ' bounds contain the point, so where zones overlap, table order decides.
-                CarteAct.Num = -1
-                Do While Not RecS.EOF And CarteAct.Num = -1
+                RsCarte.Num = -1
+                Do While Not RecS.EOF And RsCarte.Num = -1
                     RsCarte.X = RecS.Fields("X").Value
                     RsCarte.Y = RecS.Fields("Y").Value
                     RsCarte.XC = RecS.Fields("XC").Value
                     RsCarte.YC = RecS.Fields("YC").Value
                     Call CalculCoordZone(RsCarte)
                     If LunXAbs >= RsCarte.CsgX And LunXAbs <= RsCarte.CidX And LunYAbs >= RsCarte.CsgY And LunYAbs <= RsCarte.CidY Then
-                        CarteAct.Num = RecS.Fields("Num").Value
+                        RsCarte.Num = RecS.Fields("Num").Value
                     End If
                     RecS.MoveNext()
                 Loop
                 RecS.Close()
-                ' A click outside every zone leaves Num at -1, and no map is opened.
-                If CarteAct.Num >= 0 Then Call AffichageCarte()
+                ' A click outside every zone leaves Num at -1: no map is opened and the current
+                ' map stays.
+                If RsCarte.Num >= 0 Then CarteAct.Num = RsCarte.Num : Call AffichageCarte()
             Case MouseButtons.Left
                 Call Proxim()
                 ' The site table is indexed by coordinates scaled by 10 and shifted by 900. For
                 ' example, CPX = -12.3 gives index 777. Any coordinate below -90 would give a
-                ' negative index.
-                Call FenSites.SelectionSite(TableSites(CPX * 10 + 900, CPY * 10 + 900))
+                ' negative index. It holds the row + 1 (0 is an empty cell).
+                Call FenSites.SelectionSite(TableSites(CPX * 10 + 900, CPY * 10 + 900) - 1)
         End Select
     End Sub
 
     Public Sub ImgLune_MouseMove(eventSender As Object, eventArgs As MouseEventArgs) Handles ImgLune.MouseMove
-        Call LocalisationSite(eventArgs.X, eventArgs.Y)
+        ' LocalisationSite takes the point as CalculCoordCurseur gives it: in form coordinates,
+        ' less the scaled margins that TransCoord adds.
+        Call LocalisationSite(eventArgs.X + ImgLuneLeft - PhaseAct.MargeGauche * ImgLune.Width / PhaseAct.TailleImg, eventArgs.Y + ImgLuneTop - PhaseAct.MargeHaute * ImgLune.Height / PhaseAct.TailleImg)
     End Sub
 
     ''' <summary>
@@ -246,7 +250,7 @@ Friend Class FenPhases
 
         Call InitParamCalc()
         CurDate = NbrJours(CurAnnee, CurMois, CurJour) - CurZone / 24 + (CurHeures + CurMinutes / 60) / 24
-        PhaseAct.Jour = CDbl(CurDate + 2444238.5) - CalcPhase(CDbl(CurDate + 2444238.5), 0)
+        PhaseAct.Jour = CInt(CDbl(CurDate + 2444238.5) - CalcPhase(CDbl(CurDate + 2444238.5), 0)) Mod 30
         Call AffichagePhase()
 
     End Sub
