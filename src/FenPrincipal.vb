@@ -304,7 +304,8 @@ Friend Class FenPrincipal
         FenCartes.MenuMiroirHorizontal.Image = My.Resources.IcoMiroirHoriz_1
     End Select
 
-    FenImages.PictImage_Inversion()
+    ' The image window is mirrored when it shows an image; it takes the mirror when it next shows one.
+    If FenImages.Visible Then FenImages.PictImage_Inversion()
     FenCartes.PictCarte_Inversion()
 
   End Sub
@@ -348,7 +349,7 @@ Friend Class FenPrincipal
     End Select
 
 
-    FenImages.PictImage_Inversion()
+    If FenImages.Visible Then FenImages.PictImage_Inversion()
 
     FenCartes.PictCarte_Inversion()
 
