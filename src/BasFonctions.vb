@@ -1202,7 +1202,8 @@ Module BasFonctions
         I = FenPhases.Height
 
         'chargement JpegImage
-        FenPhases.ImgLune.SizeMode = PictureBoxSizeMode.AutoSize
+        ' No AutoSize here, for Mono: the box shrunk to the file and grown back gets a late repaint
+        ' that wipes the overlays drawn after it. PreferredSize gives the file's size all the same.
         Try
             Dim FluxJPEG As New FileStream("Phases\" + PhaseAct.NomPhase + ".jpg", FileMode.Open, FileAccess.Read)
             FenPhases.ImgLune.Image = Image.FromStream(FluxJPEG)
@@ -1313,7 +1314,8 @@ Module BasFonctions
         ' window is moved up rather than past the bottom edge.
         Dim FenTmp As FenPhases = FenPhases
         With FenTmp
-            .ImgLune.Visible = False
+            ' Not hidden while resized, for Mono: hidden and shown again, it gets a late repaint that
+            ' wipes the overlays drawn below.
             If Hauteur > Screen.PrimaryScreen.Bounds.Height - 4 Then
                 Hauteur = Screen.PrimaryScreen.Bounds.Height - 4
             End If

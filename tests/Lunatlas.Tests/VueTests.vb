@@ -296,17 +296,22 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
               End Sub)
     End Sub
 
-    ' The moon circle is drawn around the disc: its left end at the left margin, at mid-height.
+    ' The moon circle is drawn around the disc, its left end at the left margin and mid-height,
+    ' and it stays drawn once the day has changed.
     <Fact>
-    Public Sub TheMoonCircleFollowsTheLeftAndTopMargins()
+    Public Sub TheMoonCircleFollowsTheMarginsAndStaysAfterADayStep()
         Dim D As String = Dossier()
-        Sqlite(Path.Combine(D, "Lunatlas.mdb"), "UPDATE Phases SET MargeGauche = 30, MargeHaute = 10 WHERE Jour = 0;")
+        Sqlite(Path.Combine(D, "Lunatlas.mdb"), "UPDATE Phases SET MargeGauche = 30, MargeHaute = 10;")
         Demarre(D)
+        SurUI(Sub()
+                  Lunatlas.AfficheTextesPhase = False
+                  Forms.FenPrincipal.BtnCercleLune.PerformClick()
+                  Lunatlas.FenActive = 1
+                  Forms.FenPrincipal.BtnDroite.PerformClick()
+              End Sub)
+        Threading.Thread.Sleep(1000)
         Dim Gris As Integer = SurUI(Function()
                                         Dim I As PictureBox = Forms.FenPhases.ImgLune
-                                        Lunatlas.AfficheTextesPhase = False
-                                        Lunatlas.AffTourLune(True)
-                                        Lunatlas.GraphPhases.Flush()
                                         Dim C As Double = I.Height / Lunatlas.PhaseAct.TailleImg
                                         Using B As New Bitmap(9, 9)
                                             Using G As Graphics = Graphics.FromImage(B)
