@@ -1338,8 +1338,6 @@ Module BasFonctions
         CalculTextesPhase()
         CalculCoordZone(CarteAct)
         CalculCoordZone(ImageAct)
-        ' For Mono: the repaint of the resized picture comes later and would erase the overlays.
-        Application.DoEvents()
         AfficheGraphPhases()
     End Sub
     'Change la taille de la ListeSites
