@@ -177,8 +177,8 @@ Friend Class FenImages
 		Dim BrsCoul As New SolidBrush(CoulTxt)
 		Dim StlP As StringFormat
 
-		' si form non visible, on quitte
-		If Me.Visible = False Then Exit Sub
+		' si form non visible, on quitte (ou pas encore dimensionnée : Mono la repeint dès le ShowDialog de FenGestImages)
+		If Me.Visible = False Or GraphImages Is Nothing Then Exit Sub
 
 		' Repaints the picture box at once, before the line and texts are drawn over it.
 		PictImage.Refresh()
