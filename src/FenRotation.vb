@@ -44,8 +44,8 @@ Public Class FenRotation
     Private Sub BtnSauver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSauver.Click
         ' sauvegarde de l'original
         My.Computer.FileSystem.CopyFile("Images\" & NomImg, "Recup\\Images\" & NomImg, True)
-        ' sauvegarde de la nouvelle image
-        PictImage.Image.Save("Images\" & NomImg, Imaging.ImageFormat.Jpeg)
+        ' sauvegarde de la nouvelle image (Path.Combine pour Mono, dont Save ne traduit pas le "\")
+        PictImage.Image.Save(IO.Path.Combine("Images", NomImg), Imaging.ImageFormat.Jpeg)
         Modif = False
         MsgBox(NomImg & " : " & Msg(423) & " Recup\Images\")
     End Sub
