@@ -167,6 +167,8 @@ Friend Class FenGestImages
             MsgBox(Msg(171), MsgBoxStyle.Exclamation)
         Else
             If MsgBox(Msg(56) & " """ & ListeImages.FocusedItem.SubItems(1).Text & """ ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                ' L'image montrée à l'ouverture n'existe plus : OK masquera la fenêtre des images.
+                If Val(ListeImages.FocusedItem.Text) = ImgDep Then ImgDep = 0
                 ' The image's text rows are deleted before the image record itself.
                 DB.Execute("Delete From TextesImages Where NumImg = " & ListeImages.FocusedItem.Text)
                 DB.Execute("Delete From Images Where Num = " & ListeImages.FocusedItem.Text)
@@ -454,7 +456,7 @@ Friend Class FenGestImages
             EXA.Text = .SubItems(14).Text
             EXB.Text = .SubItems(15).Text
             EY.Text = .SubItems(16).Text
-            ELong.Text = .SubItems(17).Text
+            ELong.Text = Val(.SubItems(17).Text)
             Me.Text = Msg(213) & " - " & Str(.Index + 1) & " / " & Str(ListeImages.Items.Count) & " - " & .SubItems(1).Text
             AffichageNumImage(.Text, False)       ' affichage de l'image
         End With
