@@ -240,6 +240,8 @@ Friend Class FenGestSites
                        ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 R.Delete()
                 R.Close()
+                ' Son texte de phase disparaît avec lui (FenTxtPhases ne sait pas lire un site absent).
+                Db.Execute("Delete From TextesPhases Where NumSite Not In (Select Num From Sites)")
 
                 ListeSites.Items.RemoveAt(Liste.SelectedItems(0).Index)
                 Liste.Items(0).Selected = True

@@ -121,10 +121,9 @@ Friend Class FenTxtPhases
             LstNumSites.Items.Add(Mid(LstSites.Items.Item(i).ToString, LstSites.Items.Item(i).ToString.Length - 4))
             LstSites.Items.Item(i) = Mid(LstSites.Items.Item(i).ToString, 1, LstSites.Items.Item(i).ToString.Length - 5)
         Next
-        ' This needs at least one stored row, which the delete button protects by refusing to
-        ' remove the last item.
-        LstTextes.FocusedItem = LstTextes.Items.Item(0)
-        LstSites.Text = LstTextes.FocusedItem.SubItems(0).Text
+        ' The delete button keeps at least one row, but deleting the site of the last one empties
+        ' the table.
+        If LstTextes.Items.Count > 0 Then LstTextes.FocusedItem = LstTextes.Items.Item(0) : LstSites.Text = LstTextes.FocusedItem.SubItems(0).Text
         FenActive = 1
     End Sub
 
