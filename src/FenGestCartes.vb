@@ -376,7 +376,7 @@ Partial Friend Class FenGestCartes
         Dim ColTrie As ColumnHeader
         ColTrie = ListeCartes.Columns.Item(eventArgs.Column)
         'si colTrie = colonne modif alors on tri sur la colonne à modifier
-        tmp = ColTrie.Index - 1
+        tmp = ColTrie.Index
         Select Case tmp
             Case 1
                 tmp = 0
