@@ -168,6 +168,9 @@ Public Module Programme
                   If Lunatlas.DB IsNot Nothing Then Lunatlas.DB.Close()
                   Lunatlas.DB = Nothing
               End Sub)
+        ' Parked, not left in its message loop: under Mono a second live UI thread takes the X
+        ' events the next one waits for (ScrollBar.Value then hangs in XIfEvent).
+        Porteur.BeginInvoke(Sub() Thread.Sleep(Timeout.Infinite))
         Fil = Nothing
     End Sub
 
