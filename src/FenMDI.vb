@@ -12,9 +12,12 @@ Friend Class FenMDI
         FenPrincipal.Show()
     End Sub
 
-    ' Initialisations hides the container in mode 0 while it loads, which does not last.
+    ' Initialisations hides the container in mode 0 while it loads, which does not last. Under
+    ' Mono the windows are painted after the start: the phase window's overlays are drawn again.
     Private Sub FenMDI_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If ModeMDI = 0 Then Visible = False
+        Application.DoEvents()
+        AfficheGraphPhases()
     End Sub
 
     ' Position and size are kept for SauvegardeParam, except while Initialisations places the
