@@ -9,6 +9,12 @@ Friend Class FenMDI
     ''' </summary>
     Private Sub FenMDI_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Text = My.Application.Info.Title
+        ' Mono: a tool window already shown cannot become a child of the container (LectureParam
+        ' makes it one), so in the modes 1 and 2 the toolbar is made one before it shows.
+        Dim RecParam As New ADODB.Recordset
+        RecParam.Open("Select Parametre From Parametres Where Num = 5", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        If Val(RecParam.Fields("Parametre").Value) <> 0 Then IsMdiContainer = True : FenPrincipal.MdiParent = Me
+        RecParam.Close()
         FenPrincipal.Show()
     End Sub
 
