@@ -165,6 +165,8 @@ Public Module Programme
                   For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
                       F.Hide()
                   Next
+                  ' Sends the hides to X now: a parked thread would leave its windows on the screen.
+                  Application.DoEvents()
                   If Lunatlas.DB IsNot Nothing Then Lunatlas.DB.Close()
                   Lunatlas.DB = Nothing
               End Sub)
