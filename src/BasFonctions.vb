@@ -1725,6 +1725,30 @@ Module BasFonctions
         RecLang.Close()
         Liste.Text = Langue
     End Sub
+    'Listes des auteurs (Nom Prénom, ou Msg(228) pour le 0) et de leurs numéros, dans le même ordre
+    Public Sub LectureAuteurs(ByRef LstAuteurs As ComboBox, ByRef LstNumAuteurs As ComboBox)
+        Dim RecAut As New ADODB.Recordset
+        Dim I As Integer
+        LstAuteurs.Items.Clear()                ' constitution des listes déroulantes auteurs
+        RecAut.Open("Auteurs", DB, 3, 3)
+        While RecAut.EOF = False
+            If Val(RecAut.Fields("Num").Value) <> 0 Then
+                LstAuteurs.Items.Add(RecAut.Fields("Nom").Value.ToString & " " & RecAut.Fields("Prenom").Value.ToString & Format(RecAut.Fields("Num").Value, "000"))
+            Else
+                ' Num 0 has no name fields and gets the Msg(228) label.
+                LstAuteurs.Items.Add(Msg(228) & Format(RecAut.Fields("Num").Value, "000"))
+            End If
+            RecAut.MoveNext()
+        End While
+        RecAut.Close()
+        LstNumAuteurs.Items.Clear()            ' préparation des listes auteurs
+        For I = 0 To LstAuteurs.Items.Count - 1
+            ' Mid from Len - 2 takes the last three characters as the number, and the next line
+            ' keeps the trimmed rest as the display name.
+            LstNumAuteurs.Items.Add(Mid(LstAuteurs.Items(I).ToString, Len(LstAuteurs.Items(I)) - 2))
+            LstAuteurs.Items(I) = Trim(Mid(LstAuteurs.Items(I).ToString, 1, Len(LstAuteurs.Items(I)) - 3))
+        Next
+    End Sub
     'Renvoie la 1ère position libre (rec supprimés ou 0 s'il n'y en a pas) d'une table dans son ordre naturel
     Public Function RecLibre(Table As String) As Integer
         ' First gap in Num, with rows in ascending Num order. Examples: 1, 2, 4 gives 3; 1, 2,

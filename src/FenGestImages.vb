@@ -284,26 +284,8 @@ Friend Class FenGestImages
         LstY.Items.Add(Msg(58))
         LstY.Items.Add(Msg(59))
         '
-        LstAuteurs.Items.Clear()                ' constitution des listes déroulantes auteurs
+        LectureAuteurs(LstAuteurs, LstNumAuteurs)
         RecImg = New ADODB.Recordset
-        RecImg.Open("Auteurs", DB, 3, 3)
-        While RecImg.EOF = False
-            If Val(RecImg.Fields("Num").Value) <> 0 Then
-                LstAuteurs.Items.Add(RecImg.Fields("Nom").Value.ToString & " " & RecImg.Fields("Prenom").Value.ToString & Format(RecImg.Fields("Num").Value, "000"))
-            Else
-                ' Num 0 has no name fields and gets the Msg(228) label.
-                LstAuteurs.Items.Add(Msg(228) & Format(RecImg.Fields("Num").Value, "000"))
-            End If
-            RecImg.MoveNext()
-        End While
-        RecImg.Close()
-        LstNumAuteurs.Items.Clear()            ' préparation des listes auteurs
-        For NumIm = 0 To LstAuteurs.Items.Count - 1
-            ' Mid from Len - 2 takes the last three characters as the number, and the next line
-            ' keeps the trimmed rest as the display name.
-            LstNumAuteurs.Items.Add(Mid(LstAuteurs.Items(NumIm).ToString, Len(LstAuteurs.Items(NumIm)) - 2))
-            LstAuteurs.Items(NumIm) = Trim(Mid(LstAuteurs.Items(NumIm).ToString, 1, Len(LstAuteurs.Items(NumIm)) - 3))
-        Next
         '
         ListeImages.Items.Clear()              ' lecture des images dans la base
         RecImg.Open("Images", DB, 3, 3)

@@ -84,31 +84,14 @@ Friend Class FenGestPhases
         '
         LstImg.Items.Clear()                   ' liste déroulante des fichiers des phases
         With My.Computer.FileSystem             ' constitution de la liste des fichiers présents dans le répertoire Phases
-            For NumPh = 0 To .GetFiles("Phases\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-                LstImg.Items.Add(.GetName(.GetFiles("Phases\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Item(NumPh)))
+            For Each Fichier As String In .GetFiles("Phases\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")
+                LstImg.Items.Add(.GetName(Fichier))
             Next
         End With
         '
-        LstAuteurs.Items.Clear()                ' constitution des listes déroulantes auteurs
-        RecPha = New ADODB.Recordset
-        RecPha.Open("Auteurs", DB, 3, 3)
-        While RecPha.EOF = False
-            If Val(RecPha.Fields("Num").Value) <> 0 Then
-                LstAuteurs.Items.Add(RecPha.Fields("Nom").Value.ToString & " " & RecPha.Fields("Prenom").Value.ToString & Format(RecPha.Fields("Num").Value, "000"))
-            Else
-                ' Num 0 has no name fields and gets the Msg(228) label.
-                LstAuteurs.Items.Add(Msg(228) & Format(RecPha.Fields("Num").Value, "000"))
-            End If
-            RecPha.MoveNext()
-        End While
-        RecPha.Close()
-        LstNumAuteurs.Items.Clear()            ' préparation des listes auteurs
-        For NumPh = 0 To LstAuteurs.Items.Count - 1
-            ' The last three characters are the number, the trimmed rest the display name.
-            LstNumAuteurs.Items.Add(Mid(LstAuteurs.Items(NumPh).ToString, Len(LstAuteurs.Items(NumPh)) - 2))
-            LstAuteurs.Items(NumPh) = Trim(Mid(LstAuteurs.Items(NumPh).ToString, 1, Len(LstAuteurs.Items(NumPh)) - 3))
-        Next
+        LectureAuteurs(LstAuteurs, LstNumAuteurs)
         '
+        RecPha = New ADODB.Recordset
         ListePhases.Items.Clear()              ' lecture des phases dans la base
         RecPha.Open("Phases", DB, 3, 3)
         While RecPha.EOF = False
