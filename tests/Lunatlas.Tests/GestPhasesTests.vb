@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Job 18: the phases management window, opened from the configuration window.
@@ -19,7 +18,7 @@ Public Class GestPhasesTests
                                                    Try
                                                        ' A click on the row of day 5.
                                                        F.ListePhases.FocusedItem = F.ListePhases.Items(5)
-                                                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ListePhases, {EventArgs.Empty})
+                                                       Leve(F.ListePhases, "OnClick", EventArgs.Empty)
                                                        F.DiamLune.Text = "300"
                                                        F.LstImg.Text = "Blanc.jpg"
                                                        F.BtnModifier.PerformClick()

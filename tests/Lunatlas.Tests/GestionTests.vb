@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Lunatlas
@@ -74,7 +73,7 @@ Public Class GestionTests
         L.SelectedItems.Clear()
         L.Items(I).Selected = True
         L.FocusedItem = L.Items(I)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(L, {EventArgs.Empty})
+        Leve(L, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Shared Sub Clique(L As ListView, Col As Integer, Texte As String)
@@ -213,7 +212,7 @@ Public Class GestionTests
                 Presse(F.BtnAjouter, "Yes")
                 Assert.Equal(2, CarteAct.Num)
                 ' A click on the centre's longitude sorts by it: 45° W first.
-                GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ListeCartes, {New ColumnClickEventArgs(3)})
+                Leve(F.ListeCartes, "OnColumnClick", New ColumnClickEventArgs(3))
                 Assert.Equal("Carte2", F.ListeCartes.Items(0).SubItems(2).Text)
                 Clique(F.ListeCartes, 1, "1")
                 F.Droite.Text = "2"

@@ -98,6 +98,11 @@ Public Module Programme
         Xdotool("windowmove --sync " & Id & " " & X & " " & Y)
     End Sub
 
+    ' A user's click on the window titled Titre (a control's window too).
+    Public Sub Clique(Titre As String)
+        Xdotool("mousemove --window " & Fenetre(Titre) & " 5 5 click 1")
+    End Sub
+
     ' The message box's title on this machine: the program's assembly name.
     Public Const TitreMsg As String = "Lunatlas"
 
@@ -114,6 +119,11 @@ Public Module Programme
     End Sub
 
     ' ---- The program's code in the test process ----
+
+    ' Raises a control's protected event method (OnClick, OnMouseMove, ...) as a user's action would.
+    Public Sub Leve(C As Control, Methode As String, E As EventArgs)
+        C.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {E})
+    End Sub
 
     Private Fil As Thread
     Private Porteur As Control

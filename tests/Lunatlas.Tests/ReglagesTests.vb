@@ -164,12 +164,6 @@ Public Class ReglagesTests
         End Try
     End Sub
 
-    Private Shared Sub Clique(Titre As String)
-        Using P As Process = Process.Start(New ProcessStartInfo("xdotool", "mousemove --window " & Fenetre(Titre) & " 5 5 click 1") With {.UseShellExecute = False})
-            P.WaitForExit()
-        End Using
-    End Sub
-
     ' The program run as its users run it, since the reset ends it. No is the default answer.
     <Fact>
     Public Sub ResetAsksPutsTheDefaultsBackAndQuits()
@@ -244,14 +238,13 @@ Public Class ReglagesTests
         Try
             Dim FP As FenPrincipal = SurUI(Function() Fen.Forms.FenPrincipal)
             Dim Cases As Func(Of String) = Function() String.Join(" ", {FP.BtnVersion, FP.BtnAide, FP.BtnInfoBulles}.Select(Function(B) If(B.Visible, B.TabIndex & ":" & B.Left, "-")))
-            Dim Clic As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Dim Vu As New List(Of String)
             Dim Essai As Action(Of FenIcones) = Sub(F)
                                                     Vu.Add(F.ChkVisible.Enabled.ToString())
                                                     F.BtnSelectDroite.PerformClick()
                                                     F.BtnDeplDroite.PerformClick()
                                                     Vu.Add(Cases())
-                                                    Clic.Invoke(F.ChkVisible, {EventArgs.Empty})
+                                                    Leve(F.ChkVisible, "OnClick", EventArgs.Empty)
                                                     Vu.Add(Cases())
                                                 End Sub
             Pendant(Of FenIcones)(Sub(F)
@@ -290,7 +283,7 @@ Public Class ReglagesTests
             Pendant(Of FenMessages)(Sub(F)
                                         F.LstNum.Value = 1
                                         F.Messages.FocusedItem = F.Messages.Items(1)
-                                        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Messages, {EventArgs.Empty})
+                                        Leve(F.Messages, "OnClick", EventArgs.Empty)
                                         F.Texte.Text = "Sortir"
                                         F.BtnModifier.PerformClick()
                                         F.Texte.Text = "Pleine"

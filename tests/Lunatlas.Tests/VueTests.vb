@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Lunatlas.My.MyProject
 
@@ -30,10 +29,6 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
     End Function
 
     ' Raises a control's event as Windows Forms does (OnKeyDown, OnMouseMove, ...).
-    Private Shared Sub Leve(C As Control, Methode As String, E As EventArgs)
-        C.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {E})
-    End Sub
-
     Private Shared Function Souris(B As MouseButtons, P As PointF, Optional Clics As Integer = 1, Optional Delta As Integer = 0) As MouseEventArgs
         Return New MouseEventArgs(B, Clics, CInt(P.X), CInt(P.Y), Delta)
     End Function
