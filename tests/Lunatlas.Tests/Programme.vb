@@ -42,11 +42,20 @@ Public Module Programme
         End Using
     End Function
 
-    ' Starts mono Lunatlas.exe in its folder, as its users do.
+    Private ReadOnly Lances As New Dictionary(Of Process, String)
+
+    ' Starts mono Lunatlas.exe in its folder, as its users do. A program left running in another
+    ' folder by a failed test is stopped first: a second instance would be refused.
     Public Function Lance(Dossier As String) As Process
+        For Each Ancien In Lances.Where(Function(L) L.Value <> Dossier AndAlso Not L.Key.HasExited).ToList()
+            Ancien.Key.Kill()
+            Ancien.Key.WaitForExit()
+        Next
         Dim P As New ProcessStartInfo("mono", "Lunatlas.exe") With {.WorkingDirectory = Dossier, .UseShellExecute = False}
         P.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(P)
+        Dim Pr As Process = Process.Start(P)
+        Lances.Add(Pr, Dossier)
+        Return Pr
     End Function
 
     Private Function Xdotool(Arguments As String) As String
@@ -106,9 +115,15 @@ Public Module Programme
     ' The message box's title on this machine: the program's assembly name.
     Public Const TitreMsg As String = "Lunatlas"
 
-    ' Waits for a message box of the program and answers it with the key given.
+    ' Waits for a message box of the program, answers it with the keys given and waits until it
+    ' has gone, so that the next box is not taken for it.
     Public Sub Repond(Touches As String, Optional Titre As String = TitreMsg)
-        Touche(Fenetre(Titre), Touches)
+        Dim Id As String = Fenetre(Titre)
+        Touche(Id, Touches)
+        Dim Fin As Date = Now.AddSeconds(10)
+        While Fenetres(Titre).Contains(Id) AndAlso Now < Fin
+            Thread.Sleep(100)
+        End While
     End Sub
 
     Public Sub AttendFin(P As Process, Optional Secondes As Integer = 30)
