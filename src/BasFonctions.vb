@@ -1047,8 +1047,8 @@ Module BasFonctions
         Dim Item As ListViewItem
         FenSites.ListeSites.Visible = False
         FenSites.ListeSites.Items.Clear()
-        ' Sorting is off during the load so rows stay in table order while SiteAct.NumLigne is
-        ' selected. It is put back afterwards.
+        ' Sorting is off during the load; it is put back before SiteAct.NumLigne, a row of the
+        ' sorted list, is selected.
         Prem = FenSites.ListeSites.Sorting
         FenSites.ListeSites.Sorting = SortOrder.None
         RecSites.Open("Sites", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -1110,8 +1110,12 @@ Module BasFonctions
         End While
         RecSites.Close()
         With FenSites.ListeSites
+            .Sorting = Prem
+            ' The comparer is rebuilt with the saved column and order.
+            .ListViewItemSorter = New ListViewItemComparer(ColTriSites, .Sorting)
             Try
                 .Items(SiteAct.NumLigne).Selected = True
+                .FocusedItem = .Items(SiteAct.NumLigne) ' MajEtiqu selects the first row when none has the focus
                 FenSites.Text = Msg(16) + " - " + CStr(SiteAct.NumLigne + 1) + " / " + CStr(.Items.Count) + " - " _
                               + .Items(SiteAct.NumLigne).SubItems(7).Text + " " + .Items(SiteAct.NumLigne).SubItems(11).Text
             Catch
@@ -1119,9 +1123,6 @@ Module BasFonctions
                 .Items(0).Selected = True
                 FenSites.Text = Msg(16) + " - 1 / " + CStr(.Items.Count)
             End Try
-            .Sorting = Prem
-            ' The comparer is rebuilt with the saved column and order.
-            .ListViewItemSorter = New ListViewItemComparer(ColTriSites, .Sorting)
         End With
         FenSites.ListeSites.Visible = True
         FenSites.ListeSites.BeginUpdate() : FenSites.ListeSites.EndUpdate()    ' for Mono: the headers vanish when a shown list is hidden and shown again

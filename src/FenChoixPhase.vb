@@ -15,7 +15,8 @@ Friend Class FenChoixPhase
             Case Windows.Forms.Keys.Enter
                 AffPhase()
             Case Windows.Forms.Keys.Escape
-                Me.Hide()
+                ' Ends ShowDialog (under Mono a Hide inside it leaves the other windows disabled).
+                Me.DialogResult = DialogResult.Cancel
             Case Else
                 ActionTouche(eventArgs, Me.Name)
                 Exit Sub

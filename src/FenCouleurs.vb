@@ -19,8 +19,7 @@ Public Class FenCouleurs
     Private Sub BtnPolicePhases_Click(sender As Object, e As EventArgs) Handles BtnPolicePhases.Click
         ' Preloading the current font makes the dialog open on it.
         ChoixPolice.Font = PolicePha
-        Call ChoixPolice.ShowDialog()
-        If Err.Number = 2 Then Exit Sub
+        If ChoixPolice.ShowDialog() <> DialogResult.OK Then Exit Sub
         PolicePha = ChoixPolice.Font
         TextePhases.Font = PolicePha
         AfficheGraphPhases()
@@ -28,8 +27,7 @@ Public Class FenCouleurs
 
     Private Sub BtnPoliceImages_Click(sender As Object, e As EventArgs) Handles BtnPoliceImages.Click
         ChoixPolice.Font = PoliceImg
-        Call ChoixPolice.ShowDialog()
-        If Err.Number = 2 Then Exit Sub
+        If ChoixPolice.ShowDialog() <> DialogResult.OK Then Exit Sub
         PoliceImg = ChoixPolice.Font
         TexteImages.Font = PoliceImg
         FenImages.AfficheGraphImage()
@@ -45,8 +43,7 @@ Public Class FenCouleurs
         ChoixCouleur.Color = Coul(i).BackColor
         ChoixCouleur.FullOpen = True
         Try
-            ChoixCouleur.ShowDialog()
-            If Err.Number <> 2 Then
+            If ChoixCouleur.ShowDialog() = DialogResult.OK Then
                 Coul(i).BackColor = ChoixCouleur.Color
                 ' Couleurs keeps OLE integers, not Color values. ToOle stores red (255,0,0) as 255
                 ' and blue (0,0,255) as 16711680.

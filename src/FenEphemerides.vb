@@ -203,9 +203,13 @@ Partial Friend Class FenEphemerides
 
     Private Sub ListeOE_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListeOE.SelectedIndexChanged
         If ListeOE.Text = Msg(61) Then Longitude = -CInt(InfLongitude.Text) Else Longitude = CInt(InfLongitude.Text)
+        CurLong = Longitude / 57.2957795130823
+        Basics()
     End Sub
 
     Private Sub ListeNS_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListeNS.SelectedIndexChanged
         If ListeNS.Text = Msg(59) Then Latitude = -CInt(InfLatitude.Text) Else Latitude = CInt(InfLatitude.Text)
+        CurLat = Latitude / 57.2957795130823
+        Basics()
     End Sub
 End Class

@@ -379,15 +379,14 @@ Friend Class FenExports
                 FichierSitesPri.Close()
                 FichierSitesSec.Close()
             End If
-        Else
-            ' With no sites exported, empty site files are still created when either "sites" box
-            ' is ticked. ExporteSite reads the file before appending and needs it to exist.
-            If ChkSitesImages.CheckState = CheckState.Checked Or ChkSitesPhases.CheckState = CheckState.Checked Then
-                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", False)
-                FichierSitesPri.Close()
-                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", False)
-                FichierSitesSec.Close()
-            End If
+        End If
+        ' A site file that the choice above did not write is still created, empty, when either
+        ' "sites" box is ticked. ExporteSite reads both files before appending and needs them.
+        If ChkSitesImages.CheckState = CheckState.Checked Or ChkSitesPhases.CheckState = CheckState.Checked Then
+            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", True)
+            FichierSitesPri.Close()
+            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", True)
+            FichierSitesSec.Close()
         End If
     End Sub
 

@@ -449,7 +449,7 @@ Partial Friend Class FenGestCartes
     End Sub
 	
 	Private Sub BtnBasCentre_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnBasCentre.Click
-		' The nudge codes used here are 1 down, 2 up, 3 right and 4 left. Each nudge is saved to
+		' The nudge codes used here are 1 down, 2 up, 3 left and 4 right. Each nudge is saved to
 		' the database at once through ModifierCarte.
 		YC.Text = ModifCoord(YC.Text, LstYC, 1)
 		ModifierCarte()
@@ -461,12 +461,12 @@ Partial Friend Class FenGestCartes
 	End Sub
 	
 	Private Sub BtnGaucheCentre_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnGaucheCentre.Click
-		XC.Text = ModifCoord(XC.Text, LstXC, 4)
+		XC.Text = ModifCoord(XC.Text, LstXC, 3)
 		ModifierCarte()
 	End Sub
 	
 	Private Sub BtnDroiteCentre_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnDroiteCentre.Click
-		XC.Text = ModifCoord(XC.Text, LstXC, 3)
+		XC.Text = ModifCoord(XC.Text, LstXC, 4)
 		ModifierCarte()
 	End Sub
 	
@@ -481,12 +481,12 @@ Partial Friend Class FenGestCartes
 	End Sub
 	
 	Private Sub BtnGaucheCoin_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnGaucheCoin.Click
-		X.Text = ModifCoord(X.Text, LstX, 4)
+		X.Text = ModifCoord(X.Text, LstX, 3)
 		ModifierCarte()
 	End Sub
 	
 	Private Sub BtnDroiteCoin_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnDroiteCoin.Click
-        X.Text = ModifCoord(X.Text, LstX, 3)
+        X.Text = ModifCoord(X.Text, LstX, 4)
 		ModifierCarte()
 	End Sub
 End Class

@@ -140,6 +140,7 @@ Friend Class FenGestImages
             RecordImg = New ADODB.Recordset
             ' The record is found by the Num held in column 0 of the row.
             RecordImg.Open("Select * from Images where Num = " & .Text, DB, 3, 3)
+            RecordImg.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ".jpg".Length)
             RecordImg.Fields("XC").Value = FrmDbl(.SubItems(3).Text)
             RecordImg.Fields("YC").Value = FrmDbl(.SubItems(5).Text)
             RecordImg.Fields("X").Value = FrmDbl(.SubItems(7).Text)

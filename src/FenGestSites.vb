@@ -550,12 +550,12 @@ Friend Class FenGestSites
     End Sub
 
     Private Sub BtnGauche_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnGauche.Click
-        Latit.Text = ModifCoord(Latit.Text, LstEO, 4)
+        Latit.Text = ModifCoord(Latit.Text, LstEO, 3)
         ModifSite()
     End Sub
 
     Private Sub BtnDroite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnDroite.Click
-        Latit.Text = ModifCoord(Latit.Text, LstEO, 3)
+        Latit.Text = ModifCoord(Latit.Text, LstEO, 4)
         ModifSite()
     End Sub
 

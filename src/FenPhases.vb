@@ -192,6 +192,12 @@ Friend Class FenPhases
     Private Sub MenuCouleursTourLune_Click(sender As Object, e As EventArgs) Handles MenuCouleursTourLune.Click
         Call ChangeCouleur(CouleurTourLune)
     End Sub
+    Private Sub MenuMiroirHorizontal_Click(sender As Object, e As EventArgs) Handles MenuMiroirHorizontal.Click
+        Call FenPrincipal.InversionHorizontale()
+    End Sub
+    Private Sub MenuMiroirVertical_Click(sender As Object, e As EventArgs) Handles MenuMiroirVerti.Click
+        Call FenPrincipal.InversionVerticale()
+    End Sub
     Private Sub MenuAide_Click(sender As Object, e As EventArgs) Handles MenuAide.Click
         Call AffichageAide(Me.Name)
     End Sub

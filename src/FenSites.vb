@@ -41,6 +41,7 @@ Friend Class FenSites
         Dim Ligne As Windows.Forms.ListViewItem
 
         Ligne = ListeSites.Items(NumLigneSite) ' lecture ligne sélectionnée
+        Ligne.Selected = True ' the list shows and titles the chosen site, with or without images
         SiteAct.NumLigne = NumLigneSite ' numéro ligne dans liste
         ' Sub-item 9 is the hidden identifier column, which the user never sees.
         SiteAct.NumSite = Ligne.SubItems(9).Text ' numéro du site sélectionné

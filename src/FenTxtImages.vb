@@ -40,6 +40,7 @@ Friend Class FenTxtImages
         Rec.Fields("CoordX").Value = BarreHoriz.Value
         Rec.Update()
         Rec.Close()
+        LstTextes.FocusedItem.SubItems(2).Text = BarreHoriz.Value.ToString
         InitTextesImage()
         CalculTextesImages()
 
@@ -58,6 +59,7 @@ Friend Class FenTxtImages
         Rec.Fields("CoordY").Value = BarreVerti.Value
         Rec.Update()
         Rec.Close()
+        LstTextes.FocusedItem.SubItems(3).Text = BarreVerti.Value.ToString
         InitTextesImage()
         CalculTextesImages()
 
@@ -77,8 +79,13 @@ Friend Class FenTxtImages
         ImageAct.Num = NumImg
         SiteAct.NumSite = NumSiteAct
 
-        LectureListeImages()
-        AffichageImage()
+        ' With no image shown at opening, the image window is hidden again.
+        If NumImg = 0 Then
+            FenPrincipal.MasquageFenImages()
+        Else
+            LectureListeImages()
+            AffichageImage()
+        End If
         LectureSites()
 
         FenTxtImagesLeft = Me.Left

@@ -125,6 +125,27 @@ Public Class ExportImportTests
         Assert.True(File.Exists(Path.Combine(B, "Cartes", "Carte2.jpg")))
     End Sub
 
+    ' The secondary sites, and the primary sites that the phase labels name (Imbrium, Clavius).
+    <Fact>
+    Public Sub SecondarySitesExportWithThePrimarySitesOfThePhaseLabels()
+        Dim A As String = Demarre(Dossier())
+        Dim Erreur As Func(Of String) = RepondMsg("OK")
+        Dim Rapport As String = Exporte("Sec", Sub(F)
+                                                   F.OptTxtPhasesTous.Checked = True
+                                                   F.ChkSitesPhases.Checked = True
+                                                   F.OptSitesSec.Checked = True
+                                               End Sub)
+        Assert.Null(Erreur())
+        Assert.Contains(SurUI(Function() Msg(189) & " " & Msg(248) & vbTab & "2" & vbCrLf), Rapport)
+        Arrete()
+        Dim B As String = NouveauDossier()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(A, "ImpExp"), Path.Combine(B, "ImpExp"))
+        Demarre(B)
+        Importe("Sec", Sub(F) Exit Sub)
+        Arrete()
+        Assert.Equal("Clavius Imbrium A B", Sqlite(Path.Combine(B, "Lunatlas.mdb"), "Select Nom From Sites Join TextesPhases On Num = NumSite Order By Nom; Select Nom From Sites Where SitePri <> 0 Order By Nom;").Replace(vbLf, " "))
+    End Sub
+
     <Fact>
     Public Sub SelectionsExportJustTheirRows_ARepeatedOrBadNameIsRefused()
         Dim A As String = Demarre(Dossier())

@@ -141,7 +141,8 @@ Public Class GestionTests
                     B.PerformClick()
                     Marque.Add(Format(Lunatlas.CPX, "0.0") & " " & Format(Lunatlas.CPY, "0.0"))
                 Next
-                Assert.Equal({"-30.0 8.1", "-30.0 8.2", "-29.9 8.2", "-29.9 8.1", "-30.0 8.1"}, Marque)
+                ' Left is west, on the left of the phase picture.
+                Assert.Equal({"-30.0 8.1", "-30.0 8.2", "-30.1 8.2", "-30.1 8.1", "-30.0 8.1"}, Marque)
                 Assert.Equal("M194", Presse(F.BtnSupprimer, "OK"))
                 Clique(F.ListeSites, 10, "8")
                 Presse(F.BtnSupprimer, "Yes")
@@ -191,9 +192,13 @@ Public Class GestionTests
                 Sqlite(Base, "Insert Into TextesImages Values (2, 3, 10, 10);")
                 Clique(F.ListeImages, 1, "Test2.jpg")
                 Presse(F.BtnSupprimer, "Yes")
+                ' Another picture for image 3.
+                Clique(F.ListeImages, 0, "3")
+                F.LstImg.Text = "Test2.jpg"
+                F.BtnModifier.PerformClick()
                 F.BtnOk.PerformClick()
             End Sub)
-        Assert.Equal("1 3 1", Lit("Select Num From Images; Select NumImg From TextesImages;"))
+        Assert.Equal("1|Image1 3|Test2 1", Lit("Select Num, NomImg From Images; Select NumImg From TextesImages;"))
         For Each T As String() In {({"Images", "400x600"}), ({"Recup/Images", "600x400"})}
             Using I As Image = Image.FromFile(Path.Combine(Dossier, T(0), "Test2.jpg"))
                 Assert.Equal(T(1), I.Width & "x" & I.Height)
@@ -211,6 +216,10 @@ Public Class GestionTests
                 Saisit(F, "LstCartes=Carte2.jpg|XC=45|LstXC=W|YC=30|LstYC=N|X=35|LstX=W|Y=5|LstY=N|Gauche=1|Droite=0|Haut=0|Bas=0")
                 Presse(F.BtnAjouter, "Yes")
                 Assert.Equal(2, CarteAct.Num)
+                ' Left is west: the centre 45.0° W goes to 45.1° W, the corner 35.0° W to 34.9° W.
+                F.BtnGaucheCentre.PerformClick()
+                F.BtnDroiteCoin.PerformClick()
+                Assert.Equal("45.1 W 34.9 W", F.XC.Text & " " & F.LstXC.Text & " " & F.X.Text & " " & F.LstX.Text)
                 ' A click on the centre's longitude sorts by it: 45° W first.
                 Leve(F.ListeCartes, "OnColumnClick", New ColumnClickEventArgs(3))
                 Assert.Equal("Carte2", F.ListeCartes.Items(0).SubItems(2).Text)
@@ -232,6 +241,8 @@ Public Class GestionTests
     <Fact>
     Public Sub Job19_ImageLabelsAreAddedMovedByTheBarsRemovedAndCountedPerSite()
         Demarre(Dossier)
+        ' No image shown when the window opens, none after its OK.
+        SurUI(Sub() Fen.FenPrincipal.MasquageFenImages())
         Ouvre(Of FenTxtImages)(Function(C) C.BtnTxtImages,
             Sub(F)
                 F.LstSites.Text = "Copernicus A"
@@ -242,11 +253,15 @@ Public Class GestionTests
                 F.BarreVerti.Value = 280
                 Dim T As RecTexte = TableTextesImages.First(Function(X) X.Texte = "A")
                 Assert.Equal({420, 280}, {T.CoordX, T.CoordY})
-                Clique(F.LstTextes, 0, "Copernicus")
+                ' The moved label keeps its place when its row is chosen again.
+                For Each Site As String In {"Copernicus", "Copernicus A", "Copernicus"}
+                    Clique(F.LstTextes, 0, Site)
+                Next
                 Presse(F.BtnSupprimer, "Yes")
                 F.BtnOk.PerformClick()
             End Sub)
         Assert.Equal("1|6|420|280", Lit("Select * From TextesImages;"))
+        Assert.False(SurUI(Function() Fen.FenImages.Visible))
         Assert.Equal("00 01", SurUI(Function() String.Join(" ", From I In Fen.FenSites.ListeSites.Items.Cast(Of ListViewItem)
                                                                Where I.SubItems(9).Text = "1" Or I.SubItems(9).Text = "6" Select I.SubItems(8).Text)))
     End Sub

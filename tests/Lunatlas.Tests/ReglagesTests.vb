@@ -181,15 +181,16 @@ Public Class ReglagesTests
         Assert.Equal("0 -1", Sqlite(Base(D), "Select Count(*) From Parametres Where Parametre <> Defaut;") & " " & Sqlite(Base(D), "Select Visible From Icones Where Icone = 'BtnAide';"))
     End Sub
 
-    ' Runs A once a dialog of the framework (colour, font, input box) shows, then closes it with OK.
-    Private Shared Sub Dialogue(A As Action(Of Form))
+    ' Runs A once a dialog of the framework (colour, font, input box) shows, then closes it with
+    ' OK, or with the button given.
+    Private Shared Sub Dialogue(A As Action(Of Form), Optional Bouton As DialogResult = DialogResult.OK)
         Dim T As New Timer With {.Interval = 100}
         AddHandler T.Tick, Sub()
                                Dim F As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(X) X.Visible And (X.GetType().Name = "DialogForm" Or X.GetType().Name = "Form"))
                                If F Is Nothing Then Exit Sub
                                T.Stop()
                                A(F)
-                               F.DialogResult = DialogResult.OK
+                               F.DialogResult = Bouton
                            End Sub
         T.Start()
     End Sub
@@ -213,6 +214,11 @@ Public Class ReglagesTests
                                         Dialogue(Sub(C) F.ChoixPolice.Font = New Font(Famille, 8, FontStyle.Bold))
                                         F.BtnPoliceImages.PerformClick()
                                         Police = F.ChoixPolice.Font
+                                        ' A colour or a font chosen, then Cancel: nothing changes.
+                                        Dialogue(Sub(C) F.ChoixCouleur.Color = Color.Red, DialogResult.Cancel)
+                                        F.BtnPalette.PerformClick()
+                                        Dialogue(Sub(C) F.ChoixPolice.Font = New Font(Famille, 20), DialogResult.Cancel)
+                                        F.BtnPoliceImages.PerformClick()
                                         Lu = F.TextesImages.ForeColor.ToArgb() & " " & F.TexteImages.Font.Equals(Police)
                                         F.BtnOk.PerformClick()
                                     End Sub)

@@ -90,6 +90,11 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
             Assert.Equal("M28 Copernicus", F.BarrEtatPhases.Items(2).Text)
             Leve(F.ImgLune, "OnMouseDoubleClick", Souris(MouseButtons.Left, Lune(-20.1, 9.6), 2))
             Assert.Equal("Copernicus", Forms.FenSites.ListeSites.SelectedItems(0).Text)
+            ' Sud1 has no image: the list selects and titles it all the same.
+            Leve(F.ImgLune, "OnMouseMove", Souris(MouseButtons.None, Lune(-9.5, -20)))
+            Leve(F.ImgLune, "OnMouseDoubleClick", Souris(MouseButtons.Left, Lune(-9.5, -20), 2))
+            Assert.Equal("Sud1", Forms.FenSites.ListeSites.SelectedItems(0).Text)
+            Assert.EndsWith(" Sud1", Forms.FenSites.Text)
             ' A right double-click 5 pixels above the maps' zones opens none, then one inside map 2's.
             Dim Z As Lunatlas.RecZone = Lunatlas.CarteAct
             Z.X = -15 : Z.Y = 5 : Z.XC = 5 : Z.YC = 30
@@ -156,6 +161,10 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         Assert.Equal(30, Jours)
         Assert.Equal("100", Pct)
         Assert.Equal("M34 12 M35 92 %", SurUI(Function() Forms.FenPhases.Text))
+        ' Escape ends the dialog and the other windows take the mouse again.
+        Pendant(Of Lunatlas.FenChoixPhase)(Sub(F) Leve(F, "OnKeyDown", New KeyEventArgs(Keys.Escape)))
+        Assert.True(Threading.Tasks.Task.Run(Sub() SurUI(Sub() Forms.FenPrincipal.BtnChoixPhase.PerformClick())).Wait(10000))
+        Assert.True(SurUI(Function() Forms.FenPhases.Enabled And Not Forms.FenChoixPhase.Visible))
     End Sub
 
     <Fact>
@@ -185,6 +194,19 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         End Sub)
     End Sub
 
+    ' Job 2: the site chosen in the list sorted by name is the one selected and titled at the next start.
+    <Fact>
+    Public Sub TheSiteChosenInTheSortedListComesBackAtTheNextStart()
+        Dim D As String = Demarre(Dossier())
+        SurUI(Sub()
+                  Forms.FenSites.SelectionSite(Ligne("Tycho").Index)
+                  Lunatlas.SauvegardeParam()
+              End Sub)
+        Demarre(D)
+        Assert.Equal("Tycho", SurUI(Function() Forms.FenSites.ListeSites.SelectedItems(0).Text))
+        Assert.EndsWith(" Tycho", SurUI(Function() Forms.FenSites.Text))
+    End Sub
+
     <Fact>
     Public Sub ImageWindow_MeasuresDistancesAndMirrorsPictureLabelsAndLetters()
         Demarre(Dossier())
@@ -207,6 +229,10 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
             P.BtnVerti.PerformClick()
             Assert.True(Noir(0.25, 0.75) And Not Noir(0.25, 0.25))
             Assert.Equal({"S", "N"}, {F.LibH.Text, F.LibB.Text})
+            ' The phase window's menu (F3, F4) mirrors the image too.
+            Forms.FenPhases.MenuMiroirVerti.PerformClick()
+            Forms.FenPhases.MenuMiroirHorizontal.PerformClick()
+            Assert.Equal({"E", "W", "N", "S"}, {F.LibG.Text, F.LibD.Text, F.LibH.Text, F.LibB.Text})
         End Sub)
     End Sub
 
@@ -277,6 +303,16 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
             For Each L As Label In {F.DatePh0, F.DatePh1, F.DatePh2, F.DatePh3}
                 Dates.Add(Date.Parse(L.Text.Replace(vbLf, " ")))
             Next
+            ' S and W chosen in the lists give what 45 and 10 typed with them give.
+            F.InfLongitude.Text = "10"
+            Dim Vu = Function() F.Val_Alt.Text & " " & F.Val_Lever.Text
+            Dim Nord As String = Vu()
+            F.ListeNS.SelectedIndex = 1
+            F.ListeOE.SelectedIndex = 1
+            Latitudes.Add(Vu())
+            F.InfLatitude.Text = "4" : F.InfLatitude.Text = "45"
+            F.InfLongitude.Text = "1" : F.InfLongitude.Text = "10"
+            Latitudes.AddRange({Vu(), CStr(Vu() = Nord)})
             F.BtnSysteme.PerformClick()
             Dates.Add(Date.Parse(F.DatePh0.Text.Replace(vbLf, " ")))
             For Each T As String In {"", "95"}
@@ -291,7 +327,7 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
             Assert.InRange((Dates(I) - Attendues(I)).TotalMinutes, -15, 15)
         Next
         Assert.InRange(Dates(4), Now.AddDays(-30), Now.AddHours(14))
-        Assert.Equal({"0", "90"}, Latitudes)
+        Assert.Equal({Latitudes(0), Latitudes(0), "False", "0", "90"}, Latitudes)
     End Sub
 
     ' ---- The rules these jobs rest on ----
