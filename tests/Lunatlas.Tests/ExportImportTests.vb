@@ -68,6 +68,16 @@ Public Class ExportImportTests
                                                                 End Sub, "BtnImport")
     End Function
 
+    ' Starts the program in a new folder of starting data that holds A's exports, and imports
+    ' export Nom there with its sections as offered; returns the folder.
+    Private Shared Function ImporteAilleurs(A As String, Nom As String) As String
+        Dim B As String = NouveauDossier()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(A, "ImpExp"), Path.Combine(B, "ImpExp"))
+        Demarre(B)
+        Importe(Nom, Sub(F) Exit Sub)
+        Return B
+    End Function
+
     Private Shared Sub Choisit(Liste As ListBox, ParamArray Debuts() As String)
         For I As Integer = 0 To Liste.Items.Count - 1
             Liste.SetSelected(I, Debuts.Any(Function(D) Liste.Items(I).ToString.StartsWith(D)))
@@ -113,11 +123,7 @@ Public Class ExportImportTests
         Dim Rapport As String = Exporte("Tout", Sub(F) F.BtnTous.PerformClick())
         Assert.Contains(SurUI(Function() Msg(160) & vbTab & vbTab & "2" & vbCrLf), Rapport)
         Assert.Contains(SurUI(Function() Msg(189) & " " & Msg(248) & vbTab & "6" & vbCrLf), Rapport)
-        Arrete()
-        Dim B As String = NouveauDossier()
-        My.Computer.FileSystem.CopyDirectory(Path.Combine(A, "ImpExp"), Path.Combine(B, "ImpExp"))
-        Demarre(B)
-        Importe("Tout", Sub(F) Exit Sub)
+        Dim B As String = ImporteAilleurs(A, "Tout")
         Assert.False(SurUI(Function() Lunatlas.My.MyProject.Forms.FenPrincipal.BtnAide.Visible))
         Arrete()
         Assert.Equal(Sqlite(Path.Combine(A, "Lunatlas.mdb"), ".dump"), Sqlite(Path.Combine(B, "Lunatlas.mdb"), ".dump"))
@@ -137,11 +143,7 @@ Public Class ExportImportTests
                                                End Sub)
         Assert.Null(Erreur())
         Assert.Contains(SurUI(Function() Msg(189) & " " & Msg(248) & vbTab & "2" & vbCrLf), Rapport)
-        Arrete()
-        Dim B As String = NouveauDossier()
-        My.Computer.FileSystem.CopyDirectory(Path.Combine(A, "ImpExp"), Path.Combine(B, "ImpExp"))
-        Demarre(B)
-        Importe("Sec", Sub(F) Exit Sub)
+        Dim B As String = ImporteAilleurs(A, "Sec")
         Arrete()
         Assert.Equal("Clavius Imbrium A B", Sqlite(Path.Combine(B, "Lunatlas.mdb"), "Select Nom From Sites Join TextesPhases On Num = NumSite Order By Nom; Select Nom From Sites Where SitePri <> 0 Order By Nom;").Replace(vbLf, " "))
     End Sub
