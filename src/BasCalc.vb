@@ -58,9 +58,9 @@ Module BasCalc
 
     ' Définit la fonction partie entière
     Public Function CalcLif(ByVal W As Double) As Double
-        ' For W > 0 this equals Int(W), and for W <= 0 it is one less: CalcLif(2.5) = 2,
-        ' CalcLif(0) = -1, CalcLif(-1.5) = -3.
-        Return Int(W) + Int((Math.Sign(W) - 1) / 2)
+        ' This equals Int(W), except for 0 and negative whole numbers, where it is one less:
+        ' CalcLif(2.5) = 2, CalcLif(-1.5) = -2, CalcLif(0) = -1, CalcLif(-2) = -3.
+        Return Fix(W) + Int((Math.Sign(W) - 1) / 2)
     End Function
 
     '   Module Calculs
@@ -89,12 +89,12 @@ Module BasCalc
 
 
     ''' <summary>
-    ''' For negative X this is the absolute fraction: Frac(-1.25) = 0.25.
+    ''' The part above Int(X), in [0, 1) for negative X too: Frac(-1.25) = 0.75.
     ''' </summary>
     Private Function Frac(ByVal X As Double) As Double
         ' Retourne la partie fractionnaire de X
         '----------------------------------
-        Return Math.Abs(X - Fix(X))
+        Return X - Int(X)
     End Function
 
 
@@ -109,7 +109,8 @@ Module BasCalc
         ' si X est très petit, dérive possible dans le amath FPU
         F = Math.Abs(X) + 0.008333333333333333
         If X < 0 Then F = -F
-        Degres = Format(Fix(F), "#00") & "° "
+        Degres = Format(Fix(Math.Abs(F)), "#00") & "° "
+        If F < 0 Then Degres = "-" & Degres
         F = Math.Abs(F)
         F = 60 * (F - Fix(F))
         Degres = Degres & Format(Fix(F), "00") & "'"
@@ -126,7 +127,7 @@ Module BasCalc
         heu = CInt(Fix(F))
         F = Math.Abs(F)
         F = 60 * (F - Fix(F))
-        StrHeures = Format(TimeSerial(heu, CInt(F), 0), "HH:mm")
+        StrHeures = Format(TimeSerial(heu, CInt(Fix(F)), 0), "HH:mm")
     End Function
 
     '------------------------------------------------------------------
@@ -239,19 +240,18 @@ Module BasCalc
         ValE = 1 - (0.002495 * C) - (0.00000752 * D)
         A1 = Math.Sin((51.2 + (20.2 * C)) / DegRad)
         A2 = 0.003964 * Math.Sin((346.56 + (132.87 * C) - (0.0091731 * D)) / DegRad)
-        Dim A3 As Double = 0.001964 * Math.Sin(ValAs)
+        Dim A3 As Double = 0.001964 * Math.Sin(ValAs / DegRad)
         ValLL = ValLL + (0.000233 * A1) + A2 + A3
         ValM = ValM - (0.001778 * A1)
-        ValMM = ValMM + (0.000817 * A1) + A2 + (0.002541 * Math.Sin(ValAs))
+        ValMM = ValMM + (0.000817 * A1) + A2 + (0.002541 * Math.Sin(ValAs / DegRad))
         ValD = ValD + (0.002011 * A1) + A2 + A3
-        ValF = ValF + A2 - (0.024691 * Math.Sin(ValAs)) - (0.004328 * Math.Sin(ValAs + ((275.05 - (2.3 * C)) / DegRad)))
+        ValF = ValF + A2 - (0.024691 * Math.Sin(ValAs / DegRad)) - (0.004328 * Math.Sin((ValAs + 275.05 - (2.3 * C)) / DegRad))
         ValLL = ValLL / DegRad
         ValM = ValM / DegRad
         ValMM = ValMM / DegRad
         ValD = ValD / DegRad
         ValF = ValF / DegRad
         ValAs = ValAs / DegRad
-        ValE = ValE / DegRad
     End Sub
 
     Private Function LongMoon(ByVal ValDate As Double) As Double
@@ -278,7 +278,7 @@ Module BasCalc
         V = V - (0.012528 * Math.Sin((2 * ValF) + ValMM))
         V = V - (0.01098 * Math.Sin((2 * ValF) - ValMM))
         V = V + (0.010674 * Math.Sin((4 * ValD) - ValMM))
-        V = V + (0.010034 * Math.Sin(3 * ValM))
+        V = V + (0.010034 * Math.Sin(3 * ValMM))
         Return Normalize(V / DegRad, 2 * Math.PI)
     End Function
 
@@ -312,7 +312,7 @@ Module BasCalc
         V = V + (0.032573 * Math.Sin(2 * ValD + ValF))
         V = V + (0.017198 * Math.Sin(2 * ValMM + ValF))
         V = V + (0.009267 * Math.Sin(2 * ValD + ValMM - ValF))
-        Libr = (Math.Cos(ValAs) * 0.0004664) + (Math.Cos(ValAs + (275.05 - (2.3 * T1900(Etime(ValDate))))) * 0.0000754)
+        Libr = (Math.Cos(ValAs) * 0.0004664) + (Math.Cos(ValAs + ((275.05 - (2.3 * T1900(Etime(ValDate)))) / DegRad)) * 0.0000754)
         Libr = 1 - Libr
         ' V is in degrees until here, then becomes radians scaled by 1 - Libr.
         V = V / DegRad
@@ -365,7 +365,7 @@ Module BasCalc
         ' to solar hours and adding the zone.
         V1 = SidTime - (Longitude * HrsRad)
         V2 = V1 - GsT0(ValDate)
-        If V2 < 0 Then V2 = V2 + 24
+        V2 = Normalize(V2, 24)
         T0 = V2 * SidSol
         Return Normalize(T0 + TimeZone, 24)
     End Function
@@ -551,9 +551,11 @@ Module BasCalc
             AleaL = RA(LatitLune, LongLune, C1)
             Direct = Decl(LatitLune, LongLune, C1)
             ' Lever and Coucher give sidereal hours, which StdTime turns into local standard
-            ' hours.
-            .Val_Lever.Text = StrHeures(StdTime(CurLong, CurZone, C1, Lever(AleaL, Direct, CurLat, Alt)))
-            .Val_Coucher.Text = StrHeures(StdTime(CurLong, CurZone, C1, Coucher(AleaL, Direct, CurLat, Alt)))
+            ' hours, or -1 when the moon does not cross Alt that day, shown as none.
+            GMT = Lever(AleaL, Direct, CurLat, Alt)
+            If GMT = -1 Then .Val_Lever.Text = BasStructures.Msg(244) Else .Val_Lever.Text = StrHeures(StdTime(CurLong, CurZone, C1, GMT))
+            GMT = Coucher(AleaL, Direct, CurLat, Alt)
+            If GMT = -1 Then .Val_Coucher.Text = BasStructures.Msg(244) Else .Val_Coucher.Text = StrHeures(StdTime(CurLong, CurZone, C1, GMT))
         End With
     End Sub
 
@@ -574,10 +576,13 @@ Module BasCalc
         ' plus the fraction elapsed at DJD.
         D = DE + ((DJD - NbrJours(DE, 1, 1) - DateInit) / 365.25)
         ' K counts lunations since 1900 at 12.3685 per year, and D is the year plus its elapsed
-        ' fraction. Mid-2000 gives K = Int(100.5 × 12.3685) = 1243.
-        K = Int((D - 1900) * 12.3685)
-        ' DE is reused: from here on it holds Julian centuries since 1899.5, no longer the year.
-        DE = (DE - 1899.5) / 100
+        ' fraction. Mid-2000 gives K = Int(100.5 × 12.3685 + 0.1) = 1243. The 0.1 lunation keeps
+        ' K from falling one short in the hours after a new moon (up to 0.07 lunation between 1753
+        ' and 2200), which gave the lunation before; one too many is stepped back below.
+        K = Int((D - 1900) * 12.3685 + 0.1)
+        ' DE is reused: from here on it holds Julian centuries since 1900 at lunation K, no longer
+        ' the year, so that a new moon given as DJD gives back itself whatever its year.
+        DE = K / 1236.85
         E1 = DE * DE
         E2 = DE * DE * DE
         ' Dml and DNm together advance 29.53058868 days per lunation (29 here plus 0.53058868 in
@@ -625,6 +630,7 @@ Module BasCalc
             Case 3
                 M = M - (0.6280 * Math.Sin(MM)) + ((0.1721 - (0.0004 * DE)) * Math.Sin(DM)) + (0.0089 * Math.Sin(2 * MM)) + (0.0079 * Math.Sin(2 * MN))
                 M = M - (0.0047 * Math.Sin(DM - MM)) - (0.0119 * Math.Sin(DM + MM)) + (0.0021 * Math.Sin(2 * DM)) + (0.0010 * Math.Sin(2 * MN - MM))
+                M = M - 0.0028 + (0.0004 * Math.Cos(DM)) - (0.0003 * Math.Cos(MM))
                 TN = Dml + M + 21
         End Select
         Return TN
@@ -660,9 +666,9 @@ Module BasCalc
         Ans = E - CalcLif(365.25 * DO2 + 0.750001) + 416
         Dec = CalcLif(Ans / 30.6001)
         Mois = Dec - 1
-        ' Jour is Integer, so adding F rounds it. Julian days begin at noon, so a fraction above
-        ' 0.5 means past midnight and moves the result to the next calendar day.
-        Jour = Ans - CalcLif(30.6001 * Dec) + F
+        ' Julian days begin at noon, so a fraction of 0.5 or more means past midnight and moves
+        ' the result to the next calendar day.
+        Jour = Int(Ans - CalcLif(30.6001 * Dec) + F + 0.5)
         Annee = DO2 + 1899
         ' Months 14 and 15 of the March-based count are January and February.
         If Dec > 13.5 Then Mois = Dec - 13
@@ -677,8 +683,9 @@ Module BasCalc
         Else
             Dec = (Dec + 0.5) * 24
         End If
-        ' TimeSerial carries 60 minutes from the rounding into the hour.
-        Return Date.FromOADate(DateSerial(Annee, Mois, Jour).ToOADate + TimeSerial(CInt(Fix(Dec)), CInt(Frac(Dec) * 60), 0).ToOADate)
+        ' AddMinutes carries 60 minutes from the rounding into the hour, and into the next day
+        ' after 23h.
+        Return DateSerial(Annee, Mois, Jour).AddMinutes(60 * Fix(Dec) + CInt(Frac(Dec) * 60))
     End Function
 
 End Module

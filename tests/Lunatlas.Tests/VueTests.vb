@@ -290,7 +290,7 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
     <Fact>
     Public Sub Ephemerides_GiveThePhaseDatesAndCheckTheLatitude()
         Demarre(Dossier())
-        Dim Dates As New List(Of Date), Latitudes As New List(Of String)
+        Dim Dates As New List(Of Date), Latitudes As New List(Of String), Vus As New List(Of String)
         Pendant(Of Lunatlas.FenEphemerides)(Sub(F)
             F.InfZone.SelectedItem = "0"
             F.ChkHeureEte.Checked = False
@@ -313,6 +313,22 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
             F.InfLatitude.Text = "4" : F.InfLatitude.Text = "45"
             F.InfLongitude.Text = "1" : F.InfLongitude.Text = "10"
             Latitudes.AddRange({Vu(), CStr(Vu() = Nord)})
+            Dim Lieu = Sub(J As Date, Lat As String, NS As Integer, Lon As String, OE As Integer, Zone As String)
+                           F.ListeNS.SelectedIndex = NS : F.InfLatitude.Text = Lat
+                           F.ListeOE.SelectedIndex = OE : F.InfLongitude.Text = Lon
+                           F.InfZone.SelectedItem = Zone
+                           F.InfDate.Value = J.Date : F.InfHeure.Value = J
+                       End Sub
+            Lieu(#4/10/2024 12:00#, "45", 0, "0", 0, "0")
+            Vus.Add(F.Val_Decli.Text)
+            Lieu(#6/15/1975 6:00#, "45", 0, "10", 0, "0")
+            Vus.AddRange({F.Val_Alt.Text, F.Val_Az.Text})
+            Lieu(#4/21/2024 11:00#, "45", 0, "10", 0, "0")
+            Vus.Add(F.Val_Decli.Text)
+            Lieu(#4/11/2024#, "45", 0, "10", 0, "0")
+            Vus.Add(F.Val_TU.Text)
+            Lieu(#4/27/2024#, "70", 0, "0", 0, "0")
+            Vus.AddRange({F.Val_Lever.Text, F.Val_Coucher.Text})
             F.BtnSysteme.PerformClick()
             Dates.Add(Date.Parse(F.DatePh0.Text.Replace(vbLf, " ")))
             For Each T As String In {"", "95"}
@@ -328,6 +344,17 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         Next
         Assert.InRange(Dates(4), Now.AddDays(-30), Now.AddHours(14))
         Assert.Equal({Latitudes(0), Latitudes(0), "False", "0", "90"}, Latitudes)
+        ' Geocentric places from the full lunar theory: 10/04/2024 12h UT declination 18.851°;
+        ' 15/06/1975 6h UT at 45° N 10° E altitude -34.44°, azimuth 34.23°; 21/04/2024 11h UT
+        ' declination -0.552°. UT at 0h keeps its day. At 70° N on 27/04/2024 (declination -26.5°)
+        ' the moon neither rises nor sets.
+        Dim Deg = Function(S As String) If(S.StartsWith("-"), -1, 1) * (Math.Abs(CDbl(S.Split("°"c)(0))) + CDbl(S.Split(" "c)(1).TrimEnd("'"c)) / 60)
+        Dim Attendus() As Double = {18.851, -34.44, 34.23, -0.552}
+        For I As Integer = 0 To 3
+            Assert.InRange(Deg(Vus(I)) - Attendus(I), -0.05, 0.05)
+        Next
+        Assert.Equal(#4/11/2024#, Date.Parse(Vus(4)))
+        Assert.Equal({"M244", "M244"}, Vus.Skip(5))
     End Sub
 
     ' ---- The rules these jobs rest on ----
@@ -386,6 +413,14 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         Assert.InRange(NouvelleLune - Jd(2024, 4, 8, 18.35), -0.01, 0.01)
         Assert.InRange(Lunatlas.CalcPhase(NouvelleLune, 2) - Jd(2024, 4, 23, 23.82), -0.01, 0.01)
         Assert.InRange(Lunatlas.CalcPhase(Jd(2024, 4, 8, 12), 0) - Jd(2024, 3, 10, 9.0), -0.01, 0.01)
+        ' A new moon gives back itself, in a year other than the date's too (30/12/2024 from
+        ' 04/01/2025), and is found in the hours after it (23/08/2025 6:06 UT). The date shown:
+        ' 23:59:51 rounds to the next day, and 1850 stays 1850.
+        Dim Nl As Double = Lunatlas.CalcPhase(Jd(2025, 1, 4, 0), 0)
+        Assert.Equal(Nl, Lunatlas.CalcPhase(Nl, 0))
+        Assert.InRange(Lunatlas.CalcPhase(Jd(2025, 8, 23, 8), 0) - Jd(2025, 8, 23, 6.1), -0.01, 0.01)
+        Dim Vu = Function(J As Double) Date.Parse(Lunatlas.FormatDateCalendaire(J, False))
+        Assert.Equal({#2/25/2023#, #3/1/1850 6:00#}, {Vu(2460000.4999), Vu(Jd(1850, 3, 1, 6))})
     End Sub
 
     <Fact>
