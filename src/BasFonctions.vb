@@ -831,7 +831,7 @@ Module BasFonctions
         Dim RecCarte As New ADODB.Recordset
         Dim I As Integer
         RecCarte.Open("Select * From Cartes Where Num = " & CarteAct.Num, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-        If RecCarte.RecordCount = 0 Then Exit Sub
+        If RecCarte.RecordCount = 0 Then RecCarte.Close() : Exit Sub
         With CarteAct
             .Nom = RecCarte.Fields("NomImg").Value.ToString
             .XC = Val(RecCarte.Fields("XC").Value)
@@ -853,9 +853,9 @@ Module BasFonctions
         ' from the box just after.
         FenCartes.PictCarte.SizeMode = PictureBoxSizeMode.AutoSize
         Try
-            Dim FluxJPEG As New FileStream("Cartes\" + CarteAct.Nom + ".jpg", FileMode.Open, FileAccess.Read)
-            FenCartes.PictCarte.Image = Image.FromStream(FluxJPEG)
-            FluxJPEG.Close()
+            Using FluxJPEG As New FileStream("Cartes\" + CarteAct.Nom + ".jpg", FileMode.Open, FileAccess.Read)
+                FenCartes.PictCarte.Image = Image.FromStream(FluxJPEG)
+            End Using
         Catch
             MsgBox(Msg(26) + " ' Cartes\" + CarteAct.Nom + ".jpg ' " + Msg(27), vbCritical)
             FenCartes.PictCarte.Image = Nothing
@@ -951,9 +951,9 @@ Module BasFonctions
         FenImages.PictImage.SizeMode = PictureBoxSizeMode.AutoSize
         CalculCoordZone(ImageAct)
         Try
-            Dim FluxJPEG As New FileStream("Images\" + Trim(ImageAct.Nom) + ".jpg", FileMode.Open, FileAccess.Read)
-            FenImages.PictImage.Image = Image.FromStream(FluxJPEG)
-            FluxJPEG.Close()
+            Using FluxJPEG As New FileStream("Images\" + Trim(ImageAct.Nom) + ".jpg", FileMode.Open, FileAccess.Read)
+                FenImages.PictImage.Image = Image.FromStream(FluxJPEG)
+            End Using
         Catch
             MsgBox(Msg(26) + " ' Images\" + Trim(ImageAct.Nom) + ".jpg ' " + Msg(27), vbCritical)
             FenImages.PictImage.Image = Nothing
@@ -1067,7 +1067,7 @@ Module BasFonctions
                         Item.Text = RecSites.Fields("Nom").Value.ToString
                     End If
                 End If
-                If CInt(RecSites.Fields("CoordX").Value) < 0 Then
+                If Val(RecSites.Fields("CoordX").Value) < 0 Then
                     Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordX").Value), "00.0") + "° " + Msg(61)))
                 Else
                     Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value), "00.0") + "° " + Msg(60)))
@@ -1076,7 +1076,7 @@ Module BasFonctions
                 ' over -90..90, and LectureTableSites can index on it. Example: -12.3 becomes
                 ' "077.7".
                 Item.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value) + 90, "000.0")))
-                If CInt(RecSites.Fields("CoordY").Value) < 0 Then
+                If Val(RecSites.Fields("CoordY").Value) < 0 Then
                     Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordY").Value), "00.0") + "° " + Msg(59)))
                 Else
                     Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value), "00.0") + "° " + Msg(58)))
@@ -1207,9 +1207,9 @@ Module BasFonctions
         ' No AutoSize here, for Mono: the box shrunk to the file and grown back gets a late repaint
         ' that wipes the overlays drawn after it. PreferredSize gives the file's size all the same.
         Try
-            Dim FluxJPEG As New FileStream("Phases\" + PhaseAct.NomPhase + ".jpg", FileMode.Open, FileAccess.Read)
-            FenPhases.ImgLune.Image = Image.FromStream(FluxJPEG)
-            FluxJPEG.Close()
+            Using FluxJPEG As New FileStream("Phases\" + PhaseAct.NomPhase + ".jpg", FileMode.Open, FileAccess.Read)
+                FenPhases.ImgLune.Image = Image.FromStream(FluxJPEG)
+            End Using
         Catch
             MsgBox(Msg(26) + " ' Phases\" + PhaseAct.NomPhase + ".jpg ' " + Msg(27), vbCritical)
             FenPhases.ImgLune.Image = Nothing
@@ -1269,7 +1269,7 @@ Module BasFonctions
             .PictImage.Width = (.PictImage.Height * ImageAct.LargeurOriZone) / ImageAct.HauteurOriZone
             If .PictImage.Width + 37 > Screen.PrimaryScreen.Bounds.Width Then
                 .PictImage.Width = Screen.PrimaryScreen.Bounds.Width - 37
-                .PictImage.Height = .PictImage.Width / (ImageAct.HauteurOriZone / ImageAct.LargeurOriZone)
+                .PictImage.Height = .PictImage.Width / (ImageAct.LargeurOriZone / ImageAct.HauteurOriZone)
             End If
             .Width = .PictImage.Width + 37
             ControlePosFen(FenImages)
@@ -1297,7 +1297,7 @@ Module BasFonctions
             .PictCarte.Width = (.PictCarte.Height * CarteAct.LargeurOriZone) / CarteAct.HauteurOriZone
             If .PictCarte.Width + 37 > Screen.PrimaryScreen.Bounds.Width Then
                 .PictCarte.Width = Screen.PrimaryScreen.Bounds.Width - 37
-                .PictCarte.Height = .PictCarte.Width / (CarteAct.HauteurOriZone / CarteAct.LargeurOriZone)
+                .PictCarte.Height = .PictCarte.Width / (CarteAct.LargeurOriZone / CarteAct.HauteurOriZone)
             End If
             .Width = .PictCarte.Width + 37
             ControlePosFen(FenCartes)
@@ -1702,9 +1702,10 @@ Module BasFonctions
         ' Reloads the file and applies the current Inversion. Any failure leaves the picture
         ' as it was.
         Try
-            Dim FluxJPEG As New FileStream(Img, FileMode.Open, FileAccess.Read)
-            Dim Image As Image = Image.FromStream(FluxJPEG)
-            FluxJPEG.Close()
+            Dim Image As Image
+            Using FluxJPEG As New FileStream(Img, FileMode.Open, FileAccess.Read)
+                Image = Image.FromStream(FluxJPEG)
+            End Using
             Image.RotateFlip(Inversion)
             Pict.Image = Image
         Catch
@@ -2342,14 +2343,16 @@ Module BasFonctions
     'Controle de position de la fenêtre Fen (True si autorisee sur tout écran)
     Public Sub ControlePosFen(Fen As Form)
         ' Does nothing unless LimitesFen is set. Otherwise the window is kept on screen with a
-        ' 4 px margin on the right and bottom.
+        ' 4 px margin on the right and bottom; a window wider or taller than that stays at the
+        ' left or top edge (set back and forth, it would move again and again through its Move
+        ' handler).
         If LimitesFen Then
-            If Fen.Left > My.Computer.Screen.Bounds.Width - Fen.Width - 4 Then
-                Fen.Left = My.Computer.Screen.Bounds.Width - Fen.Width - 4
+            If Fen.Left > Math.Max(0, My.Computer.Screen.Bounds.Width - Fen.Width - 4) Then
+                Fen.Left = Math.Max(0, My.Computer.Screen.Bounds.Width - Fen.Width - 4)
             End If
             If Fen.Left < 0 Then Fen.Left = 0
-            If Fen.Top > My.Computer.Screen.Bounds.Height - Fen.Height - 4 Then
-                Fen.Top = My.Computer.Screen.Bounds.Height - Fen.Height - 4
+            If Fen.Top > Math.Max(0, My.Computer.Screen.Bounds.Height - Fen.Height - 4) Then
+                Fen.Top = Math.Max(0, My.Computer.Screen.Bounds.Height - Fen.Height - 4)
             End If
             If Fen.Top < 0 Then Fen.Top = 0
         End If

@@ -15,7 +15,7 @@ Partial Friend Class MyApplication
     End Sub
 
     Private Sub Mono(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.StartupNextInstanceEventArgs) Handles Me.StartupNextInstance
-        MsgBox(Msg(430), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground)
+        MsgBox(Msg(430), MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
         e.BringToForeground = True
     End Sub
 

@@ -259,7 +259,9 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
 
     <Fact>
     Public Sub Toolbar_TogglesSizesColoursAuthorFilterAndMoves()
-        Demarre(Dossier())
+        Dim D As String = Dossier()
+        File.Copy(Path.Combine(D, "Images", "Image2.jpg"), Path.Combine(D, "Cartes", "Carte1.jpg"), True)
+        Demarre(D)
         SurUI(Sub()
             Dim P = Forms.FenPrincipal
             For Each B As Button In {P.BtnTextesPhases, P.BtnTextesImages, P.BtnSiteClignote, P.BtnCercleLune, P.BtnInfoBulles}
@@ -279,6 +281,22 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
             Dim G As Integer = Forms.FenPhases.Left
             Leve(Forms.FenPhases, "OnKeyDown", New KeyEventArgs(Keys.Right Or Keys.Shift))
             Assert.Equal(G + 20, Forms.FenPhases.Left)
+            ' Size max of a 600 x 400 image and map wider than the screen keeps their proportions.
+            Forms.FenSites.SelectionSite(Ligne("Copernicus").Index)
+            Lunatlas.FenActive = 5
+            P.BtnCartes.PerformClick()
+            For Each Fen As Integer In {2, 5}
+                Lunatlas.FenActive = Fen
+                P.BtnTailleMax.PerformClick()
+            Next
+            For Each Pict As PictureBox In {Forms.FenImages.PictImage, Forms.FenCartes.PictCarte}
+                Assert.InRange(Pict.Width - Pict.Height * 1.5, -2, 2)
+            Next
+            ' The sites list at its max height can still be moved (kept on the screen, not moved back and forth).
+            Lunatlas.FenActive = 3
+            P.BtnTailleMax.PerformClick()
+            Leve(Forms.FenSites, "OnKeyDown", New KeyEventArgs(Keys.Left Or Keys.Shift))
+            Assert.Equal(0, Forms.FenSites.Top)
             Assert.Equal("02", Ligne("Copernicus").SubItems(8).Text)
             P.BtnAuteurs.PerformClick()
             Assert.Equal("01", Ligne("Copernicus").SubItems(8).Text)
