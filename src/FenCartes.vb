@@ -91,7 +91,9 @@ Partial Class FenCartes
             PictCarte.Refresh()
             ' Refresh first wipes the previous line, so only one line is shown; anything drawn
             ' here is lost at the next repaint of the picture.
-            GraphCartes.DrawLine(New Pen(ColorTranslator.FromOle(Couleurs(CouleurTraits))), XDep, YDep, XFin, YFin)
+            Using StlTrait As New Pen(ColorTranslator.FromOle(Couleurs(CouleurTraits)))
+                GraphCartes.DrawLine(StlTrait, XDep, YDep, XFin, YFin)
+            End Using
         End If
     End Sub
 

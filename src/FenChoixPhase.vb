@@ -4,8 +4,9 @@ Friend Class FenChoixPhase
     End Sub
 
     Private Sub AffPhase()
-        ' Column 0 is the hidden zero-width column, so the day is in sub-item 1; a row must be
-        ' selected or this throws.
+        ' Column 0 is the hidden zero-width column, so the day is in sub-item 1; with no row
+        ' selected (a Ctrl+click clears it) the day shown stays.
+        If ListePhases.SelectedItems.Count = 0 Then Exit Sub
         PhaseAct.Jour = CInt(ListePhases.SelectedItems(0).SubItems(1).Text)
         AffichagePhase()
     End Sub

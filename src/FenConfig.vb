@@ -150,8 +150,8 @@ Friend Class FenConfig
             ' Auteur equals FiltreAuteur are drawn.
             If Not FiltrageAuteur Or (FiltreAuteur = CInt(RsTmp.Fields("Auteur").Value)) Then
                 CalculRectangulaire(Val(RsTmp.Fields("X").Value), Val(RsTmp.Fields("Y").Value), Val(RsTmp.Fields("XC").Value), Val(RsTmp.Fields("YC").Value), RectImageGeo)
-                GraphPhases.FillRectangle(New SolidBrush(Color.LightBlue), RectImageGeo)
-                GraphPhases.DrawRectangle(New Pen(Color.Black), RectImageGeo)
+                GraphPhases.FillRectangle(Brushes.LightBlue, RectImageGeo)
+                GraphPhases.DrawRectangle(Pens.Black, RectImageGeo)
             End If
             RsTmp.MoveNext()
         Loop
@@ -181,8 +181,10 @@ Friend Class FenConfig
             ' This draws a 6×6 dot centred on the site. TmpX and TmpY come from TransCoord and are
             ' made relative to the Moon image. For example, TmpX = 203 and ImgLuneLeft = 100 give
             ' x 100 to 106, centred on 103.
-            GraphPhases.FillEllipse(New SolidBrush(CouleurSite), CInt(TmpX - ImgLuneLeft - 3), CInt(TmpY - ImgLuneTop - 3), 6, 6)
-            GraphPhases.DrawEllipse(New Pen(Color.Black), CInt(TmpX - ImgLuneLeft - 3), CInt(TmpY - ImgLuneTop - 3), 6, 6)
+            Using BrsSite As New SolidBrush(CouleurSite)
+                GraphPhases.FillEllipse(BrsSite, CInt(TmpX - ImgLuneLeft - 3), CInt(TmpY - ImgLuneTop - 3), 6, 6)
+            End Using
+            GraphPhases.DrawEllipse(Pens.Black, CInt(TmpX - ImgLuneLeft - 3), CInt(TmpY - ImgLuneTop - 3), 6, 6)
             RsTmp.MoveNext()
         Loop
         RsTmp.Close()

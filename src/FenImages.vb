@@ -173,18 +173,21 @@ Friend Class FenImages
 
 		' définition des variables
 		Dim CoulTxt As Color = ColorTranslator.FromOle(Couleurs(CouleurTextesImages))
-		Dim StlCoul As New Pen(CoulTxt)
-		Dim BrsCoul As New SolidBrush(CoulTxt)
+		Dim StlCoul As Pen
+		Dim BrsCoul As SolidBrush
 		Dim StlP As StringFormat
 
 		' si form non visible, on quitte (ni avant la 1ère image : Mono peint la forme pendant les Initialisations et dès un ShowDialog)
 		If Me.Visible = False Or GraphImages Is Nothing Then Exit Sub
+		StlCoul = New Pen(CoulTxt) : BrsCoul = New SolidBrush(CoulTxt)
 
 		' Repaints the picture box at once, before the line and texts are drawn over it.
 		PictImage.Refresh()
 
 		' affichage d'un trait entre deux point
-		GraphImages.DrawLine(New Pen(ColorTranslator.FromOle(Couleurs(CouleurTraits))), XDep, YDep, XFin, YFin)
+		Using StlTrait As New Pen(ColorTranslator.FromOle(Couleurs(CouleurTraits)))
+			GraphImages.DrawLine(StlTrait, XDep, YDep, XFin, YFin)
+		End Using
 
 		' affichage des textes
 		If AfficheTextesImage Then
@@ -193,7 +196,9 @@ Friend Class FenImages
 			StlP.LineAlignment = StringAlignment.Center
 			' The image remark is drawn underlined in the top left corner, without the centred
 			' format.
-			GraphImages.DrawString(ImageAct.Remarque, New Font(PoliceImg.FontFamily, PoliceImg.Size, PoliceImg.Style Or FontStyle.Underline), BrsCoul, 0, 0)
+			Using PoliceSouligne As New Font(PoliceImg.FontFamily, PoliceImg.Size, PoliceImg.Style Or FontStyle.Underline)
+				GraphImages.DrawString(ImageAct.Remarque, PoliceSouligne, BrsCoul, 0, 0)
+			End Using
 			' Starts at 1 because entry 0 is drawn below as the horizon measure.
 			For X As Integer = 1 To UBound(TableTextesImages)
 				With TableTextesImages(X)
@@ -211,7 +216,9 @@ Friend Class FenImages
 				GraphImages.DrawLine(StlCoul, CInt(.CoordX), .PY - 3, CInt(.CoordX), .PY + 3)
 				GraphImages.DrawString(.Texte, PoliceImg, BrsCoul, (.PX + .CoordX) / 2, .PY + 8, StlP)
 			End With
+			StlP.Dispose()
 		End If
+		StlCoul.Dispose() : BrsCoul.Dispose()
 	End Sub
 
 	' inverse horizontalement ou verticalement la photo de fond
@@ -231,15 +238,17 @@ Friend Class FenImages
 		' entry 0 of TableTextesImages is the horizon measure, not a label.
 		If Me.Visible And SiteAct.Clignote And AfficheTextesImage And SiteAct.NumClig > 0 Then
 			Dim StlP As New StringFormat
+			Dim BrsFlash As New SolidBrush(ColorTranslator.FromOle(SiteAct.Flash))
 			StlP.Alignment = StringAlignment.Center
 			StlP.LineAlignment = StringAlignment.Center
 			With TableTextesImages(SiteAct.NumClig)
-				GraphImages.DrawString(.Texte, PoliceImg, New SolidBrush(ColorTranslator.FromOle(SiteAct.Flash)), .PX, .PY, StlP)
+				GraphImages.DrawString(.Texte, PoliceImg, BrsFlash, .PX, .PY, StlP)
 				' Swaps the flash colour with its complement in 24 bits, so each 500 ms tick draws
 				' the label in the other colour. For example, 255 becomes 16776960 and then 255
 				' again.
 				SiteAct.Flash = 16777215 - SiteAct.Flash
 			End With
+			StlP.Dispose() : BrsFlash.Dispose()
 		End If
 	End Sub
 

@@ -161,6 +161,16 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         Assert.Equal(30, Jours)
         Assert.Equal("100", Pct)
         Assert.Equal("M34 12 M35 92 %", SurUI(Function() Forms.FenPhases.Text))
+        ' Enter with no row selected (a Ctrl+click clears it) keeps the day shown.
+        Dim Erreur As Exception = Nothing
+        Pendant(Of Lunatlas.FenChoixPhase)(Sub(F)
+            F.ListePhases.Items(12).Selected = False
+            Try : Leve(F, "OnKeyDown", New KeyEventArgs(Keys.Enter)) : Catch E As Exception : Erreur = E : End Try
+            F.BtnOk.PerformClick()
+        End Sub)
+        SurUI(Sub() Forms.FenPrincipal.BtnChoixPhase.PerformClick())
+        Assert.Null(Erreur)
+        Assert.Equal("M34 12 M35 92 %", SurUI(Function() Forms.FenPhases.Text))
         ' Escape ends the dialog and the other windows take the mouse again.
         Pendant(Of Lunatlas.FenChoixPhase)(Sub(F) Leve(F, "OnKeyDown", New KeyEventArgs(Keys.Escape)))
         Assert.True(Threading.Tasks.Task.Run(Sub() SurUI(Sub() Forms.FenPrincipal.BtnChoixPhase.PerformClick())).Wait(10000))
