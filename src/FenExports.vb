@@ -553,7 +553,8 @@ Friend Class FenExports
             If ChkSitesImages.CheckState = CheckState.Checked Then ExporteSite(CInt(DbTxt.Fields("Site").Value))
             DbTxt.MoveNext()
         Loop
-        Return DbTxt.RecordCount
+        TraitementExportTxtImages = DbTxt.RecordCount
+        DbTxt.Close()
     End Function
 
     ' Export site
@@ -702,8 +703,9 @@ Friend Class FenExports
             DbInit.MoveNext()
         Loop
         DbInit.Close()
-        ' Items(0) needs at least one row in the table, and the same holds for the lists below.
-        ListePhases.Text = ListePhases.Items(0).ToString
+        ' The first entry is preselected when the table has rows (images or maps may have none yet),
+        ' and the same holds for the lists below.
+        If ListePhases.Items.Count > 0 Then ListePhases.Text = ListePhases.Items(0).ToString
         ' Cartes
         DbInit.Open("Cartes", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until DbInit.EOF()
@@ -711,7 +713,7 @@ Friend Class FenExports
             DbInit.MoveNext()
         Loop
         DbInit.Close()
-        ListeCartes.Text = ListeCartes.Items(0).ToString
+        If ListeCartes.Items.Count > 0 Then ListeCartes.Text = ListeCartes.Items(0).ToString
         ' Sites
         DbInit.Open("Sites", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until DbInit.EOF()
@@ -721,7 +723,7 @@ Friend Class FenExports
             DbInit.MoveNext()
         Loop
         DbInit.Close()
-        ListeSites.Text = ListeSites.Items(0).ToString
+        If ListeSites.Items.Count > 0 Then ListeSites.Text = ListeSites.Items(0).ToString
         ' Images
         DbInit.Open("Images", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until DbInit.EOF()
@@ -729,7 +731,7 @@ Friend Class FenExports
             DbInit.MoveNext()
         Loop
         DbInit.Close()
-        ListeImages.Text = ListeImages.Items(0).ToString
+        If ListeImages.Items.Count > 0 Then ListeImages.Text = ListeImages.Items(0).ToString
         ' Auteurs
         DbInit.Open("Auteurs", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until DbInit.EOF()
@@ -737,7 +739,7 @@ Friend Class FenExports
             DbInit.MoveNext()
         Loop
         DbInit.Close()
-        ListeAuteurs.Text = ListeAuteurs.Items(0).ToString
+        If ListeAuteurs.Items.Count > 0 Then ListeAuteurs.Text = ListeAuteurs.Items(0).ToString
         ' Langues
         DbInit.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Column 0 is skipped, and every other column of Messages is listed as a language.

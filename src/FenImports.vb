@@ -112,10 +112,14 @@ Friend Class FenImports
 			If MsgBox(Msg(261), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 				RecMsg.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 				NumF = RecMsg.Fields.Count
+				Dim NomsCol(NumF - 1) As String
+				For i = 1 To NumF - 1
+					NomsCol(i) = RecMsg.Fields(i).Name
+				Next 
 				RecMsg.Close()
 				For i = 1 To NumF - 1
-                    TxtRapport.Text = TxtRapport.Text & vbTab & RecMsg.Fields(i).Name & vbTab & Msg(271) & vbCrLf
-                    DB.Execute("Alter Table Messages Drop Column " & RecMsg.Fields(i).Name)
+                    TxtRapport.Text = TxtRapport.Text & vbTab & NomsCol(i) & vbTab & Msg(271) & vbCrLf
+                    DB.Execute("Alter Table Messages Drop Column " & NomsCol(i))
 				Next 
 			End If
 		End If
@@ -144,7 +148,11 @@ Friend Class FenImports
 			End If
 		Next 
         TxtRapport.Text = TxtRapport.Text & vbCrLf
-		If NumLangue(Langue) = 0 Then Langue = RecMsg.Fields(1).Name
+		If NumLangue(Langue) = 0 Then
+			RecMsg.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+			Langue = RecMsg.Fields(1).Name
+			RecMsg.Close()
+		End If
 		
 		LectureMessages()
 		MajEtiqu()
@@ -511,6 +519,7 @@ Friend Class FenImports
 		Else
 			CherchePrim = Rec.Fields("Num").Value
 		End If
+		Rec.Close()
 	End Function
 	
 	Private Sub ImportImages()
@@ -654,6 +663,7 @@ Friend Class FenImports
 		Else
 			ChercheSecond = Rec.Fields("Num").Value
 		End If
+		Rec.Close()
 	End Function
 	
 	Private Sub ImportTxtImages()
@@ -1092,6 +1102,7 @@ Friend Class FenImports
 			If FbExport.ReadLine <> "V.3.0" Then 
 				TxtDate.Text = Msg(337)
 				MsgBox(Msg(337), MsgBoxStyle.Critical)
+				FbExport.Close()
 				Exit Sub
 			End If
 			BtnImport.Enabled = True

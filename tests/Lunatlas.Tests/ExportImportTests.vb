@@ -164,6 +164,10 @@ Public Class ExportImportTests
         Exporte("Sel2", AddressOf Choix2)
         Assert.StartsWith("Image1²", Lignes(A, "Sel2\Images.exp").Single())
         Assert.Equal({"Image1²Copernicus²0²0²28²300²300"}, Lignes(A, "Sel2\TextesImages.exp"))
+        ' With no image and no map yet, the window still opens and exports the rest.
+        Sqlite(Path.Combine(A, "Lunatlas.mdb"), "Delete From TextesImages; Delete From Images; Delete From Cartes;")
+        Exporte("Vide", Sub(F) F.BtnTous.PerformClick())
+        Assert.Empty(Lignes(A, "Vide\Images.exp").Concat(Lignes(A, "Vide\Cartes.exp")))
         Dim Refuses As String = ""
         Dim Message As Func(Of String) = RepondMsg("OK")
         Pendant(Of FenExports)(Sub(F)
