@@ -46,6 +46,9 @@ Partial Friend Class FenGestAuteurs
 			
 			' The list item is only removed after the database row is deleted.
 			Auteurs.Items.RemoveAt(Auteurs.FocusedItem.Index)
+			' Clearing Nom disables the buttons until another row is clicked.
+			Nom.Text = ""
+			Prenom.Text = ""
 		End If
 		
 	End Sub

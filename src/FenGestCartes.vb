@@ -76,6 +76,10 @@ Partial Friend Class FenGestCartes
             RsCarte.Fields("Bas").Value = ItemNewCarte.SubItems(14).Text
             RsCarte.Update()
             RsCarte.Close()
+            ' The new row becomes the chosen one, which Modify and the nudges write.
+            ListeCartes.SelectedItems.Clear()
+            ItemNewCarte.Selected = True
+            ItemNewCarte.Focused = True
             Text = Msg(233) & " - " & Str(ListeCartes.FocusedItem.Index) & " / " & Str(ListeCartes.Items.Count)
 			
 			ItemNewCarte = Nothing
@@ -99,7 +103,8 @@ Partial Friend Class FenGestCartes
 		Dim ItemModifCarte As ListViewItem
 		Dim RsCarte As ADODB.Recordset
 		
-		' This requires a selected row. Load always selects one, but nothing here checks for it.
+		' With no row chosen (after a delete, or a click beside the rows) nothing is written.
+		If ListeCartes.SelectedItems.Count = 0 Then Exit Sub
 		ItemModifCarte = ListeCartes.SelectedItems(0)
 		
 		With ItemModifCarte

@@ -52,9 +52,6 @@ Friend Class FenGestImages
                 .SubItems.Insert(15, New ListViewItem.ListViewSubItem(Nothing, EXB.Text))
                 .SubItems.Insert(16, New ListViewItem.ListViewSubItem(Nothing, EY.Text))
                 .SubItems.Insert(17, New ListViewItem.ListViewSubItem(Nothing, ELong.Text & " " & Msg(62)))
-                ' Assigning a new comparer re-sorts the list, so the new row moves to its sorted
-                ' place.
-                ListeImages.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeImages.Sorting)
                 ' affectation du numéro de l'image
                 NumMaxi = 0
                 NumFic = 1
@@ -72,6 +69,9 @@ Friend Class FenGestImages
                 ' number is 4.
                 If NumMaxi = 0 Then NumMaxi = NumFic
                 .Text = CStr(NumMaxi)
+                ' Assigning a new comparer re-sorts the list, so the new row moves to its sorted
+                ' place, its number included.
+                ListeImages.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeImages.Sorting)
                 ' inscription dans la base
                 NouveauRecord.Open("Images", DB, 3, 3)
                 NouveauRecord.AddNew()
@@ -93,6 +93,10 @@ Friend Class FenGestImages
                 NouveauRecord.Update()
                 NouveauRecord.Close()
             End With
+            ' The new row becomes the chosen one, which the title names and Modify writes.
+            ListeImages.SelectedItems.Clear()
+            L.Selected = True
+            L.Focused = True
             ' The window title shows position, count, the hidden corner value and the number.
             Me.Text = Msg(16) & " - " & Str(ListeImages.FocusedItem.Index + 1) & " / " & Str(ListeImages.Items.Count) & " - " & ListeImages.FocusedItem.SubItems(7).Text & " " & ListeImages.FocusedItem.Text
             AffichageNumImage(NumMaxi, False)       ' affichage de l'image
@@ -108,12 +112,13 @@ Friend Class FenGestImages
         Modification()
     End Sub
     ''' <summary>
-    ''' Writes every edit field into the selected row and its record. The edit and delete buttons
-    ''' are enabled only after SelectionImage, so a row is selected here.
+    ''' Writes every edit field into the selected row and its record. With no row chosen (after a
+    ''' delete, or a click beside the rows) nothing is written.
     ''' </summary>
     Private Sub Modification()
         Dim RecordImg As ADODB.Recordset
 
+        If ListeImages.SelectedItems.Count = 0 Then Exit Sub
         With ListeImages.SelectedItems(0)
             .SubItems(1).Text = LstImg.Text
             .SubItems(2).Text = FrmStr(XC.Text, 1) & LstXC.Text

@@ -125,12 +125,13 @@ Friend Class FenGestSites
     End Sub
 
     ''' <summary>
-    ''' Requires a selected row. Writes the form into that row and its record, found by Num. The
-    ''' nudge buttons call this too, so every nudge is saved at once.
+    ''' Writes the form into the selected row and its record, found by Num; with no row selected
+    ''' it does nothing. The nudge buttons call this too, so every nudge is saved at once.
     ''' </summary>
     Private Sub ModifSite()
 
         Dim Reg As ListViewItem
+        If ListeSites.SelectedItems.Count = 0 Then Exit Sub
         Reg = ListeSites.SelectedItems(0)
 
         ' Sites whose Nom is a message number keep their name. The warning does not stop the
@@ -220,6 +221,8 @@ Friend Class FenGestSites
         Dim Liste As System.Windows.Forms.ListView : Liste = ListeSites
         Dim R As New ADODB.Recordset
 
+        ' A click beside the rows leaves none selected, and nothing to delete.
+        If Liste.SelectedItems.Count = 0 Then Exit Sub
         ' A static cursor lets RecordCount give the number of child sites; a forward-only cursor
         ' would report -1.
         R.Open("Select * from Sites where SitePri = " & Val(Liste.SelectedItems(0).SubItems.Item(10).Text), Db,
@@ -247,8 +250,9 @@ Friend Class FenGestSites
                 Liste.Items(0).Selected = True
                 Liste.Items(0).Focused = True
 
-                SelectionSite()
+                ' The parent list is rebuilt before the site is shown, which sets its parent.
                 MajListeSitesPri()
+                SelectionSite()
 
                 SiteAct.NumSite = 1
                 DateMajData = Today

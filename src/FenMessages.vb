@@ -24,6 +24,8 @@ Friend Class FenMessages
 
                 ChargeListeLangues()
                 ChangeMsg()
+                ' The language rows are new: Modify waits for one to be clicked.
+                Me.BtnModifier.Enabled = False
             End If
         End If
 
@@ -42,7 +44,7 @@ Friend Class FenMessages
 
         ' Digits after the 8-character prefix give how many rows to add; 0 becomes 1.
         If Mid$(Me.Texte.Text, 1, 8).ToLower = "$$$ajout" Then
-            A = CInt(Mid$(Me.Texte.Text, 9, Texte.Text.Length))
+            A = Val(Mid$(Me.Texte.Text, 9, Texte.Text.Length))
             If A = 0 Then A = 1
             RM.Open("Messages", DB, 3, 3)
             For J = 1 To A

@@ -31,10 +31,11 @@ Public Class FenRotation
     End Sub
 
     ''' <summary>
-    ''' Drops the trailing degree sign and parses the rest: "0.5°" gives 0.5.
+    ''' Drops the trailing degree sign and parses the rest: "0.5°" gives 0.5, and so does "0,5°",
+    ''' written under a comma-decimal locale (Val only reads '.').
     ''' </summary>
     Private Function Valeur(ByVal AffDeg As String) As Double
-        Return Val(Mid(AffDeg, 1, Len(AffDeg) - 1))
+        Return Val(Mid(AffDeg, 1, Len(AffDeg) - 1).Replace(",", "."))
     End Function
 
     ''' <summary>
@@ -65,6 +66,8 @@ Public Class FenRotation
         Dim Angle As Double
 
         ChargeImage()
+        ' A picture that could not be read has its message, and nothing is rotated.
+        If PictImage.Image Is Nothing Then Exit Sub
         PictOrg = New Bitmap(PictImage.Image) ' image initiale à partir de PictImage
         ' initialisation des coordonnées centrées des coins
         X = CInt(PictOrg.Width / 2)
@@ -108,6 +111,9 @@ Public Class FenRotation
         ' corner is implied.
         ReDim Preserve Coin(2)
         Gph.DrawImage(PictOrg, Coin) ' réaffecte
+        Gph.Dispose()
+        PictOrg.Dispose()
+        PictImage.Image.Dispose()
         PictImage.Image = PictRot
         ' PictImage autosizes, so the window is resized to fit the new bitmap.
         DimFen()
@@ -149,9 +155,10 @@ Public Class FenRotation
 
     Private Sub ChargeImage()
         Try
-            Dim FichierStream As New System.IO.FileStream("Images\" & NomImg, IO.FileMode.Open, IO.FileAccess.Read)
-            PictImage.Image = System.Drawing.Image.FromStream(FichierStream)
-            FichierStream.Close()
+            ' A copy: a picture read from a stream needs the stream as long as it lives.
+            Using FichierStream As New System.IO.FileStream("Images\" & NomImg, IO.FileMode.Open, IO.FileAccess.Read)
+                PictImage.Image = New Bitmap(System.Drawing.Image.FromStream(FichierStream))
+            End Using
             BtnSauver.Enabled = True
             BtnGauche.Enabled = True
             BtnDroite.Enabled = True

@@ -35,7 +35,9 @@ Friend Class FenTxtImages
         Rec = New Recordset
 
         ' A label record is keyed by the pair Site and NumImg. Any change to Value writes here,
-        ' including changes made in code. The list and drawing are then refreshed.
+        ' including changes made in code, unless no label is focused (while another image is
+        ' chosen). The list and drawing are then refreshed.
+        If LstTextes.FocusedItem Is Nothing Then Exit Sub
         Rec.Open("Select * From TextesImages Where Site = " & CInt(LstTextes.FocusedItem.SubItems(1).Text) & " And NumImg = " & CInt(LstNumImg.Items(LstImages.SelectedIndex).ToString), DB, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
         Rec.Fields("CoordX").Value = BarreHoriz.Value
         Rec.Update()
@@ -55,6 +57,7 @@ Friend Class FenTxtImages
 
         Rec = New Recordset
 
+        If LstTextes.FocusedItem Is Nothing Then Exit Sub
         Rec.Open("Select * From TextesImages Where Site = " & CInt(LstTextes.FocusedItem.SubItems(1).Text) & " And NumImg = " & CInt(LstNumImg.Items(LstImages.SelectedIndex).ToString), DB, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
         Rec.Fields("CoordY").Value = BarreVerti.Value
         Rec.Update()
@@ -117,6 +120,11 @@ Friend Class FenTxtImages
             Rec.Close()
 
             LstTextes.Items.RemoveAt(LstTextes.FocusedItem.Index)
+            ' The first label takes the removed one's place, in the list and on the bars.
+            LstTextes.FocusedItem = LstTextes.Items(0)
+            LstTextes.Items(0).Selected = True
+            BarreHoriz.Value = CShort(LstTextes.Items(0).SubItems(2).Text)
+            BarreVerti.Value = CShort(LstTextes.Items(0).SubItems(3).Text)
 
             SiteAct.NumSite = CShort(LstTextes.Items(0).SubItems(1).Text)
 
@@ -361,7 +369,9 @@ Friend Class FenTxtImages
 #Region "LstImages_SelectedIndexChanged"
     Private Sub LstImages_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstImages.SelectedIndexChanged
         AffichageNumImage(CInt(LstNumImg.Items(LstImages.SelectedIndex)), False)
-        ' The bar ranges are set before ChargeSites assigns stored coordinates to the bars.
+        ' The old labels go first: a lower maximum moves the bars, whose handlers write the focused
+        ' label. The bar ranges are set before ChargeSites assigns stored coordinates to the bars.
+        LstTextes.Items.Clear()
         BarreHoriz.Maximum = ImageAct.LargeurOriZone
         BarreVerti.Maximum = ImageAct.HauteurOriZone
         ChargeSites()

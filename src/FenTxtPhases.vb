@@ -21,7 +21,7 @@ Friend Class FenTxtPhases
         ' At least one site must stay in the list.
         If LstTextes.Items.Count = 1 Then
             MsgBox(Msg(171), MsgBoxStyle.Exclamation)
-        ElseIf MsgBox(Msg(56) & " """ & LstSites.Text & """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+        ElseIf MsgBox(Msg(56) & " """ & LstTextes.FocusedItem.SubItems(0).Text & """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             Dim Rst As New ADODB.Recordset
             ' The hidden second column holds the site number. Delete removes only the current
             ' record, the first row that matches.

@@ -116,6 +116,8 @@ Public Class GestionTests
                 Assert.Contains("Image1.jpg", Presse(F.BtnSupprimer, "OK"))
                 Clique(F.Auteurs, 2, "Martin")
                 F.BtnSupprimer.PerformClick()
+                ' No author is chosen after a delete: Modify renames none.
+                F.BtnModifier.PerformClick()
                 F.BtnOk.PerformClick()
             End Sub)
         Assert.Equal("0|Anonyme 1|Albert 2|Dupont", Lit("Select Num, Nom From Auteurs;"))
@@ -144,6 +146,18 @@ Public Class GestionTests
                 ' Left is west, on the left of the phase picture.
                 Assert.Equal({"-30.0 8.1", "-30.0 8.2", "-30.1 8.2", "-30.1 8.1", "-30.0 8.1"}, Marque)
                 Assert.Equal("M194", Presse(F.BtnSupprimer, "OK"))
+                ' Sorted by longitude, Kepler B comes first: shown after Z's delete, it keeps its primary.
+                For I As Integer = 1 To 2
+                    Leve(F.ListeSites, "OnColumnClick", New ColumnClickEventArgs(1))
+                Next
+                Clique(F.ListeSites, 10, "9")
+                Presse(F.BtnSupprimer, "Yes")
+                Assert.Equal("Kepler B Kepler", F.ListeSites.SelectedItems(0).Text & " " & F.LstSitesPri.Text)
+                ' A click beside the rows leaves none chosen: Modify and Delete do nothing.
+                F.ListeSites.SelectedItems.Clear()
+                For Each B As Button In {F.BtnModifier, F.BtnSupprimer}
+                    B.PerformClick()
+                Next
                 Clique(F.ListeSites, 10, "8")
                 Presse(F.BtnSupprimer, "Yes")
                 F.BtnOk.PerformClick()
@@ -162,6 +176,9 @@ Public Class GestionTests
                 Assert.Equal({2, 600}, {ImageAct.Num, ImageAct.LargeurOriZone})
                 Dim Cadre As Integer = ImageAct.CidX - ImageAct.CsgX
                 Assert.True(Cadre > 0 And Fen.FenImages.Visible)
+                ' The new row is the chosen one: the title names it and Modify writes it.
+                Assert.EndsWith("- 077.6 2", F.Text)
+                F.BtnModifier.PerformClick()
                 ' The zone alone, then the scale.
                 Clique(F.ListeImages, 1, "Test2.jpg")
                 F.X.Text = "14.4"
@@ -174,6 +191,10 @@ Public Class GestionTests
                 Dim Tailles As New List(Of Size)
                 Pendant(Of FenRotation)(
                     Sub(R)
+                        ' A step of 0.5° under a comma-decimal locale.
+                        R.LstPas.SelectedIndex = 1
+                        R.BtnPlus.PerformClick()
+                        Assert.Equal("1,5°", R.Angle.Text)
                         R.Angle.Text = "90°"
                         R.BtnDroite.PerformClick()
                         Tailles.Add(R.PictImage.Image.Size)
@@ -184,14 +205,24 @@ Public Class GestionTests
                         R.BtnDroite.PerformClick()
                         Presse(R.BtnOk, "No")
                         Assert.True(R.Visible)
+                        ' A picture gone from the disk: its message, and nothing rotated.
+                        Dim Img As String = Path.Combine(Dossier, "Images", "Test2.jpg")
+                        File.Move(Img, Img & ".x")
+                        Presse(R.BtnDroite, "OK")
+                        File.Move(Img & ".x", Img)
                         Presse(R.BtnOk, "Yes")
                         Assert.False(R.Visible)
                     End Sub)
+                Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
                 F.BtnRotation.PerformClick()
+                Threading.Thread.CurrentThread.CurrentCulture = Culture
                 Assert.Equal({New Size(400, 600), New Size(600, 400)}, Tailles)
                 Sqlite(Base, "Insert Into TextesImages Values (2, 3, 10, 10);")
                 Clique(F.ListeImages, 1, "Test2.jpg")
                 Presse(F.BtnSupprimer, "Yes")
+                ' A nudge with no row chosen after the delete changes nothing.
+                F.BtnHautCentre.PerformClick()
                 ' Another picture for image 3.
                 Clique(F.ListeImages, 0, "3")
                 F.LstImg.Text = "Test2.jpg"
@@ -223,6 +254,9 @@ Public Class GestionTests
                 ' A click on the centre's longitude sorts by it: 45° W first.
                 Leve(F.ListeCartes, "OnColumnClick", New ColumnClickEventArgs(3))
                 Assert.Equal("Carte2", F.ListeCartes.Items(0).SubItems(2).Text)
+                ' A click beside the rows leaves none chosen: Modify does nothing.
+                F.ListeCartes.SelectedItems.Clear()
+                F.BtnModifier.PerformClick()
                 Clique(F.ListeCartes, 1, "1")
                 F.Droite.Text = "2"
                 F.BtnModifier.PerformClick()
@@ -235,7 +269,8 @@ Public Class GestionTests
                 F.BtnOk.PerformClick()
             End Sub)
         Assert.Equal({2, 1}, Suivies)
-        Assert.Equal("1|2 3|0", Lit("Select Num, Droite From Cartes;"))
+        ' The nudges after the add moved the new map, not map 1.
+        Assert.Equal("1|Carte1|2 3|Carte1|0", Lit("Select Num, NomImg, Droite From Cartes;"))
     End Sub
 
     <Fact>
@@ -258,12 +293,21 @@ Public Class GestionTests
                     Clique(F.LstTextes, 0, Site)
                 Next
                 Presse(F.BtnSupprimer, "Yes")
+                ' The bars follow the label left in its place.
+                Assert.Equal({420, 280}, {F.BarreHoriz.Value, F.BarreVerti.Value})
                 F.BtnOk.PerformClick()
             End Sub)
         Assert.Equal("1|6|420|280", Lit("Select * From TextesImages;"))
         Assert.False(SurUI(Function() Fen.FenImages.Visible))
         Assert.Equal("00 01", SurUI(Function() String.Join(" ", From I In Fen.FenSites.ListeSites.Items.Cast(Of ListViewItem)
                                                                Where I.SubItems(9).Text = "1" Or I.SubItems(9).Text = "6" Select I.SubItems(8).Text)))
+        ' An image with a smaller zone: the bars shrink to it and no label is written on the way.
+        Using B As New Bitmap(300, 200)
+            B.Save(Path.Combine(Dossier, "Images", "Test3.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        Sqlite(Base, "Insert Into Images Select 2, 'Test3', XC, YC, X, Y, Phase, Auteur, Remarque, EchXA, EchXB, EchY, EchLong From Images; Insert Into TextesImages Values (2, 6, 50, 50);")
+        Ouvre(Of FenTxtImages)(Function(C) C.BtnTxtImages, Sub(F) F.LstImages.Text = "Test3")
+        Assert.Equal("1|6|420|280 2|6|50|50", Lit("Select * From TextesImages;"))
     End Sub
 
     <Fact>
@@ -275,7 +319,9 @@ Public Class GestionTests
                 F.BtnAjouter.PerformClick()
                 Assert.Equal({"Tycho", "M30" & vbCrLf & "Imbrium"}, From T In TableTextesPhases Select T.Texte)
                 Clique(F.LstTextes, 0, "Imbrium")
-                Presse(F.BtnSupprimer, "Yes")
+                ' Another site in the combo: the focused row is the one named and removed.
+                F.LstSites.Text = "Tycho"
+                Assert.Equal("M56 ""Imbrium"" ?", Presse(F.BtnSupprimer, "Yes"))
                 Assert.Equal({"Tycho"}, From T In TableTextesPhases Select T.Texte)
                 F.BtnOk.PerformClick()
             End Sub)

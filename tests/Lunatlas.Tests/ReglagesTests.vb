@@ -297,12 +297,18 @@ Public Class ReglagesTests
                                             F.BtnRechercher.PerformClick()
                                             Vu.Add(F.LstNum.Value)
                                         Next
-                                        F.Texte.Text = "$$$ajout2"
-                                        F.BtnModifier.PerformClick()
-                                        Vu.Add(F.LstNum.Value)
+                                        ' With no count after it, "$$$ajout" adds one row.
+                                        For Each Ajout As String In {"$$$ajout2", "$$$ajout"}
+                                            F.Texte.Text = Ajout
+                                            F.BtnModifier.PerformClick()
+                                            Vu.Add(F.LstNum.Value)
+                                        Next
                                         RepondMsg("Yes")
                                         Dialogue(Sub(B) B.Controls.OfType(Of TextBox).First().Text = "Deutsch")
                                         F.BtnCreer.PerformClick()
+                                        ' The language rows are new: Modify waits for one to be chosen.
+                                        F.Texte.Text = "Sortie"
+                                        F.BtnModifier.PerformClick()
                                         F.BtnOk.PerformClick()
                                     End Sub)
             Pendant(Of FenVersion)(Sub(F) F.BtnOK.PerformClick())
@@ -311,9 +317,9 @@ Public Class ReglagesTests
                       Fen.Forms.FenConfig.Show()
                       Fen.Forms.FenConfig.BtnMessages.PerformClick()
                   End Sub)
-            Assert.Equal({5, 300, 5, 440}, Vu)
+            Assert.Equal({5, 300, 5, 440, 441}, Vu)
             Assert.Equal("Sortir", SurUI(Function() Fen.Forms.FenPrincipal.ToolTip.GetToolTip(Fen.Forms.FenPrincipal.BtnQuitte)))
-            Assert.Equal("440|-|-|- F1|Sortir|Sortir", Sqlite(Base(D), "Select Max(Num), Francais, English, Deutsch From Messages;") & " " & Sqlite(Base(D), "Select Francais, English, Deutsch From Messages Where Num = 1;"))
+            Assert.Equal("441|-|-|- F1|Sortir|Sortir", Sqlite(Base(D), "Select Max(Num), Francais, English, Deutsch From Messages;") & " " & Sqlite(Base(D), "Select Francais, English, Deutsch From Messages Where Num = 1;"))
             Dim Langues As String = Nothing
             Pendant(Of FenVersion)(Sub(F)
                                        Langues = String.Join(" ", F.ListeLangues.Items.Cast(Of String))
