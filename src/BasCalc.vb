@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports System, Microsoft.VisualBasic
-
 Module BasCalc
 
 	''' <summary>
