@@ -105,7 +105,7 @@ Module BasCalc
         '--------------------------------------
         Dim F As Double
         ' si X est très petit, dérive possible dans le amath FPU
-        F = Math.Abs(X) + 0.008333333333333333
+        F = Math.Abs(X) + 1 / 120
         If X < 0 Then F = -F
         Degres = Format(Fix(Math.Abs(F)), "#00") & "° "
         If F < 0 Then Degres = "-" & Degres
@@ -121,7 +121,7 @@ Module BasCalc
         Dim F As Double
         Dim heu As Integer
         ' Same half-minute rounding: 13.4975 h shows 13:30.
-        F = X + 0.008333333333333333
+        F = X + 1 / 120
         heu = CInt(Fix(F))
         F = Math.Abs(F)
         F = 60 * (F - Fix(F))
