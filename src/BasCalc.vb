@@ -188,9 +188,9 @@ Module BasCalc
         Dim D, D2, D3, T As Double
         ' DateInit + 7306.5 is JD 2451545.0 (J2000.0), so T counts Julian centuries from there.
         T = (ValDate - 7306.5) / 36525
-        D = 23.43929111111111 - (0.013004166666666666 * T)
-        D2 = D - (0.0000001638888888888889 * T * T)
-        D3 = D2 + (0.0000005036111111111111 * T * T * T)
+        D = 23 + 26 / 60 + 21.448 / 3600 - (46.815 / 3600 * T)
+        D2 = D - (0.00059 / 3600 * T * T)
+        D3 = D2 + (0.001813 / 3600 * T * T * T)
         Oblecl = D3 / DegRad
     End Function
 
