@@ -438,7 +438,7 @@ Module BasCalc
         '  et met à jour les champs du formulaire
         ' Les données sont toujours calculées pour une heure standard
         '--------------------------------------------------------------------
-        Dim DatePleine, C1, LongLune, LatitLune, AleaL, Direct, Alt, GMT As Double
+        Dim DateNL, C1, LongLune, LatitLune, AleaL, Direct, Alt, GMT As Double
         ' TBL is never assigned, so it holds 0 and the first CalcPhase call asks for the new moon
         ' at or before the current date.
         Dim TBL As Byte
@@ -451,29 +451,29 @@ Module BasCalc
             .Val_TU.Text = FormatDateCalendaire(CurDate + DateInit, False)
             .Val_DJulien.Text = Format(CurDate + DateInit, "0.00")
             ' Calcule la dernière nouvelle lune
-            DatePleine = CalcPhase((CurDate + DateInit), TBL)
+            DateNL = CalcPhase((CurDate + DateInit), TBL)
             ' Calcule les dates de phases lunaires
-            GMT = CalcPhase(DatePleine, 0)
+            GMT = CalcPhase(DateNL, 0)
             ' Phase dates are in UT; adding CurZone / 24 shows them in local time.
             .DatePh0.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 1)
+            GMT = CalcPhase(DateNL, 1)
             .DatePh1.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 2)
+            GMT = CalcPhase(DateNL, 2)
             .DatePh2.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 3)
+            GMT = CalcPhase(DateNL, 3)
             .DatePh3.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
             ' Calcule la nouvelle lune suivante
             ' et les dates de phases lunaires correspondantes
-            DatePleine = CalcPhase(GMT + 10, 0)
-            ' DatePleine now holds the next new moon. The last quarter (about day 22) plus 10 days
+            DateNL = CalcPhase(GMT + 10, 0)
+            ' DateNL now holds the next new moon. The last quarter (about day 22) plus 10 days
             ' is about day 32, past the next new moon near day 29.5.
-            GMT = CalcPhase(DatePleine, 0)
+            GMT = CalcPhase(DateNL, 0)
             .DatePh4.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 1)
+            GMT = CalcPhase(DateNL, 1)
             .DatePh5.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 2)
+            GMT = CalcPhase(DateNL, 2)
             .DatePh6.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 3)
+            GMT = CalcPhase(DateNL, 3)
             .DatePh7.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
             ' Calcule l'âge de la lune
             GMT = CurDate + DateInit - CalcPhase((CurDate + DateInit), 0)
@@ -481,7 +481,7 @@ Module BasCalc
             .AgeLune.Text = Int(GMT) & " " & Left(BasStructures.Msg(15), 1).ToLower & ". " + StrHeures(Frac(GMT) * 24)
             ' Dividing the age by the current lunation length gives the elapsed fraction f in [0,
             ' 1). f = 0.25 lights 50% and f = 0.5 lights 100%.
-            GMT = GMT / (DatePleine - CalcPhase((CurDate + DateInit), 0))
+            GMT = GMT / (DateNL - CalcPhase((CurDate + DateInit), 0))
             .Phase.Text = BasStructures.Msg(50) + Format((1 - Math.Cos(GMT * Math.PI * 2)) / 2, " 0.0%")
             ' Affiche la phase lunaire
             Select Case GMT
