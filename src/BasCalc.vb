@@ -438,7 +438,7 @@ Module BasCalc
         '  et met à jour les champs du formulaire
         ' Les données sont toujours calculées pour une heure standard
         '--------------------------------------------------------------------
-        Dim DateNL, C1, LongLune, LatitLune, AleaL, Direct, Alt, GMT As Double
+        Dim DateNL, C1, LongLune, LatitLune, AscDroite, Direct, Alt, GMT As Double
         ' TBL is never assigned, so it holds 0 and the first CalcPhase call asks for the new moon
         ' at or before the current date.
         Dim TBL As Byte
@@ -507,11 +507,11 @@ Module BasCalc
             ' Calcule la longitude, la latitude, l'angle horaire et la déclinaison de la lune 
             LatitLune = LatMoon(CurDate)
             LongLune = LongMoon(CurDate)
-            AleaL = RA(LatitLune, LongLune, CurDate)
+            AscDroite = RA(LatitLune, LongLune, CurDate)
             Direct = Decl(LatitLune, LongLune, CurDate)
             ' Calcule l'altitude de la lune
-            Alt = Altitude(AleaL, Direct, SidTime(CurLong, CurDate), CurLat)
-            .Val_RA.Text = StrHeures(HrsRad * AleaL)
+            Alt = Altitude(AscDroite, Direct, SidTime(CurLong, CurDate), CurLat)
+            .Val_RA.Text = StrHeures(HrsRad * AscDroite)
             .Val_Decli.Text = Degres(DegRad * Direct)
             .Val_Alt.Text = Degres(DegRad * Alt)
             If Alt < 0 Then
@@ -520,7 +520,7 @@ Module BasCalc
                 .NonVisible.Text = BasStructures.Msg(141)
             End If
             ' Calcule l'azimuth de la lune
-            Direct = DegRad * Azimuth(AleaL, Direct, SidTime(CurLong, CurDate), CurLat)
+            Direct = DegRad * Azimuth(AscDroite, Direct, SidTime(CurLong, CurDate), CurLat)
             ' Direct is reused: it now holds the azimuth in degrees, no longer the declination.
             .Val_Az.Text = Degres(Direct)
             ' Azimuth runs from north through east, and each branch names the two bounding
@@ -546,13 +546,13 @@ Module BasCalc
             C1 = NbrJours(CurAnnee, CurMois, CurJour) - (CurZone / 24)
             LatitLune = LatMoon(C1)
             LongLune = LongMoon(C1)
-            AleaL = RA(LatitLune, LongLune, C1)
+            AscDroite = RA(LatitLune, LongLune, C1)
             Direct = Decl(LatitLune, LongLune, C1)
             ' Lever and Coucher give sidereal hours, which StdTime turns into local standard
             ' hours, or -1 when the moon does not cross Alt that day, shown as none.
-            GMT = Lever(AleaL, Direct, CurLat, Alt)
+            GMT = Lever(AscDroite, Direct, CurLat, Alt)
             If GMT = -1 Then .Val_Lever.Text = BasStructures.Msg(244) Else .Val_Lever.Text = StrHeures(StdTime(CurLong, CurZone, C1, GMT))
-            GMT = Coucher(AleaL, Direct, CurLat, Alt)
+            GMT = Coucher(AscDroite, Direct, CurLat, Alt)
             If GMT = -1 Then .Val_Coucher.Text = BasStructures.Msg(244) Else .Val_Coucher.Text = StrHeures(StdTime(CurLong, CurZone, C1, GMT))
         End With
     End Sub
