@@ -439,9 +439,6 @@ Module BasCalc
         ' Les données sont toujours calculées pour une heure standard
         '--------------------------------------------------------------------
         Dim DateNL, C1, LongLune, LatitLune, AscDroite, Direct, Alt, GMT As Double
-        ' TBL is never assigned, so it holds 0 and the first CalcPhase call asks for the new moon
-        ' at or before the current date.
-        Dim TBL As Byte
         ' InitParamCalc does not set CalculOk, and nothing is computed while it is False.
         If Not CalculOk Then Exit Sub
         With FenEphemerides
@@ -451,7 +448,7 @@ Module BasCalc
             .Val_TU.Text = FormatDateCalendaire(CurDate + DateInit, False)
             .Val_DJulien.Text = Format(CurDate + DateInit, "0.00")
             ' Calcule la dernière nouvelle lune
-            DateNL = CalcPhase((CurDate + DateInit), TBL)
+            DateNL = CalcPhase((CurDate + DateInit), 0)
             ' Calcule les dates de phases lunaires
             GMT = CalcPhase(DateNL, 0)
             ' Phase dates are in UT; adding CurZone / 24 shows them in local time.
