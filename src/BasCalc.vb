@@ -561,8 +561,8 @@ Module BasCalc
     Public Function CalcPhase(ByVal DJD As Double, ByVal Ph As Byte) As Double
         ' Retourne la date pour une phase lunaire Ph
         '---------------------------------------------------
-        Dim A, D, DE, DM, Dml, DNm, F, K As Double
-        Dim E1, E2, [ME], MM, MN As Double
+        Dim ArgLat, D, DE, DM, Dml, DNm, AnoSol, K As Double
+        Dim E1, E2, AnoLune, MM, MN As Double
         Dim M, TN As Double
         Dim MemD As Date
         MemD = JulienEnDate(DJD)
@@ -586,17 +586,17 @@ Module BasCalc
         DNm = 0.0001178 * E1 - 0.000000155 * E2 + 0.75933 + (K * 0.53058868) - (0.000837 * DE) - (0.000335 * E1)
         ' Only the fractional revolutions are kept before scaling to degrees, which keeps the
         ' angle small. K × 0.08084821133 × 360 = K × 29.10535608°.
-        F = K * 0.08084821133
-        F = 360 * (F - Int(F)) + 359.2242 - 0.0000333 * E1 - 0.00000347 * E2
-        [ME] = K * 0.07171366128
-        [ME] = 360 * ([ME] - Int([ME])) + 306.0253 + 0.0107306 * E1 + 0.00001236 * E2
-        A = K * 0.08519585128
-        A = 360 * (A - Int(A)) + 21.2964 - 0.0016528 * E1 - 0.00000239 * E2
+        AnoSol = K * 0.08084821133
+        AnoSol = 360 * (AnoSol - Int(AnoSol)) + 359.2242 - 0.0000333 * E1 - 0.00000347 * E2
+        AnoLune = K * 0.07171366128
+        AnoLune = 360 * (AnoLune - Int(AnoLune)) + 306.0253 + 0.0107306 * E1 + 0.00001236 * E2
+        ArgLat = K * 0.08519585128
+        ArgLat = 360 * (ArgLat - Int(ArgLat)) + 21.2964 - 0.0016528 * E1 - 0.00000239 * E2
         ' Each angle moves by Ph quarter lunations: 7.27633902 = 29.10535608 / 4, and the two
         ' rates below are likewise a quarter of their per-lunation steps.
-        DM = (F + (Ph * 7.27633902)) / DegRad
-        MM = ([ME] + (Ph * 96.454229515)) / DegRad
-        MN = (A + (Ph * 97.667626615)) / DegRad
+        DM = (AnoSol + (Ph * 7.27633902)) / DegRad
+        MM = (AnoLune + (Ph * 96.454229515)) / DegRad
+        MN = (ArgLat + (Ph * 97.667626615)) / DegRad
         ' 0.382647 per quarter plus the 7-day steps below gives 7.382647 days, a quarter of
         ' 29.53058868.
         M = DNm + (Ph * 0.382647)
