@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports System, Microsoft.VisualBasic
-
 Module BasCalc
 
 	''' <summary>
@@ -107,7 +105,7 @@ Module BasCalc
         '--------------------------------------
         Dim F As Double
         ' si X est très petit, dérive possible dans le amath FPU
-        F = Math.Abs(X) + 0.008333333333333333
+        F = Math.Abs(X) + 1 / 120
         If X < 0 Then F = -F
         Degres = Format(Fix(Math.Abs(F)), "#00") & "° "
         If F < 0 Then Degres = "-" & Degres
@@ -123,7 +121,7 @@ Module BasCalc
         Dim F As Double
         Dim heu As Integer
         ' Same half-minute rounding: 13.4975 h shows 13:30.
-        F = X + 0.008333333333333333
+        F = X + 1 / 120
         heu = CInt(Fix(F))
         F = Math.Abs(F)
         F = 60 * (F - Fix(F))
@@ -190,9 +188,9 @@ Module BasCalc
         Dim D, D2, D3, T As Double
         ' DateInit + 7306.5 is JD 2451545.0 (J2000.0), so T counts Julian centuries from there.
         T = (ValDate - 7306.5) / 36525
-        D = 23.43929111111111 - (0.013004166666666666 * T)
-        D2 = D - (0.0000001638888888888889 * T * T)
-        D3 = D2 + (0.0000005036111111111111 * T * T * T)
+        D = 23 + 26 / 60 + 21.448 / 3600 - (46.815 / 3600 * T)
+        D2 = D - (0.00059 / 3600 * T * T)
+        D3 = D2 + (0.001813 / 3600 * T * T * T)
         Oblecl = D3 / DegRad
     End Function
 
@@ -440,10 +438,7 @@ Module BasCalc
         '  et met à jour les champs du formulaire
         ' Les données sont toujours calculées pour une heure standard
         '--------------------------------------------------------------------
-        Dim DatePleine, C1, LongLune, LatitLune, AleaL, Direct, Alt, GMT As Double
-        ' TBL is never assigned, so it holds 0 and the first CalcPhase call asks for the new moon
-        ' at or before the current date.
-        Dim TBL As Byte
+        Dim DateNL, C1, LongLune, LatitLune, AscDroite, Direct, Alt, GMT As Double
         ' InitParamCalc does not set CalculOk, and nothing is computed while it is False.
         If Not CalculOk Then Exit Sub
         With FenEphemerides
@@ -453,29 +448,29 @@ Module BasCalc
             .Val_TU.Text = FormatDateCalendaire(CurDate + DateInit, False)
             .Val_DJulien.Text = Format(CurDate + DateInit, "0.00")
             ' Calcule la dernière nouvelle lune
-            DatePleine = CalcPhase((CurDate + DateInit), TBL)
+            DateNL = CalcPhase((CurDate + DateInit), 0)
             ' Calcule les dates de phases lunaires
-            GMT = CalcPhase(DatePleine, 0)
+            GMT = CalcPhase(DateNL, 0)
             ' Phase dates are in UT; adding CurZone / 24 shows them in local time.
             .DatePh0.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 1)
+            GMT = CalcPhase(DateNL, 1)
             .DatePh1.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 2)
+            GMT = CalcPhase(DateNL, 2)
             .DatePh2.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 3)
+            GMT = CalcPhase(DateNL, 3)
             .DatePh3.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
             ' Calcule la nouvelle lune suivante
             ' et les dates de phases lunaires correspondantes
-            DatePleine = CalcPhase(GMT + 10, 0)
-            ' DatePleine now holds the next new moon. The last quarter (about day 22) plus 10 days
+            DateNL = CalcPhase(GMT + 10, 0)
+            ' DateNL now holds the next new moon. The last quarter (about day 22) plus 10 days
             ' is about day 32, past the next new moon near day 29.5.
-            GMT = CalcPhase(DatePleine, 0)
+            GMT = CalcPhase(DateNL, 0)
             .DatePh4.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 1)
+            GMT = CalcPhase(DateNL, 1)
             .DatePh5.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 2)
+            GMT = CalcPhase(DateNL, 2)
             .DatePh6.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
-            GMT = CalcPhase(DatePleine, 3)
+            GMT = CalcPhase(DateNL, 3)
             .DatePh7.Text = FormatDateCalendaire(GMT + (CurZone / 24), True)
             ' Calcule l'âge de la lune
             GMT = CurDate + DateInit - CalcPhase((CurDate + DateInit), 0)
@@ -483,7 +478,7 @@ Module BasCalc
             .AgeLune.Text = Int(GMT) & " " & Left(BasStructures.Msg(15), 1).ToLower & ". " + StrHeures(Frac(GMT) * 24)
             ' Dividing the age by the current lunation length gives the elapsed fraction f in [0,
             ' 1). f = 0.25 lights 50% and f = 0.5 lights 100%.
-            GMT = GMT / (DatePleine - CalcPhase((CurDate + DateInit), 0))
+            GMT = GMT / (DateNL - CalcPhase((CurDate + DateInit), 0))
             .Phase.Text = BasStructures.Msg(50) + Format((1 - Math.Cos(GMT * Math.PI * 2)) / 2, " 0.0%")
             ' Affiche la phase lunaire
             Select Case GMT
@@ -509,11 +504,11 @@ Module BasCalc
             ' Calcule la longitude, la latitude, l'angle horaire et la déclinaison de la lune 
             LatitLune = LatMoon(CurDate)
             LongLune = LongMoon(CurDate)
-            AleaL = RA(LatitLune, LongLune, CurDate)
+            AscDroite = RA(LatitLune, LongLune, CurDate)
             Direct = Decl(LatitLune, LongLune, CurDate)
             ' Calcule l'altitude de la lune
-            Alt = Altitude(AleaL, Direct, SidTime(CurLong, CurDate), CurLat)
-            .Val_RA.Text = StrHeures(HrsRad * AleaL)
+            Alt = Altitude(AscDroite, Direct, SidTime(CurLong, CurDate), CurLat)
+            .Val_RA.Text = StrHeures(HrsRad * AscDroite)
             .Val_Decli.Text = Degres(DegRad * Direct)
             .Val_Alt.Text = Degres(DegRad * Alt)
             If Alt < 0 Then
@@ -522,7 +517,7 @@ Module BasCalc
                 .NonVisible.Text = BasStructures.Msg(141)
             End If
             ' Calcule l'azimuth de la lune
-            Direct = DegRad * Azimuth(AleaL, Direct, SidTime(CurLong, CurDate), CurLat)
+            Direct = DegRad * Azimuth(AscDroite, Direct, SidTime(CurLong, CurDate), CurLat)
             ' Direct is reused: it now holds the azimuth in degrees, no longer the declination.
             .Val_Az.Text = Degres(Direct)
             ' Azimuth runs from north through east, and each branch names the two bounding
@@ -548,13 +543,13 @@ Module BasCalc
             C1 = NbrJours(CurAnnee, CurMois, CurJour) - (CurZone / 24)
             LatitLune = LatMoon(C1)
             LongLune = LongMoon(C1)
-            AleaL = RA(LatitLune, LongLune, C1)
+            AscDroite = RA(LatitLune, LongLune, C1)
             Direct = Decl(LatitLune, LongLune, C1)
             ' Lever and Coucher give sidereal hours, which StdTime turns into local standard
             ' hours, or -1 when the moon does not cross Alt that day, shown as none.
-            GMT = Lever(AleaL, Direct, CurLat, Alt)
+            GMT = Lever(AscDroite, Direct, CurLat, Alt)
             If GMT = -1 Then .Val_Lever.Text = BasStructures.Msg(244) Else .Val_Lever.Text = StrHeures(StdTime(CurLong, CurZone, C1, GMT))
-            GMT = Coucher(AleaL, Direct, CurLat, Alt)
+            GMT = Coucher(AscDroite, Direct, CurLat, Alt)
             If GMT = -1 Then .Val_Coucher.Text = BasStructures.Msg(244) Else .Val_Coucher.Text = StrHeures(StdTime(CurLong, CurZone, C1, GMT))
         End With
     End Sub
@@ -566,8 +561,8 @@ Module BasCalc
     Public Function CalcPhase(ByVal DJD As Double, ByVal Ph As Byte) As Double
         ' Retourne la date pour une phase lunaire Ph
         '---------------------------------------------------
-        Dim A, D, DE, DM, Dml, DNm, F, K As Double
-        Dim E1, E2, [ME], MM, MN As Double
+        Dim ArgLat, D, DE, DM, Dml, DNm, AnoSol, K As Double
+        Dim E1, E2, AnoLune, MM, MN As Double
         Dim M, TN As Double
         Dim MemD As Date
         MemD = JulienEnDate(DJD)
@@ -591,17 +586,17 @@ Module BasCalc
         DNm = 0.0001178 * E1 - 0.000000155 * E2 + 0.75933 + (K * 0.53058868) - (0.000837 * DE) - (0.000335 * E1)
         ' Only the fractional revolutions are kept before scaling to degrees, which keeps the
         ' angle small. K × 0.08084821133 × 360 = K × 29.10535608°.
-        F = K * 0.08084821133
-        F = 360 * (F - Int(F)) + 359.2242 - 0.0000333 * E1 - 0.00000347 * E2
-        [ME] = K * 0.07171366128
-        [ME] = 360 * ([ME] - Int([ME])) + 306.0253 + 0.0107306 * E1 + 0.00001236 * E2
-        A = K * 0.08519585128
-        A = 360 * (A - Int(A)) + 21.2964 - 0.0016528 * E1 - 0.00000239 * E2
+        AnoSol = K * 0.08084821133
+        AnoSol = 360 * (AnoSol - Int(AnoSol)) + 359.2242 - 0.0000333 * E1 - 0.00000347 * E2
+        AnoLune = K * 0.07171366128
+        AnoLune = 360 * (AnoLune - Int(AnoLune)) + 306.0253 + 0.0107306 * E1 + 0.00001236 * E2
+        ArgLat = K * 0.08519585128
+        ArgLat = 360 * (ArgLat - Int(ArgLat)) + 21.2964 - 0.0016528 * E1 - 0.00000239 * E2
         ' Each angle moves by Ph quarter lunations: 7.27633902 = 29.10535608 / 4, and the two
         ' rates below are likewise a quarter of their per-lunation steps.
-        DM = (F + (Ph * 7.27633902)) / DegRad
-        MM = ([ME] + (Ph * 96.454229515)) / DegRad
-        MN = (A + (Ph * 97.667626615)) / DegRad
+        DM = (AnoSol + (Ph * 7.27633902)) / DegRad
+        MM = (AnoLune + (Ph * 96.454229515)) / DegRad
+        MN = (ArgLat + (Ph * 97.667626615)) / DegRad
         ' 0.382647 per quarter plus the 7-day steps below gives 7.382647 days, a quarter of
         ' 29.53058868.
         M = DNm + (Ph * 0.382647)
