@@ -159,7 +159,7 @@ Friend Class FenImports
 		FenConfig.FenConfigInit()
 	End Sub
 
-    Private Sub Liste2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeLangues.SelectedIndexChanged
+    Private Sub ListeLangues_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeLangues.SelectedIndexChanged
         If ListeLangues.SelectedItems.Count > 0 Then
             ChkDelMessages.Enabled = True
         Else
