@@ -526,7 +526,7 @@ Friend Class FenImports
         Dim Image() As String
         Dim RecImp As New ADODB.Recordset
         Dim SrcExport() As String
-        Dim NombreJpg, A3, A4 As Integer
+        Dim NombreJpg, NbrAjout, NbrModif As Integer
 
         ImpStatusBar.Items(0).text = Msg(160)
 
@@ -545,8 +545,8 @@ Friend Class FenImports
             End If
         End If
 
-        A3 = 0
-        A4 = 0
+        NbrAjout = 0
+        NbrModif = 0
         Try
             SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Images.exp"), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
@@ -567,9 +567,9 @@ Friend Class FenImports
                         RecImp.AddNew()
                         RecImp.Fields("Num").Value = RecLibre("Images")
                         RecImp.Fields("NomImg").Value = Image(0)
-                        A3 += 1
+                        NbrAjout += 1
                     Else
-                        A4 = A4 + 1
+                        NbrModif = NbrModif + 1
                     End If
                     RecImp.Fields("XC").Value = Image(1)
                     RecImp.Fields("YC").Value = Image(2)
@@ -597,8 +597,8 @@ Friend Class FenImports
         With FenRapport
             .Rapport.Text = .Rapport.Text & Msg(160) & vbCrLf
             .Rapport.Text = .Rapport.Text & Esp & NombreJpg & vbTab & Msg(271) & vbCrLf
-            .Rapport.Text = .Rapport.Text & Esp & A4 & vbTab & Msg(269) & vbCrLf
-            .Rapport.Text = .Rapport.Text & Esp & A3 & vbTab & Msg(270) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Esp & NbrModif & vbTab & Msg(269) & vbCrLf
+            .Rapport.Text = .Rapport.Text & Esp & NbrAjout & vbTab & Msg(270) & vbCrLf & vbCrLf
         End With
     End Sub
 	
@@ -671,7 +671,7 @@ Friend Class FenImports
 		Dim SitePri As Integer
 		Dim NumImg, SiteA As Integer
 		Dim SrcExport() As String
-        Dim A4 As Integer
+        Dim NbrTII As Integer
         Dim j As Integer
 		Dim RecImp As New ADODB.Recordset
 		
@@ -688,7 +688,7 @@ Friend Class FenImports
 			End If
 		End If
 		
-		A4 = 0
+		NbrTII = 0
 		Try
 			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\TextesImages.exp"), vbCrLf)
 
@@ -707,7 +707,7 @@ Friend Class FenImports
                 RecImp.Close()
 
                 If NumImg = 0 Then
-                    A4 = A4 + 1
+                    NbrTII = NbrTII + 1
                 Else
                     If Site(2) = "0" Then
                         SiteA = CherchePrim(Site(1), Site(4))
@@ -716,7 +716,7 @@ Friend Class FenImports
                         SiteA = ChercheSecond(Site(1), SitePri, CInt(Site(4)))
                     End If
                     If SiteA = 0 Then
-                        A4 = A4 + 1
+                        NbrTII = NbrTII + 1
                     Else
                         MaJTexteImage(NumImg, SiteA, CInt(Site(5)), CInt(Site(6)))
                     End If
@@ -731,7 +731,7 @@ Friend Class FenImports
             .Rapport.Text = .Rapport.Text & Esp & NbrTIS & vbTab & Msg(271) & vbCrLf
             .Rapport.Text = .Rapport.Text & Esp & NbrTIM & vbTab & Msg(269) & vbCrLf
             .Rapport.Text = .Rapport.Text & Esp & NbrTIA & vbTab & Msg(270) & vbCrLf
-            .Rapport.Text = .Rapport.Text & Esp & A4 & vbTab & Msg(272) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Esp & NbrTII & vbTab & Msg(272) & vbCrLf & vbCrLf
         End With
     End Sub
 
