@@ -69,10 +69,10 @@ Friend Class FenImports
 		If NbrSS + NbrSPA + NbrSPM + NbrSSM + NbrSSA + NbrSSI > 0 Then
 			TxtRapport.Text = TxtRapport.Text & Msg(189) & vbCrLf
 			If NbrSS > 0 Then TxtRapport.Text = TxtRapport.Text & Esp & NbrSS & vbTab & Msg(271) & vbCrLf
-			If NbrSPA + NbrSPM > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(248) & vbCrLf & "      " & NbrSPM & vbTab & Msg(269) & vbCrLf & "      " & NbrSPA & vbTab & Msg(270) & vbCrLf
-			If NbrSSM + NbrSSA + NbrSSI > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(249) & vbCrLf & "      " & NbrSSM & vbTab & Msg(269) & vbCrLf & "      " & NbrSSA & vbTab & Msg(270) & vbCrLf & "      " & NbrSSI & vbTab & Msg(272) & vbCrLf & vbCrLf
+			If NbrSPA + NbrSPM > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(248) & vbCrLf & Esp & NbrSPM & vbTab & Msg(269) & vbCrLf & Esp & NbrSPA & vbTab & Msg(270) & vbCrLf
+			If NbrSSM + NbrSSA + NbrSSI > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(249) & vbCrLf & Esp & NbrSSM & vbTab & Msg(269) & vbCrLf & Esp & NbrSSA & vbTab & Msg(270) & vbCrLf & Esp & NbrSSI & vbTab & Msg(272) & vbCrLf & vbCrLf
 		End If
-		If NbrAut > 0 Then TxtRapport.Text = TxtRapport.Text & Msg(157) & vbCrLf & "      " & NbrAut & vbTab & Msg(270) & vbCrLf & vbCrLf
+		If NbrAut > 0 Then TxtRapport.Text = TxtRapport.Text & Msg(157) & vbCrLf & Esp & NbrAut & vbTab & Msg(270) & vbCrLf & vbCrLf
 		
 		ImpStatusBar.Items(0).text = Msg(267)
 		ImpStatusBar.Items(2).text = ""
@@ -222,7 +222,7 @@ Friend Class FenImports
 		
 		LectureParam()
 		With FenRapport
-            .Rapport.Text = .Rapport.Text & Msg(44) & vbCrLf & "      " & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Msg(44) & vbCrLf & Esp & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
 		End With
 	End Sub
 	
@@ -258,7 +258,7 @@ Friend Class FenImports
         LectureIcones()
         FenPrincipal.OrgaFenPrincipal()
         With FenRapport
-            .Rapport.Text = .Rapport.Text & Msg(317) & vbCrLf & "      " & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Msg(317) & vbCrLf & Esp & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
         End With
     End Sub
 
@@ -309,7 +309,7 @@ Friend Class FenImports
 		End Try
 
 		With FenRapport
-			.Rapport.Text = .Rapport.Text & Msg(195) & vbCrLf & "      " & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
+			.Rapport.Text = .Rapport.Text & Msg(195) & vbCrLf & Esp & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
 		End With
 	End Sub
 	
