@@ -139,8 +139,8 @@ Friend Class FenImports
 				End If
 				SrcMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages_" & LibMsg & ".exp"), vbCrLf)
 				RecMsg.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                For NumF = 0 To SrcMsg.Length - 2
-                    RecMsg.Fields(LibMsg).Value = SrcMsg(NumF)
+                For i = 0 To SrcMsg.Length - 2
+                    RecMsg.Fields(LibMsg).Value = SrcMsg(i)
 					RecMsg.Update()
 					RecMsg.MoveNext()
 				Next 
