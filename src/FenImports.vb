@@ -1043,7 +1043,6 @@ Friend Class FenImports
 	Private Sub LstExports_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstExports.SelectedIndexChanged
 		Dim SrcExport As String
 		Dim FbExport As IO.StreamReader
-		Dim ValCar1 As String
 		
 		TxtDate.Text = ""
 		BtnImport.Enabled = False
@@ -1115,8 +1114,7 @@ Friend Class FenImports
 			ChkMessages.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelMessages.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnMessages.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-			Select Case ValCar1
+			Select Case Mid(SrcExport, 1, 1)
 				Case "1"
 					DefMessages.text = Msg(244)
 				Case "2"
@@ -1129,8 +1127,7 @@ Friend Class FenImports
 			SrcExport = FbExport.ReadLine
 			SrcExport = FbExport.ReadLine
 			ChkParam.Enabled = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefParam.text = Msg(244)
                 Case "2"
@@ -1143,8 +1140,7 @@ Friend Class FenImports
 			ChargeListePhases()
 			ChkPhases.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			BtnPhases.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefPhases.text = Msg(244)
                 Case "2"
@@ -1158,8 +1154,7 @@ Friend Class FenImports
 			SrcExport = FbExport.ReadLine
 			ChkTxtPhases.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelTxtPhases.Enabled = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefTxtPhases.text = Msg(244)
                     SrcExport = FbExport.ReadLine
@@ -1176,8 +1171,7 @@ Friend Class FenImports
 			ChkCartes.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelCartes.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnCartes.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefCartes.text = Msg(244)
                 Case "2"
@@ -1194,8 +1188,7 @@ Friend Class FenImports
 			ChkImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnImages.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefImages.text = Msg(244)
                 Case "2"
@@ -1212,8 +1205,7 @@ Friend Class FenImports
 			SrcExport = FbExport.ReadLine
 			ChkTxtImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelTxtImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefTxtImages.text = Msg(244)
                     SrcExport = FbExport.ReadLine
@@ -1235,8 +1227,7 @@ Friend Class FenImports
 			ChkSites.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelSites.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnSites.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefSites.text = Msg(244)
                 Case "2"
