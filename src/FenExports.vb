@@ -411,17 +411,17 @@ Friend Class FenExports
         ExportSiteReq = DbSite.RecordCount()
         ProgressBar.Maximum = ExportSiteReq
         ProgressBar.Value = 0
-        Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\" & NomFich & ".exp", False)
-        FichierSitesPri.NewLine = vbCrLf ' Mono
+        Dim FichierSites As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\" & NomFich & ".exp", False)
+        FichierSites.NewLine = vbCrLf ' Mono
         Do Until DbSite.EOF()
             ProgressBar.Value += 1
             StatusBar.Items(2).Text = NomSiteComplet(DbSite)
             StatusBar.Refresh()
-            FichierSitesPri.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+            FichierSites.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
             DbSite.MoveNext()
         Loop
         DbSite.Close()
-        FichierSitesPri.Close()
+        FichierSites.Close()
     End Function
 
     ' Images
