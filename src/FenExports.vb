@@ -225,7 +225,7 @@ Friend Class FenExports
                 ProgressBar.Value = 0
                 Do Until DbPhases.EOF()
                     ProgressBar.Value += 1
-                    StatusBar.Items(2).Text = (DbPhases.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     ' The picture is copied under the same name, overwriting any copy already in
@@ -246,7 +246,7 @@ Friend Class FenExports
                     ' at load, e.g. "07 - name" gives 07.
                     DbPhases.Open("Select * From Phases Where Jour = " & Mid(ListePhases.SelectedItems.Item(I).ToString, 1, 2), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ProgressBar.Value = I
-                    StatusBar.Items(2).Text = (DbPhases.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
@@ -301,7 +301,7 @@ Friend Class FenExports
                 ProgressBar.Value = 0
                 Do Until DbCartes.EOF()
                     ProgressBar.Value += 1
-                    StatusBar.Items(2).Text = (DbCartes.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
                     My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", True)
@@ -320,7 +320,7 @@ Friend Class FenExports
                     ' load.
                     DbCartes.Open("Select * From Cartes Where Num = " & Mid(ListeCartes.SelectedItems.Item(I).ToString, 1, 2), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ProgressBar.Value = I
-                    StatusBar.Items(2).Text = (DbCartes.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
                     My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg")
@@ -441,7 +441,7 @@ Friend Class FenExports
                 ProgressBar.Value = 0
                 Do Until DbImages.EOF()
                     ProgressBar.Value += 1
-                    StatusBar.Items(2).Text = (DbImages.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
                     My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
@@ -468,7 +468,7 @@ Friend Class FenExports
                     DbImages.Open("Select * From Images Where Num = " & Mid(ListeImages.SelectedItems.Item(I).ToString, ListeImages.SelectedItems.Item(I).ToString.Length - 4), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     ProgressBar.Value = I
-                    StatusBar.Items(2).Text = (DbImages.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
                     My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
@@ -489,7 +489,7 @@ Friend Class FenExports
                     ProgressBar.Value = 0
                     Do Until DbImages.EOF
                         ProgressBar.Value += 1
-                        StatusBar.Items(2).Text = (DbImages.Fields("NomImg").Value.ToString)
+                        StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                         StatusBar.Refresh()
                         FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
                         My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg")
@@ -545,7 +545,7 @@ Friend Class FenExports
         ProgressBar.Value = 0
         Do While DbTxt.EOF = False
             ProgressBar.Value += 1
-            StatusBar.Items(2).Text = (DbTxt.Fields("NomImg").Value.ToString)
+            StatusBar.Items(2).Text = DbTxt.Fields("NomImg").Value.ToString
             StatusBar.Refresh()
             Fich.WriteLine(DbTxt.Fields("NomImg").Value.ToString & "²" & DbTxt.Fields("Nom").Value.ToString & NomSite(CInt(DbTxt.Fields("SitePri").Value), 3) & DbTxt.Fields("Type").Value.ToString & "²" & DbTxt.Fields("CoordX").Value.ToString & "²" & DbTxt.Fields("CoordY").Value.ToString)
             ' Each site referred to by an image text is appended to the site files unless already
