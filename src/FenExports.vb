@@ -735,7 +735,7 @@ Friend Class FenExports
         ' Auteurs
         DbInit.Open("Auteurs", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until DbInit.EOF()
-            ListeAuteurs.Items.Add(DbInit.Fields("Nom").Value.ToString & Chr(32) & Mid(DbInit.Fields("Prenom").Value.ToString, 1, 1) & Space(50) & Format(DbInit.Fields("Num").Value, "000"))
+            ListeAuteurs.Items.Add(DbInit.Fields("Nom").Value.ToString & " " & Mid(DbInit.Fields("Prenom").Value.ToString, 1, 1) & Space(50) & Format(DbInit.Fields("Num").Value, "000"))
             DbInit.MoveNext()
         Loop
         DbInit.Close()
