@@ -34,18 +34,18 @@ Friend Class FenExports
                 ' An export never writes into an existing folder. A name already in use only
                 ' brings up the message below.
                 ' Mono's DirectoryExists misses a relative path with only \ separators: given from the current folder.
-                If .DirectoryExists(CurDir() & "\ImpExp\" & NomExport.Text) = False Then
-                    .CreateDirectory("ImpExp\" & NomExport.Text)
+                If .DirectoryExists(CurDir() & "\" & RepImpExp & NomExport.Text) = False Then
+                    .CreateDirectory(RepImpExp & NomExport.Text)
                     ' The picture subfolders are created only for the sections that copy pictures
                     ' into them.
-                    If OptPhasesRien.Checked = False Then .CreateDirectory("ImpExp\" & NomExport.Text & "\Phases\")
-                    If OptCartesRien.Checked = False Then .CreateDirectory("ImpExp\" & NomExport.Text & "\Cartes\")
-                    If OptImagesRien.Checked = False Then .CreateDirectory("ImpExp\" & NomExport.Text & "\Images\")
+                    If OptPhasesRien.Checked = False Then .CreateDirectory(RepImpExp & NomExport.Text & "\Phases\")
+                    If OptCartesRien.Checked = False Then .CreateDirectory(RepImpExp & NomExport.Text & "\Cartes\")
+                    If OptImagesRien.Checked = False Then .CreateDirectory(RepImpExp & NomExport.Text & "\Images\")
                     ' Export.exp describes the export: a title line, the version and the date.
                     ' Then each section has its heading, followed by a line with a numeric code
                     ' and the chosen option's label. Codes used: 1 none, 2 all, 3 selection, 4
                     ' sites included, 5 primary, 6 secondary, 7 by author, 8 images.
-                    Dim FichierInfo As StreamWriter = .OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Export.exp", False)
+                    Dim FichierInfo As StreamWriter = .OpenTextFileWriter(RepImpExp & NomExport.Text & "\Export.exp", False)
                     ' Mono ends WriteLine with vbLf: the .exp lines end with vbCrLf as on Windows (the import splits on it).
                     FichierInfo.NewLine = vbCrLf
                     FichierInfo.WriteLine(Msg(234) & " " & My.Application.Info.AssemblyName)
@@ -93,8 +93,8 @@ Friend Class FenExports
                     FichierInfo.Close()
                     ' Each Export routine below adds to the report window's text, which is shown
                     ' once all have run.
-                    FenRapport.Text = Msg(234) & " : ImpExp\" & NomExport.Text & " - V.3.0"
-                    FenRapport.Rapport.Text = Msg(234) & " : ImpExp\" & NomExport.Text & vbCrLf & "V.3.0" & vbCrLf & vbCrLf
+                    FenRapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & " - V.3.0"
+                    FenRapport.Rapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & vbCrLf & "V.3.0" & vbCrLf & vbCrLf
                     ExportMessages()
                     ExportParametres()
                     ExportPhases()
@@ -134,7 +134,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(172)
             StatusBar.Refresh()
             FenRapport.Rapport.Text &= Msg(172) & vbCrLf
-            Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Messages.exp", False)
+            Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages.exp", False)
             FichierMessages.NewLine = vbCrLf ' Mono
             Dim I As Integer
             If OptMessagesTous.Checked = True Then
@@ -160,7 +160,7 @@ Friend Class FenExports
         StatusBar.Items(2).Text = L
         StatusBar.Refresh()
         FenRapport.Rapport.Text &= vbTab & L & vbCrLf
-        Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Messages_" & L & ".exp", False)
+        Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages_" & L & ".exp", False)
         FichierMessage.NewLine = vbCrLf ' Mono
         Dim DbColl As New Recordset
         ' L is a column name of Messages taken from the field list at load. Each language is one
@@ -181,7 +181,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(44)
             StatusBar.Refresh()
             Dim DbParam As New Recordset
-            Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Parametres.exp", False)
+            Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Parametres.exp", False)
             FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Parametres", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(44) & vbTab & DbParam.RecordCount & vbCrLf
@@ -195,7 +195,7 @@ Friend Class FenExports
             FichierParam.Close()
             StatusBar.Items(0).Text = Msg(317)
             StatusBar.Refresh()
-            FichierParam = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Icones.exp", False)
+            FichierParam = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Icones.exp", False)
             FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Icones", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(317) & vbTab & vbTab & DbParam.RecordCount & vbCrLf
@@ -213,7 +213,7 @@ Friend Class FenExports
         If OptPhasesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(195)
             StatusBar.Refresh()
-            Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Phases.exp", False)
+            Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Phases.exp", False)
             FichierPhases.NewLine = vbCrLf ' Mono
             Dim DbPhases As Recordset
             Dim NbrImages As Integer
@@ -230,7 +230,7 @@ Friend Class FenExports
                     FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     ' The picture is copied under the same name, overwriting any copy already in
                     ' the export folder.
-                    My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
                     DbPhases.MoveNext()
                 Loop
                 DbPhases.Close()
@@ -249,7 +249,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
-                    My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
                     DbPhases.Close()
                 Next
             End If
@@ -265,7 +265,7 @@ Friend Class FenExports
         If OptTxtPhasesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(195)
             StatusBar.Refresh()
-            Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\TextesPhases.exp", False)
+            Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesPhases.exp", False)
             FichierTxtPhases.NewLine = vbCrLf ' Mono
             Dim DbTxt As New Recordset
             DbTxt.Open("ListeTextesPhases", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -289,7 +289,7 @@ Friend Class FenExports
         If OptCartesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(229)
             StatusBar.Refresh()
-            Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Cartes.exp", False)
+            Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Cartes.exp", False)
             FichierCartes.NewLine = vbCrLf ' Mono
             Dim DbCartes As Recordset
             Dim NbrImages As Integer
@@ -304,7 +304,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", True)
                     DbCartes.MoveNext()
                 Loop
                 DbCartes.Close()
@@ -323,7 +323,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg")
+                    My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg")
                     DbCartes.Close()
                 Next
             End If
@@ -349,9 +349,9 @@ Friend Class FenExports
                 StatusBar.Items(0).Text = Msg(189)
                 StatusBar.Refresh()
                 Dim DbSite As Recordset
-                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", False)
+                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires.exp", False)
                 FichierSitesPri.NewLine = vbCrLf ' Mono
-                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", False)
+                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires.exp", False)
                 FichierSitesSec.NewLine = vbCrLf ' Mono
                 ProgressBar.Maximum = ListeSites.SelectedItems.Count
                 ProgressBar.Value = 0
@@ -383,9 +383,9 @@ Friend Class FenExports
         ' A site file that the choice above did not write is still created, empty, when either
         ' "sites" box is ticked. ExporteSite reads both files before appending and needs them.
         If ChkSitesImages.CheckState = CheckState.Checked Or ChkSitesPhases.CheckState = CheckState.Checked Then
-            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", True)
+            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires.exp", True)
             FichierSitesPri.Close()
-            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", True)
+            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires.exp", True)
             FichierSitesSec.Close()
         End If
     End Sub
@@ -411,7 +411,7 @@ Friend Class FenExports
         ExportSiteReq = DbSite.RecordCount()
         ProgressBar.Maximum = ExportSiteReq
         ProgressBar.Value = 0
-        Dim FichierSites As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\" & NomFich & ".exp", False)
+        Dim FichierSites As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\" & NomFich & ".exp", False)
         FichierSites.NewLine = vbCrLf ' Mono
         Do Until DbSite.EOF()
             ProgressBar.Value += 1
@@ -429,7 +429,7 @@ Friend Class FenExports
         If OptImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(160)
             StatusBar.Refresh()
-            Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Images.exp", False)
+            Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Images.exp", False)
             FichierImages.NewLine = vbCrLf ' Mono
             Dim DbImages As Recordset
             Dim NbrImages As Integer
@@ -444,7 +444,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
                     DbImages.MoveNext()
                 Loop
                 DbImages.Close()
@@ -471,7 +471,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
                     DbImages.Close()
                 Next I
             End If
@@ -492,7 +492,7 @@ Friend Class FenExports
                         StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                         StatusBar.Refresh()
                         FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                        My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg")
+                        My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg")
                         DbImages.MoveNext()
                     Loop
                     DbImages.Close()
@@ -509,7 +509,7 @@ Friend Class FenExports
         If OptTxtImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(160)
             StatusBar.Refresh()
-            Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\TextesImages.exp", False)
+            Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesImages.exp", False)
             FichierTxtImages.NewLine = vbCrLf ' Mono
             ' "All" exports every row of the ListeImagesParSite query, whatever is chosen in the
             ' image section.
@@ -575,7 +575,7 @@ Friend Class FenExports
         ' not written twice, whether it came from ExportSites or from an earlier text. The file
         ' must already exist. ExportSites always creates both site files first when a sites box is
         ' ticked, which is why it runs before the two text exports.
-        Dim Tableau() As String = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & NomExport.Text & F & ".exp"), vbCrLf)
+        Dim Tableau() As String = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & NomExport.Text & F & ".exp"), vbCrLf)
         For I As Integer = 0 To Tableau.Length - 1
             If C = Mid(Tableau(I), 1, C.Length) Then
                 Trouve = True
@@ -583,7 +583,7 @@ Friend Class FenExports
             End If
         Next
         If Trouve = False Then
-            Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & F & ".exp", True)
+            Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & F & ".exp", True)
             FSite.NewLine = vbCrLf ' Mono
             FSite.WriteLine(C & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
             FSite.Close()
@@ -689,7 +689,7 @@ Friend Class FenExports
         ToolTip.SetToolTip(BtnTous, Msg(332))
         ' All export paths are relative ("ImpExp\..."), so they resolve against the current
         ' directory shown here.
-        TxtDossierImpExp.Text = CurDir() & "\ImpExp\"
+        TxtDossierImpExp.Text = CurDir() & "\" & RepImpExp
         ToolTip.SetToolTip(TxtDossierImpExp, Msg(336))
 
         ' Listes

@@ -124,7 +124,7 @@ Friend Class FenImports
 			End If
 		End If
 		
-		SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages.exp"), vbCrLf)
+		SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages.exp"), vbCrLf)
 		For iLib = 0 To SrcLibMsg.Length - 2
 			LibMsg = SrcLibMsg(iLib)
 			If TrouveEnListe(ListeLangues, LibMsg) Then
@@ -137,7 +137,7 @@ Friend Class FenImports
 				Else
 					TxtRapport.Text = TxtRapport.Text & vbTab & LibMsg & vbTab & Msg(269) & vbCrLf
 				End If
-				SrcMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages_" & LibMsg & ".exp"), vbCrLf)
+				SrcMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages_" & LibMsg & ".exp"), vbCrLf)
 				RecMsg.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 For i = 0 To SrcMsg.Length - 2
                     RecMsg.Fields(LibMsg).Value = SrcMsg(i)
@@ -199,7 +199,7 @@ Friend Class FenImports
 		ImpStatusBar.Items(0).text = Msg(44)
 		DB.Execute("Delete * From Parametres")
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Parametres.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Parametres.exp"), vbCrLf)
 			NbrEnr = SrcExport.Length - 1
 			ProgressBar.Maximum = NbrEnr
 			For i = 0 To NbrEnr - 1
@@ -235,7 +235,7 @@ Friend Class FenImports
         ImpStatusBar.Items(0).text = Msg(317)
         DB.Execute("Delete * From Icones")
         Try
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Icones.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Icones.exp"), vbCrLf)
             NbrEnr = SrcExport.Length - 1
             ProgressBar.Maximum = NbrEnr
             For i = 0 To NbrEnr - 1
@@ -270,7 +270,7 @@ Friend Class FenImports
 
 		ImpStatusBar.Items(0).text = Msg(195)
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Phases.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases.exp"), vbCrLf)
 			NbrEnr = 0
 			ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
@@ -281,7 +281,7 @@ Friend Class FenImports
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile("ImpExp\" & LstExports.Text & "\Phases\" & Phase(1) & ".jpg", "Phases\" & Phase(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\Phases\" & Phase(1) & ".jpg", "Phases\" & Phase(1) & ".jpg", True)
                         NbrEnr = NbrEnr + 1
                     Catch excep As Exception
                         MsgBox("Phases\" & Phase(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
@@ -335,7 +335,7 @@ Friend Class FenImports
         NbrModif = 0
         Try
             RecImp = New ADODB.Recordset
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Cartes.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes.exp"), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Carte = Split(SrcExport(i), "²")
@@ -346,7 +346,7 @@ Friend Class FenImports
                     Refresh()
                     'copier le fichier
 					Try
-                        My.Computer.FileSystem.CopyFile("ImpExp\" & LstExports.Text & "\Cartes\" & Carte(1) & ".jpg", "Cartes\" & Carte(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\Cartes\" & Carte(1) & ".jpg", "Cartes\" & Carte(1) & ".jpg", True)
 					Catch excep As Exception 
                         MsgBox("Cartes\" & Carte(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
 					End Try
@@ -418,9 +418,9 @@ Friend Class FenImports
 		NbrSPA = 0
 		NbrSPM = 0
 		Try
-			If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\SitesPrimaires.exp") Then ' Mono
+			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesPrimaires.exp") Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(248)
-				SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\SitesPrimaires.exp"), vbCrLf)
+				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesPrimaires.exp"), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
 				For i = 0 To SrcExport.Length - 2
 					ProgressBar.Value = i
@@ -458,10 +458,10 @@ Friend Class FenImports
 			NbrSSA = 0
 			NbrSSM = 0
 			NbrSSI = 0
-			If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\SitesSecondaires.exp") Then ' Mono
+			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesSecondaires.exp") Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(249)
 				ImpStatusBar.Items(1).text = ""
-				SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\SitesSecondaires.exp"), vbCrLf)
+				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesSecondaires.exp"), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
                 For i = 0 To SrcExport.Length - 2
                     ProgressBar.Value = i
@@ -548,7 +548,7 @@ Friend Class FenImports
         NbrAjout = 0
         NbrModif = 0
         Try
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Images.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images.exp"), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Image = Split(SrcExport(i), "²")
@@ -558,7 +558,7 @@ Friend Class FenImports
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile("ImpExp\" & LstExports.Text & "\Images\" & Image(0) & ".jpg", "Images\" & Image(0) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\Images\" & Image(0) & ".jpg", "Images\" & Image(0) & ".jpg", True)
                     Catch excep As Exception
                         MsgBox("Images\" & Image(0) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
@@ -623,7 +623,7 @@ Friend Class FenImports
 		
 		NbrTPI = 0
 		NbrTPA = 0
-		SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\TextesPhases.exp"), vbCrLf)
+		SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesPhases.exp"), vbCrLf)
 
         ProgressBar.Maximum = SrcExport.Length
         For i = 0 To SrcExport.Length - 2
@@ -690,7 +690,7 @@ Friend Class FenImports
 		
 		NbrTII = 0
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\TextesImages.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesImages.exp"), vbCrLf)
 
             ProgressBar.Maximum = SrcExport.Length
             For j = 0 To SrcExport.Length - 2
@@ -798,8 +798,8 @@ Friend Class FenImports
 		
 		ListeLangues.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Messages.exp") Then ' Mono
-			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Messages.exp") Then ' Mono
+			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages.exp"), vbCrLf)
             For i = 0 To SrcLibMsg.Length - 2
                 ListeLangues.Items.Add(SrcLibMsg(i))
             Next
@@ -816,8 +816,8 @@ Friend Class FenImports
 		
 		ListePhases.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Phases.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Phases.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Phases.exp") Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases.exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Phase = Split(SrcRead(i), "²")
                 ListePhases.Items.Add(Format(CInt(Phase(0)), "00") & " " & Phase(1))
@@ -835,8 +835,8 @@ Friend Class FenImports
 		
 		ListeCartes.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Cartes.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Cartes.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Cartes.exp") Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes.exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Carte = Split(SrcRead(i), "²")
                 ListeCartes.Items.Add(Format(CInt(Carte(0)), "00") & " " & Carte(1))
@@ -854,8 +854,8 @@ Friend Class FenImports
 		
 		ListeImages.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Images.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Images.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Images.exp") Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images.exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Image = Split(SrcRead(i), "²")
                 ListeImages.Items.Add(Image(0))
@@ -882,8 +882,8 @@ Friend Class FenImports
         Dim SrcRead() As String
         Dim NomSite, TypePrim As String
         
-        If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & FichSites & ".exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & FichSites & ".exp"), vbCrLf)
+        If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & FichSites & ".exp") Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & FichSites & ".exp"), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Site = Split(SrcRead(i), "²")
                 TypePrim = Site(0)
@@ -987,7 +987,7 @@ Friend Class FenImports
 		ToolTip.SetToolTip(LstExports, Msg(252))
         TxtExports.Text = Msg(252)
 		
-		TxtDossierImpExp.Text = CurDir() & "\ImpExp\"
+		TxtDossierImpExp.Text = CurDir() & "\" & RepImpExp
 		ToolTip.SetToolTip(TxtDossierImpExp, Msg(336))
 		ToolTip.SetToolTip(BtnOk, Msg(274))
 		BtnImport.text = Msg(242)
@@ -1029,8 +1029,8 @@ Friend Class FenImports
 		TxtTxtImages.text = Msg(174) & "/" & Msg(160)
 		TxtSites.text = Msg(189)
 		
-		For i = 0 To My.Computer.FileSystem.GetDirectories("ImpExp\").Count - 1
-			LstExports.Items.Add(My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetDirectories("ImpExp\")(i)))
+		For i = 0 To My.Computer.FileSystem.GetDirectories(RepImpExp).Count - 1
+			LstExports.Items.Add(My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetDirectories(RepImpExp)(i)))
 		Next 
 		If LstExports.Items.Count > 0 Then
 			LstExports.Text = LstExports.Items(0).ToString
@@ -1093,10 +1093,10 @@ Friend Class FenImports
 		TxtListe.text = ""
 		
 		' Mono's FileExists misses a relative path with only \ separators: given from the current folder.
-		If Not My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Export.exp") Then
+		If Not My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Export.exp") Then
 			MsgBox(Msg(255), MsgBoxStyle.Critical)
 		Else
-			FbExport = My.Computer.FileSystem.OpenTextFileReader("ImpExp\" & LstExports.Text & "\Export.exp")
+			FbExport = My.Computer.FileSystem.OpenTextFileReader(RepImpExp & LstExports.Text & "\Export.exp")
 			SrcExport = FbExport.ReadLine
 			If FbExport.ReadLine <> "V.3.0" Then 
 				TxtDate.Text = Msg(337)
