@@ -21,7 +21,7 @@ Friend Class FenImports
 		
 		Compression()
 		
-		My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName & ".mdb", "Recup\" & My.Application.Info.AssemblyName & ".mdb", True)
+		My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName & ".mdb", RepRecup & My.Application.Info.AssemblyName & ".mdb", True)
 		DB.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.AssemblyName & ".mdb")
 		
 		NbrAut = 0
@@ -39,7 +39,7 @@ Friend Class FenImports
 		NbrTPS = 0
 		
 		FenRapport.Text = Msg(242)
-		FenRapport.Rapport.Text = Msg(418) & " Recup\" & My.Application.Info.AssemblyName & ".mdb" & vbCrLf & vbCrLf
+		FenRapport.Rapport.Text = Msg(418) & " " & RepRecup & My.Application.Info.AssemblyName & ".mdb" & vbCrLf & vbCrLf
 		
 		If ChkMessages.CheckState = System.Windows.Forms.CheckState.Checked Then ImportMessages()
 		
@@ -78,13 +78,13 @@ Friend Class FenImports
 		ImpStatusBar.Items(2).text = ""
 		Refresh()
 		ProgressBar.Maximum = 3
-		TxtRapport.Text = TxtRapport.Text & Msg(268) & " Recup\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Msg(268) & " " & RepRecup & vbCrLf
 		ProgressBar.Value = 0
-		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg("Phases\", "Phases") & vbTab & "Phases\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg(RepPhases, "Phases") & vbTab & RepPhases & vbCrLf
 		ProgressBar.Value = 1
-		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg("Cartes\", "Cartes") & vbTab & "Cartes\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg(RepCartes, "Cartes") & vbTab & RepCartes & vbCrLf
 		ProgressBar.Value = 2
-		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg("Images\", "Images") & vbTab & "Images\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg(RepImages, "Images") & vbTab & RepImages & vbCrLf
 		ProgressBar.Value = 3
 		
 		ImpStatusBar.Items(0).text = Msg(259)
@@ -275,16 +275,16 @@ Friend Class FenImports
 			ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Phase = Split(SrcExport(i), "²")
-                If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier("Phases\", Phase(1) & ".jpg") Then
+                If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier(RepPhases, Phase(1) & ".jpg") Then
                     ImpStatusBar.Items(2).text = Phase(1)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\Phases\" & Phase(1) & ".jpg", "Phases\" & Phase(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepPhases & Phase(1) & ".jpg", RepPhases & Phase(1) & ".jpg", True)
                         NbrEnr = NbrEnr + 1
                     Catch excep As Exception
-                        MsgBox("Phases\" & Phase(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepPhases & Phase(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
                     RecImp.Open("Select * From Phases Where Jour = " & CInt(Phase(0)), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     RecImp.Fields("NomImg").Value = Phase(1)
@@ -326,7 +326,7 @@ Friend Class FenImports
             If MsgBox(Msg(260), MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 ImpStatusBar.Items(2).text = Msg(338)
                 Refresh()
-                NombreJpg = SupprimeJpg("Cartes", "Cartes\")
+                NombreJpg = SupprimeJpg("Cartes", RepCartes)
                 DB.Execute("Delete * From Cartes")
             End If
         End If
@@ -340,15 +340,15 @@ Friend Class FenImports
             For i = 0 To SrcExport.Length - 2
                 Carte = Split(SrcExport(i), "²")
                 NumCarte = CInt(Carte(0))
-                If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier("Cartes\", Carte(1) & ".jpg") Then
+                If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier(RepCartes, Carte(1) & ".jpg") Then
                     ImpStatusBar.Items(2).text = Carte(1)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
 					Try
-                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\Cartes\" & Carte(1) & ".jpg", "Cartes\" & Carte(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepCartes & Carte(1) & ".jpg", RepCartes & Carte(1) & ".jpg", True)
 					Catch excep As Exception 
-                        MsgBox("Cartes\" & Carte(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepCartes & Carte(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
 					End Try
                     RecImp.Open("Select * From Cartes Where Num = " & NumCarte, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If RecImp.RecordCount = 0 Then
@@ -534,7 +534,7 @@ Friend Class FenImports
             If MsgBox(Msg(263) & vbCrLf & Msg(265), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ImpStatusBar.Items(2).text = Msg(338)
                 Refresh()
-                NombreJpg = SupprimeJpg("Images", "Images\")
+                NombreJpg = SupprimeJpg("Images", RepImages)
                 If NbrTIS = 0 Then
                     RecImp.Open("TextesImages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     NbrTIS = RecImp.RecordCount
@@ -552,15 +552,15 @@ Friend Class FenImports
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Image = Split(SrcExport(i), "²")
-                If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier("Images\", Image(0) & ".jpg") Then
+                If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier(RepImages, Image(0) & ".jpg") Then
                     ImpStatusBar.Items(2).text = Image(0)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\Images\" & Image(0) & ".jpg", "Images\" & Image(0) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepImages & Image(0) & ".jpg", RepImages & Image(0) & ".jpg", True)
                     Catch excep As Exception
-                        MsgBox("Images\" & Image(0) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepImages & Image(0) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
                     RecImp.Open("Select * From Images Where NomImg = '" & Replace(Image(0), "'", "''") & "'", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If RecImp.RecordCount = 0 Then
@@ -1283,7 +1283,7 @@ Friend Class FenImports
         Rec.Open(Table, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do While Not Rec.EOF
             Try
-                My.Computer.FileSystem.MoveFile(Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", "Recup\" & Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", True)
+                My.Computer.FileSystem.MoveFile(Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", RepRecup & Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", True)
                 SupprimeJpg = SupprimeJpg + 1
             Catch
             End Try
