@@ -230,7 +230,7 @@ Friend Class FenExports
                     FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     ' The picture is copied under the same name, overwriting any copy already in
                     ' the export folder.
-                    My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbPhases.MoveNext()
                 Loop
                 DbPhases.Close()
@@ -249,7 +249,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
-                    My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbPhases.Close()
                 Next
             End If
@@ -304,7 +304,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
-                    My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbCartes.MoveNext()
                 Loop
                 DbCartes.Close()
@@ -323,7 +323,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
-                    My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ".jpg")
+                    My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages)
                     DbCartes.Close()
                 Next
             End If
@@ -444,7 +444,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                    My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbImages.MoveNext()
                 Loop
                 DbImages.Close()
@@ -471,7 +471,7 @@ Friend Class FenExports
                     StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
                     FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                    My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbImages.Close()
                 Next I
             End If
@@ -492,7 +492,7 @@ Friend Class FenExports
                         StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                         StatusBar.Refresh()
                         FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                        My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ".jpg", RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ".jpg")
+                        My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages)
                         DbImages.MoveNext()
                     Loop
                     DbImages.Close()

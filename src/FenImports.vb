@@ -275,16 +275,16 @@ Friend Class FenImports
 			ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Phase = Split(SrcExport(i), "²")
-                If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier(RepPhases, Phase(1) & ".jpg") Then
+                If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier(RepPhases, Phase(1) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Phase(1)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepPhases & Phase(1) & ".jpg", RepPhases & Phase(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepPhases & Phase(1) & ExtImages, RepPhases & Phase(1) & ExtImages, True)
                         NbrEnr = NbrEnr + 1
                     Catch excep As Exception
-                        MsgBox(RepPhases & Phase(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepPhases & Phase(1) & ExtImages & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
                     RecImp.Open("Select * From Phases Where Jour = " & CInt(Phase(0)), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     RecImp.Fields("NomImg").Value = Phase(1)
@@ -340,15 +340,15 @@ Friend Class FenImports
             For i = 0 To SrcExport.Length - 2
                 Carte = Split(SrcExport(i), "²")
                 NumCarte = CInt(Carte(0))
-                If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier(RepCartes, Carte(1) & ".jpg") Then
+                If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier(RepCartes, Carte(1) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Carte(1)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
 					Try
-                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepCartes & Carte(1) & ".jpg", RepCartes & Carte(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepCartes & Carte(1) & ExtImages, RepCartes & Carte(1) & ExtImages, True)
 					Catch excep As Exception 
-                        MsgBox(RepCartes & Carte(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepCartes & Carte(1) & ExtImages & " - " & excep.Message, MsgBoxStyle.OkOnly)
 					End Try
                     RecImp.Open("Select * From Cartes Where Num = " & NumCarte, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If RecImp.RecordCount = 0 Then
@@ -552,15 +552,15 @@ Friend Class FenImports
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Image = Split(SrcExport(i), "²")
-                If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier(RepImages, Image(0) & ".jpg") Then
+                If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier(RepImages, Image(0) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Image(0)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepImages & Image(0) & ".jpg", RepImages & Image(0) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepImages & Image(0) & ExtImages, RepImages & Image(0) & ExtImages, True)
                     Catch excep As Exception
-                        MsgBox(RepImages & Image(0) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepImages & Image(0) & ExtImages & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
                     RecImp.Open("Select * From Images Where NomImg = '" & Replace(Image(0), "'", "''") & "'", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If RecImp.RecordCount = 0 Then
@@ -1283,7 +1283,7 @@ Friend Class FenImports
         Rec.Open(Table, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do While Not Rec.EOF
             Try
-                My.Computer.FileSystem.MoveFile(Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", RepRecup & Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", True)
+                My.Computer.FileSystem.MoveFile(Rep & Rec.Fields("NomImg").Value.ToString & ExtImages, RepRecup & Rep & Rec.Fields("NomImg").Value.ToString & ExtImages, True)
                 SupprimeJpg = SupprimeJpg + 1
             Catch
             End Try
