@@ -45,7 +45,7 @@ Friend Class FenExports
                     ' Then each section has its heading, followed by a line with a numeric code
                     ' and the chosen option's label. Codes used: 1 none, 2 all, 3 selection, 4
                     ' sites included, 5 primary, 6 secondary, 7 by author, 8 images.
-                    Dim FichierInfo As StreamWriter = .OpenTextFileWriter(RepImpExp & NomExport.Text & "\Export.exp", False)
+                    Dim FichierInfo As StreamWriter = .OpenTextFileWriter(RepImpExp & NomExport.Text & "\" & NomImpExp & ExtImpExp, False)
                     ' Mono ends WriteLine with vbLf: the .exp lines end with vbCrLf as on Windows (the import splits on it).
                     FichierInfo.NewLine = vbCrLf
                     FichierInfo.WriteLine(Msg(234) & " " & My.Application.Info.AssemblyName)
@@ -134,7 +134,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(172)
             StatusBar.Refresh()
             FenRapport.Rapport.Text &= Msg(172) & vbCrLf
-            Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages.exp", False)
+            Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages" & ExtImpExp, False)
             FichierMessages.NewLine = vbCrLf ' Mono
             Dim I As Integer
             If OptMessagesTous.Checked = True Then
@@ -160,7 +160,7 @@ Friend Class FenExports
         StatusBar.Items(2).Text = L
         StatusBar.Refresh()
         FenRapport.Rapport.Text &= vbTab & L & vbCrLf
-        Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages_" & L & ".exp", False)
+        Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages_" & L & ExtImpExp, False)
         FichierMessage.NewLine = vbCrLf ' Mono
         Dim DbColl As New Recordset
         ' L is a column name of Messages taken from the field list at load. Each language is one
@@ -181,7 +181,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(44)
             StatusBar.Refresh()
             Dim DbParam As New Recordset
-            Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Parametres.exp", False)
+            Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Parametres" & ExtImpExp, False)
             FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Parametres", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(44) & vbTab & DbParam.RecordCount & vbCrLf
@@ -195,7 +195,7 @@ Friend Class FenExports
             FichierParam.Close()
             StatusBar.Items(0).Text = Msg(317)
             StatusBar.Refresh()
-            FichierParam = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Icones.exp", False)
+            FichierParam = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Icones" & ExtImpExp, False)
             FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Icones", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(317) & vbTab & vbTab & DbParam.RecordCount & vbCrLf
@@ -213,7 +213,7 @@ Friend Class FenExports
         If OptPhasesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(195)
             StatusBar.Refresh()
-            Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Phases.exp", False)
+            Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Phases" & ExtImpExp, False)
             FichierPhases.NewLine = vbCrLf ' Mono
             Dim DbPhases As Recordset
             Dim NbrImages As Integer
@@ -265,7 +265,7 @@ Friend Class FenExports
         If OptTxtPhasesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(195)
             StatusBar.Refresh()
-            Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesPhases.exp", False)
+            Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesPhases" & ExtImpExp, False)
             FichierTxtPhases.NewLine = vbCrLf ' Mono
             Dim DbTxt As New Recordset
             DbTxt.Open("ListeTextesPhases", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -289,7 +289,7 @@ Friend Class FenExports
         If OptCartesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(229)
             StatusBar.Refresh()
-            Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Cartes.exp", False)
+            Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Cartes" & ExtImpExp, False)
             FichierCartes.NewLine = vbCrLf ' Mono
             Dim DbCartes As Recordset
             Dim NbrImages As Integer
@@ -349,9 +349,9 @@ Friend Class FenExports
                 StatusBar.Items(0).Text = Msg(189)
                 StatusBar.Refresh()
                 Dim DbSite As Recordset
-                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires.exp", False)
+                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires" & ExtImpExp, False)
                 FichierSitesPri.NewLine = vbCrLf ' Mono
-                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires.exp", False)
+                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires" & ExtImpExp, False)
                 FichierSitesSec.NewLine = vbCrLf ' Mono
                 ProgressBar.Maximum = ListeSites.SelectedItems.Count
                 ProgressBar.Value = 0
@@ -383,9 +383,9 @@ Friend Class FenExports
         ' A site file that the choice above did not write is still created, empty, when either
         ' "sites" box is ticked. ExporteSite reads both files before appending and needs them.
         If ChkSitesImages.CheckState = CheckState.Checked Or ChkSitesPhases.CheckState = CheckState.Checked Then
-            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires.exp", True)
+            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires" & ExtImpExp, True)
             FichierSitesPri.Close()
-            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires.exp", True)
+            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires" & ExtImpExp, True)
             FichierSitesSec.Close()
         End If
     End Sub
@@ -411,7 +411,7 @@ Friend Class FenExports
         ExportSiteReq = DbSite.RecordCount()
         ProgressBar.Maximum = ExportSiteReq
         ProgressBar.Value = 0
-        Dim FichierSites As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\" & NomFich & ".exp", False)
+        Dim FichierSites As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\" & NomFich & ExtImpExp, False)
         FichierSites.NewLine = vbCrLf ' Mono
         Do Until DbSite.EOF()
             ProgressBar.Value += 1
@@ -429,7 +429,7 @@ Friend Class FenExports
         If OptImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(160)
             StatusBar.Refresh()
-            Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Images.exp", False)
+            Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Images" & ExtImpExp, False)
             FichierImages.NewLine = vbCrLf ' Mono
             Dim DbImages As Recordset
             Dim NbrImages As Integer
@@ -509,7 +509,7 @@ Friend Class FenExports
         If OptTxtImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(160)
             StatusBar.Refresh()
-            Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesImages.exp", False)
+            Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesImages" & ExtImpExp, False)
             FichierTxtImages.NewLine = vbCrLf ' Mono
             ' "All" exports every row of the ListeImagesParSite query, whatever is chosen in the
             ' image section.
@@ -575,7 +575,7 @@ Friend Class FenExports
         ' not written twice, whether it came from ExportSites or from an earlier text. The file
         ' must already exist. ExportSites always creates both site files first when a sites box is
         ' ticked, which is why it runs before the two text exports.
-        Dim Tableau() As String = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & NomExport.Text & F & ".exp"), vbCrLf)
+        Dim Tableau() As String = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & NomExport.Text & F & ExtImpExp), vbCrLf)
         For I As Integer = 0 To Tableau.Length - 1
             If C = Mid(Tableau(I), 1, C.Length) Then
                 Trouve = True
@@ -583,7 +583,7 @@ Friend Class FenExports
             End If
         Next
         If Trouve = False Then
-            Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & F & ".exp", True)
+            Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & F & ExtImpExp, True)
             FSite.NewLine = vbCrLf ' Mono
             FSite.WriteLine(C & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
             FSite.Close()

@@ -124,7 +124,7 @@ Friend Class FenImports
 			End If
 		End If
 		
-		SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages.exp"), vbCrLf)
+		SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages" & ExtImpExp), vbCrLf)
 		For iLib = 0 To SrcLibMsg.Length - 2
 			LibMsg = SrcLibMsg(iLib)
 			If TrouveEnListe(ListeLangues, LibMsg) Then
@@ -137,7 +137,7 @@ Friend Class FenImports
 				Else
 					TxtRapport.Text = TxtRapport.Text & vbTab & LibMsg & vbTab & Msg(269) & vbCrLf
 				End If
-				SrcMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages_" & LibMsg & ".exp"), vbCrLf)
+				SrcMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages_" & LibMsg & ExtImpExp), vbCrLf)
 				RecMsg.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 For i = 0 To SrcMsg.Length - 2
                     RecMsg.Fields(LibMsg).Value = SrcMsg(i)
@@ -199,7 +199,7 @@ Friend Class FenImports
 		ImpStatusBar.Items(0).text = Msg(44)
 		DB.Execute("Delete * From Parametres")
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Parametres.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Parametres" & ExtImpExp), vbCrLf)
 			NbrEnr = SrcExport.Length - 1
 			ProgressBar.Maximum = NbrEnr
 			For i = 0 To NbrEnr - 1
@@ -235,7 +235,7 @@ Friend Class FenImports
         ImpStatusBar.Items(0).text = Msg(317)
         DB.Execute("Delete * From Icones")
         Try
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Icones.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Icones" & ExtImpExp), vbCrLf)
             NbrEnr = SrcExport.Length - 1
             ProgressBar.Maximum = NbrEnr
             For i = 0 To NbrEnr - 1
@@ -270,7 +270,7 @@ Friend Class FenImports
 
 		ImpStatusBar.Items(0).text = Msg(195)
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases" & ExtImpExp), vbCrLf)
 			NbrEnr = 0
 			ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
@@ -335,7 +335,7 @@ Friend Class FenImports
         NbrModif = 0
         Try
             RecImp = New ADODB.Recordset
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Carte = Split(SrcExport(i), "²")
@@ -418,9 +418,9 @@ Friend Class FenImports
 		NbrSPA = 0
 		NbrSPM = 0
 		Try
-			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesPrimaires.exp") Then ' Mono
+			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesPrimaires" & ExtImpExp) Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(248)
-				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesPrimaires.exp"), vbCrLf)
+				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesPrimaires" & ExtImpExp), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
 				For i = 0 To SrcExport.Length - 2
 					ProgressBar.Value = i
@@ -458,10 +458,10 @@ Friend Class FenImports
 			NbrSSA = 0
 			NbrSSM = 0
 			NbrSSI = 0
-			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesSecondaires.exp") Then ' Mono
+			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesSecondaires" & ExtImpExp) Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(249)
 				ImpStatusBar.Items(1).text = ""
-				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesSecondaires.exp"), vbCrLf)
+				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesSecondaires" & ExtImpExp), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
                 For i = 0 To SrcExport.Length - 2
                     ProgressBar.Value = i
@@ -548,7 +548,7 @@ Friend Class FenImports
         NbrAjout = 0
         NbrModif = 0
         Try
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images" & ExtImpExp), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
                 Image = Split(SrcExport(i), "²")
@@ -623,7 +623,7 @@ Friend Class FenImports
 		
 		NbrTPI = 0
 		NbrTPA = 0
-		SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesPhases.exp"), vbCrLf)
+		SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesPhases" & ExtImpExp), vbCrLf)
 
         ProgressBar.Maximum = SrcExport.Length
         For i = 0 To SrcExport.Length - 2
@@ -690,7 +690,7 @@ Friend Class FenImports
 		
 		NbrTII = 0
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesImages.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesImages" & ExtImpExp), vbCrLf)
 
             ProgressBar.Maximum = SrcExport.Length
             For j = 0 To SrcExport.Length - 2
@@ -798,8 +798,8 @@ Friend Class FenImports
 		
 		ListeLangues.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Messages.exp") Then ' Mono
-			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Messages" & ExtImpExp) Then ' Mono
+			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages" & ExtImpExp), vbCrLf)
             For i = 0 To SrcLibMsg.Length - 2
                 ListeLangues.Items.Add(SrcLibMsg(i))
             Next
@@ -816,8 +816,8 @@ Friend Class FenImports
 		
 		ListePhases.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Phases.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Phases" & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Phase = Split(SrcRead(i), "²")
                 ListePhases.Items.Add(Format(CInt(Phase(0)), "00") & " " & Phase(1))
@@ -835,8 +835,8 @@ Friend Class FenImports
 		
 		ListeCartes.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Cartes.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Carte = Split(SrcRead(i), "²")
                 ListeCartes.Items.Add(Format(CInt(Carte(0)), "00") & " " & Carte(1))
@@ -854,8 +854,8 @@ Friend Class FenImports
 		
 		ListeImages.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Images.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Images" & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Image = Split(SrcRead(i), "²")
                 ListeImages.Items.Add(Image(0))
@@ -882,8 +882,8 @@ Friend Class FenImports
         Dim SrcRead() As String
         Dim NomSite, TypePrim As String
         
-        If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & FichSites & ".exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & FichSites & ".exp"), vbCrLf)
+        If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & FichSites & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & FichSites & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
                 Site = Split(SrcRead(i), "²")
                 TypePrim = Site(0)
@@ -1093,10 +1093,10 @@ Friend Class FenImports
 		TxtListe.text = ""
 		
 		' Mono's FileExists misses a relative path with only \ separators: given from the current folder.
-		If Not My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Export.exp") Then
+		If Not My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\" & NomImpExp & ExtImpExp) Then
 			MsgBox(Msg(255), MsgBoxStyle.Critical)
 		Else
-			FbExport = My.Computer.FileSystem.OpenTextFileReader(RepImpExp & LstExports.Text & "\Export.exp")
+			FbExport = My.Computer.FileSystem.OpenTextFileReader(RepImpExp & LstExports.Text & "\" & NomImpExp & ExtImpExp)
 			SrcExport = FbExport.ReadLine
 			If FbExport.ReadLine <> "V.3.0" Then 
 				TxtDate.Text = Msg(337)
