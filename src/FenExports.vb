@@ -188,7 +188,7 @@ Friend Class FenExports
             Do Until DbParam.EOF()
                 ' The "²" character separates fields. The order written here is the layout of each
                 ' line in the file.
-                FichierParam.WriteLine(DbParam.Fields("Num").Value.ToString & "²" & DbParam.Fields("Parametre").Value.ToString & "²" & DbParam.Fields("Defaut").Value.ToString & "²" & DbParam.Fields("Commentaire").Value.ToString)
+                FichierParam.WriteLine(DbParam.Fields("Num").Value.ToString & Sep & DbParam.Fields("Parametre").Value.ToString & Sep & DbParam.Fields("Defaut").Value.ToString & Sep & DbParam.Fields("Commentaire").Value.ToString)
                 DbParam.MoveNext()
             Loop
             DbParam.Close()
@@ -200,7 +200,7 @@ Friend Class FenExports
             DbParam.Open("Select * From Icones", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(317) & vbTab & vbTab & DbParam.RecordCount & vbCrLf
             Do Until DbParam.EOF()
-                FichierParam.WriteLine(DbParam.Fields("Icone").Value.ToString & "²" & DbParam.Fields("Index").Value.ToString & "²" & DbParam.Fields("Visible").Value.ToString & "²" & DbParam.Fields("IndexDefaut").Value.ToString)
+                FichierParam.WriteLine(DbParam.Fields("Icone").Value.ToString & Sep & DbParam.Fields("Index").Value.ToString & Sep & DbParam.Fields("Visible").Value.ToString & Sep & DbParam.Fields("IndexDefaut").Value.ToString)
                 DbParam.MoveNext()
             Loop
             DbParam.Close()
@@ -227,7 +227,7 @@ Friend Class FenExports
                     ProgressBar.Value += 1
                     StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
+                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & Sep & DbPhases.Fields("NomImg").Value.ToString & Sep & DbPhases.Fields("DiamLune").Value.ToString & Sep & DbPhases.Fields("MargeHaute").Value.ToString & Sep & DbPhases.Fields("MargeGauche").Value.ToString & Sep & DbPhases.Fields("Phase").Value.ToString & Sep & DbPhases.Fields("LibraX").Value.ToString & Sep & DbPhases.Fields("LibraY").Value.ToString & Sep & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     ' The picture is copied under the same name, overwriting any copy already in
                     ' the export folder.
                     My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, True)
@@ -248,7 +248,7 @@ Friend Class FenExports
                     ProgressBar.Value = I
                     StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
+                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & Sep & DbPhases.Fields("NomImg").Value.ToString & Sep & DbPhases.Fields("DiamLune").Value.ToString & Sep & DbPhases.Fields("MargeHaute").Value.ToString & Sep & DbPhases.Fields("MargeGauche").Value.ToString & Sep & DbPhases.Fields("Phase").Value.ToString & Sep & DbPhases.Fields("LibraX").Value.ToString & Sep & DbPhases.Fields("LibraY").Value.ToString & Sep & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbPhases.Close()
                 Next
@@ -273,7 +273,7 @@ Friend Class FenExports
             Do Until DbTxt.EOF
                 StatusBar.Items(2).Text = NomSite(CInt(DbTxt.Fields("NumSite").Value), 2)
                 StatusBar.Refresh()
-                FichierTxtPhases.WriteLine(DbTxt.Fields("Nom").Value.ToString & "²" & DbTxt.Fields("Type").Value.ToString)
+                FichierTxtPhases.WriteLine(DbTxt.Fields("Nom").Value.ToString & Sep & DbTxt.Fields("Type").Value.ToString)
                 ' As for image texts, each site referred to is added to the site files if not
                 ' already there.
                 If ChkSitesPhases.CheckState = CheckState.Checked Then ExporteSite(CInt(DbTxt.Fields("NumSite").Value))
@@ -303,7 +303,7 @@ Friend Class FenExports
                     ProgressBar.Value += 1
                     StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
+                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & Sep & DbCartes.Fields("NomImg").Value.ToString & Sep & DbCartes.Fields("XC").Value.ToString & Sep & DbCartes.Fields("YC").Value.ToString & Sep & DbCartes.Fields("X").Value.ToString & Sep & DbCartes.Fields("Y").Value.ToString & Sep & DbCartes.Fields("Gauche").Value.ToString & Sep & DbCartes.Fields("Droite").Value.ToString & Sep & DbCartes.Fields("Haut").Value.ToString & Sep & DbCartes.Fields("Bas").Value.ToString)
                     My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbCartes.MoveNext()
                 Loop
@@ -322,7 +322,7 @@ Friend Class FenExports
                     ProgressBar.Value = I
                     StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
+                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & Sep & DbCartes.Fields("NomImg").Value.ToString & Sep & DbCartes.Fields("XC").Value.ToString & Sep & DbCartes.Fields("YC").Value.ToString & Sep & DbCartes.Fields("X").Value.ToString & Sep & DbCartes.Fields("Y").Value.ToString & Sep & DbCartes.Fields("Gauche").Value.ToString & Sep & DbCartes.Fields("Droite").Value.ToString & Sep & DbCartes.Fields("Haut").Value.ToString & Sep & DbCartes.Fields("Bas").Value.ToString)
                     My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages)
                     DbCartes.Close()
                 Next
@@ -368,10 +368,10 @@ Friend Class FenExports
                     ' SitePri = 0 puts the site in the primary file and any other value in the
                     ' secondary file. ExportSiteReq splits sites by the same test.
                     If Val(DbSite.Fields("SitePri").Value) = 0 Then
-                        FichierSitesPri.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+                        FichierSitesPri.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
                         NbrSitesPrim += 1
                     Else
-                        FichierSitesSec.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+                        FichierSitesSec.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
                         NbrSitesSec += 1
                     End If
                     DbSite.Close()
@@ -417,7 +417,7 @@ Friend Class FenExports
             ProgressBar.Value += 1
             StatusBar.Items(2).Text = NomSiteComplet(DbSite)
             StatusBar.Refresh()
-            FichierSites.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+            FichierSites.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
             DbSite.MoveNext()
         Loop
         DbSite.Close()
@@ -443,7 +443,7 @@ Friend Class FenExports
                     ProgressBar.Value += 1
                     StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
+                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & Sep & DbImages.Fields("XC").Value.ToString & Sep & DbImages.Fields("YC").Value.ToString & Sep & DbImages.Fields("X").Value.ToString & Sep & DbImages.Fields("Y").Value.ToString & Sep & DbImages.Fields("Phase").Value.ToString & Sep & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & Sep & DbImages.Fields("Remarque").Value.ToString & Sep & DbImages.Fields("EchXA").Value.ToString & Sep & DbImages.Fields("EchXB").Value.ToString & Sep & DbImages.Fields("EchY").Value.ToString & Sep & DbImages.Fields("EchLong").Value.ToString)
                     My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbImages.MoveNext()
                 Loop
@@ -470,7 +470,7 @@ Friend Class FenExports
                     ProgressBar.Value = I
                     StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
+                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & Sep & DbImages.Fields("XC").Value.ToString & Sep & DbImages.Fields("YC").Value.ToString & Sep & DbImages.Fields("X").Value.ToString & Sep & DbImages.Fields("Y").Value.ToString & Sep & DbImages.Fields("Phase").Value.ToString & Sep & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & Sep & DbImages.Fields("Remarque").Value.ToString & Sep & DbImages.Fields("EchXA").Value.ToString & Sep & DbImages.Fields("EchXB").Value.ToString & Sep & DbImages.Fields("EchY").Value.ToString & Sep & DbImages.Fields("EchLong").Value.ToString)
                     My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbImages.Close()
                 Next I
@@ -491,7 +491,7 @@ Friend Class FenExports
                         ProgressBar.Value += 1
                         StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                         StatusBar.Refresh()
-                        FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
+                        FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & Sep & DbImages.Fields("XC").Value.ToString & Sep & DbImages.Fields("YC").Value.ToString & Sep & DbImages.Fields("X").Value.ToString & Sep & DbImages.Fields("Y").Value.ToString & Sep & DbImages.Fields("Phase").Value.ToString & Sep & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & Sep & DbImages.Fields("Remarque").Value.ToString & Sep & DbImages.Fields("EchXA").Value.ToString & Sep & DbImages.Fields("EchXB").Value.ToString & Sep & DbImages.Fields("EchY").Value.ToString & Sep & DbImages.Fields("EchLong").Value.ToString)
                         My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages)
                         DbImages.MoveNext()
                     Loop
@@ -547,7 +547,7 @@ Friend Class FenExports
             ProgressBar.Value += 1
             StatusBar.Items(2).Text = DbTxt.Fields("NomImg").Value.ToString
             StatusBar.Refresh()
-            Fich.WriteLine(DbTxt.Fields("NomImg").Value.ToString & "²" & DbTxt.Fields("Nom").Value.ToString & NomSite(CInt(DbTxt.Fields("SitePri").Value), 3) & DbTxt.Fields("Type").Value.ToString & "²" & DbTxt.Fields("CoordX").Value.ToString & "²" & DbTxt.Fields("CoordY").Value.ToString)
+            Fich.WriteLine(DbTxt.Fields("NomImg").Value.ToString & Sep & DbTxt.Fields("Nom").Value.ToString & NomSite(CInt(DbTxt.Fields("SitePri").Value), 3) & DbTxt.Fields("Type").Value.ToString & Sep & DbTxt.Fields("CoordX").Value.ToString & Sep & DbTxt.Fields("CoordY").Value.ToString)
             ' Each site referred to by an image text is appended to the site files unless already
             ' present.
             If ChkSitesImages.CheckState = CheckState.Checked Then ExporteSite(CInt(DbTxt.Fields("Site").Value))
@@ -585,7 +585,7 @@ Friend Class FenExports
         If Trouve = False Then
             Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & F & ExtImpExp, True)
             FSite.NewLine = vbCrLf ' Mono
-            FSite.WriteLine(C & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+            FSite.WriteLine(C & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
             FSite.Close()
             ' Sites added here count in the same totals that BtnExport_Click reports after all
             ' exports, so those report lines include sites pulled in by texts.

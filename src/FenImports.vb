@@ -203,7 +203,7 @@ Friend Class FenImports
 			NbrEnr = SrcExport.Length - 1
 			ProgressBar.Maximum = NbrEnr
 			For i = 0 To NbrEnr - 1
-				Parametre = Split(SrcExport(i), "²")
+				Parametre = Split(SrcExport(i), Sep)
 				ImpStatusBar.Items(2).text = Parametre(0)
 				ProgressBar.Value = i
 				Refresh()
@@ -239,7 +239,7 @@ Friend Class FenImports
             NbrEnr = SrcExport.Length - 1
             ProgressBar.Maximum = NbrEnr
             For i = 0 To NbrEnr - 1
-                Icone = Split(SrcExport(i), "²")
+                Icone = Split(SrcExport(i), Sep)
                 ImpStatusBar.Items(2).text = Icone(0)
                 ProgressBar.Value = i
                 Refresh()
@@ -274,7 +274,7 @@ Friend Class FenImports
 			NbrEnr = 0
 			ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
-                Phase = Split(SrcExport(i), "²")
+                Phase = Split(SrcExport(i), Sep)
                 If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier(RepPhases, Phase(1) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Phase(1)
                     ProgressBar.Value = i
@@ -338,7 +338,7 @@ Friend Class FenImports
             SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
-                Carte = Split(SrcExport(i), "²")
+                Carte = Split(SrcExport(i), Sep)
                 NumCarte = CInt(Carte(0))
                 If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier(RepCartes, Carte(1) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Carte(1)
@@ -424,7 +424,7 @@ Friend Class FenImports
 				ProgressBar.Maximum = SrcExport.Length
 				For i = 0 To SrcExport.Length - 2
 					ProgressBar.Value = i
-					Site = Split(SrcExport(i), "²")
+					Site = Split(SrcExport(i), Sep)
 					If Val(Site(0)) > 0 Then
 						NomSite = Msg(CInt(Site(0)))
 					Else
@@ -465,7 +465,7 @@ Friend Class FenImports
 				ProgressBar.Maximum = SrcExport.Length
                 For i = 0 To SrcExport.Length - 2
                     ProgressBar.Value = i
-                    Site = Split(SrcExport(i), "²")
+                    Site = Split(SrcExport(i), Sep)
                     If Val(Site(0)) > 0 Then
                         NomSite = Msg(CInt(Site(0)))
                     Else
@@ -551,7 +551,7 @@ Friend Class FenImports
             SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images" & ExtImpExp), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
-                Image = Split(SrcExport(i), "²")
+                Image = Split(SrcExport(i), Sep)
                 If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier(RepImages, Image(0) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Image(0)
                     ProgressBar.Value = i
@@ -627,7 +627,7 @@ Friend Class FenImports
 
         ProgressBar.Maximum = SrcExport.Length
         For i = 0 To SrcExport.Length - 2
-            Site = Split(SrcExport(i), "²")
+            Site = Split(SrcExport(i), Sep)
             ImpStatusBar.Items(2).text = Site(0)
             ProgressBar.Value = i
             Refresh()
@@ -694,7 +694,7 @@ Friend Class FenImports
 
             ProgressBar.Maximum = SrcExport.Length
             For j = 0 To SrcExport.Length - 2
-                Site = Split(SrcExport(j), "²")
+                Site = Split(SrcExport(j), Sep)
                 ImpStatusBar.Items(2).text = Site(0)
                 ProgressBar.Value = j
                 Refresh()
@@ -819,7 +819,7 @@ Friend Class FenImports
 		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Phases" & ExtImpExp) Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Phase = Split(SrcRead(i), "²")
+                Phase = Split(SrcRead(i), Sep)
                 ListePhases.Items.Add(Format(CInt(Phase(0)), "00") & " " & Phase(1))
             Next
             For i = ListePhases.Items.Count - 1 To 0 Step -1
@@ -838,7 +838,7 @@ Friend Class FenImports
 		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp) Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Carte = Split(SrcRead(i), "²")
+                Carte = Split(SrcRead(i), Sep)
                 ListeCartes.Items.Add(Format(CInt(Carte(0)), "00") & " " & Carte(1))
             Next
             For i = ListeCartes.Items.Count - 1 To 0 Step -1
@@ -857,7 +857,7 @@ Friend Class FenImports
 		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Images" & ExtImpExp) Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Image = Split(SrcRead(i), "²")
+                Image = Split(SrcRead(i), Sep)
                 ListeImages.Items.Add(Image(0))
             Next
             For i = ListeImages.Items.Count - 1 To 0 Step -1
@@ -885,7 +885,7 @@ Friend Class FenImports
         If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & FichSites & ExtImpExp) Then ' Mono
             SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & FichSites & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Site = Split(SrcRead(i), "²")
+                Site = Split(SrcRead(i), Sep)
                 TypePrim = Site(0)
                 If Val(TypePrim) <> 0 Then TypePrim = Msg(CInt(TypePrim))
                 NomSite = Site(1)
