@@ -49,7 +49,7 @@ Friend Class FenExports
                     ' Mono ends WriteLine with vbLf: the .exp lines end with vbCrLf as on Windows (the import splits on it).
                     FichierInfo.NewLine = vbCrLf
                     FichierInfo.WriteLine(Msg(234) & " " & My.Application.Info.AssemblyName)
-                    FichierInfo.WriteLine("V.3.0")
+                    FichierInfo.WriteLine(VersionImpExp)
                     FichierInfo.WriteLine(Now)
                     FichierInfo.WriteLine(Msg(172))
                     If OptMessagesRien.Checked = True Then FichierInfo.WriteLine("1   " & Msg(244))
@@ -93,8 +93,8 @@ Friend Class FenExports
                     FichierInfo.Close()
                     ' Each Export routine below adds to the report window's text, which is shown
                     ' once all have run.
-                    FenRapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & " - V.3.0"
-                    FenRapport.Rapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & vbCrLf & "V.3.0" & vbCrLf & vbCrLf
+                    FenRapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & " - " & VersionImpExp
+                    FenRapport.Rapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & vbCrLf & VersionImpExp & vbCrLf & vbCrLf
                     ExportMessages()
                     ExportParametres()
                     ExportPhases()

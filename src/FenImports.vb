@@ -1098,7 +1098,7 @@ Friend Class FenImports
 		Else
 			FbExport = My.Computer.FileSystem.OpenTextFileReader(RepImpExp & LstExports.Text & "\" & NomImpExp & ExtImpExp)
 			SrcExport = FbExport.ReadLine
-			If FbExport.ReadLine <> "V.3.0" Then 
+			If FbExport.ReadLine <> VersionImpExp Then 
 				TxtDate.Text = Msg(337)
 				MsgBox(Msg(337), MsgBoxStyle.Critical)
 				FbExport.Close()
