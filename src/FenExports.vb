@@ -505,7 +505,7 @@ Friend Class FenExports
 
     ' TxtImages
     Private Sub ExportTxtImages()
-        Dim NbrImages As Integer = 0
+        Dim NbrTextes As Integer = 0
         If OptTxtImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(160)
             StatusBar.Refresh()
@@ -513,13 +513,13 @@ Friend Class FenExports
             FichierTxtImages.NewLine = vbCrLf ' Mono
             ' "All" exports every row of the ListeImagesParSite query, whatever is chosen in the
             ' image section.
-            If OptTxtImagesTous.Checked = True Then NbrImages = TraitementExportTxtImages("ListeImagesParSite", FichierTxtImages)
+            If OptTxtImagesTous.Checked = True Then NbrTextes = TraitementExportTxtImages("ListeImagesParSite", FichierTxtImages)
             If OptTxtImagesImg.Checked = True Then
                 ' Only images chosen in the image section (all or selection) have their texts
                 ' exported. With "none" there, no image texts are written.
                 If OptImagesSel.Checked = True Or OptImagesTous.Checked = True Then
                     For I As Integer = 0 To ListeImages.SelectedItems.Count - 1
-                        NbrImages += TraitementExportTxtImages("Select * From ListeImagesParSite Where NumImg = " & Mid(ListeImages.SelectedItems.Item(I).ToString, ListeImages.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
+                        NbrTextes += TraitementExportTxtImages("Select * From ListeImagesParSite Where NumImg = " & Mid(ListeImages.SelectedItems.Item(I).ToString, ListeImages.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
                     Next
                 End If
                 ' With the by-author option, texts are picked by author number instead of image
@@ -529,12 +529,12 @@ Friend Class FenExports
                         ' Here the last five characters are taken. With the 50-space padding that
                         ' is two spaces and the three-digit author number, which still reads as a
                         ' number in the query.
-                        NbrImages += TraitementExportTxtImages("Select * From ListeImagesParSite Where Auteur = " & Mid(ListeAuteurs.SelectedItems.Item(I).ToString, ListeAuteurs.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
+                        NbrTextes += TraitementExportTxtImages("Select * From ListeImagesParSite Where Auteur = " & Mid(ListeAuteurs.SelectedItems.Item(I).ToString, ListeAuteurs.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
                     Next
                 End If
             End If
             FichierTxtImages.Close()
-            FenRapport.Rapport.Text &= Msg(174) & " / " & Msg(160) & vbTab & NbrImages & vbCrLf
+            FenRapport.Rapport.Text &= Msg(174) & " / " & Msg(160) & vbTab & NbrTextes & vbCrLf
         End If
     End Sub
 
