@@ -34,22 +34,22 @@ Friend Class FenExports
                 ' An export never writes into an existing folder. A name already in use only
                 ' brings up the message below.
                 ' Mono's DirectoryExists misses a relative path with only \ separators: given from the current folder.
-                If .DirectoryExists(CurDir() & "\ImpExp\" & NomExport.Text) = False Then
-                    .CreateDirectory("ImpExp\" & NomExport.Text)
+                If .DirectoryExists(CurDir() & "\" & RepImpExp & NomExport.Text) = False Then
+                    .CreateDirectory(RepImpExp & NomExport.Text)
                     ' The picture subfolders are created only for the sections that copy pictures
                     ' into them.
-                    If OptPhasesRien.Checked = False Then .CreateDirectory("ImpExp\" & NomExport.Text & "\Phases\")
-                    If OptCartesRien.Checked = False Then .CreateDirectory("ImpExp\" & NomExport.Text & "\Cartes\")
-                    If OptImagesRien.Checked = False Then .CreateDirectory("ImpExp\" & NomExport.Text & "\Images\")
+                    If OptPhasesRien.Checked = False Then .CreateDirectory(RepImpExp & NomExport.Text & "\" & RepPhases)
+                    If OptCartesRien.Checked = False Then .CreateDirectory(RepImpExp & NomExport.Text & "\" & RepCartes)
+                    If OptImagesRien.Checked = False Then .CreateDirectory(RepImpExp & NomExport.Text & "\" & RepImages)
                     ' Export.exp describes the export: a title line, the version and the date.
                     ' Then each section has its heading, followed by a line with a numeric code
                     ' and the chosen option's label. Codes used: 1 none, 2 all, 3 selection, 4
                     ' sites included, 5 primary, 6 secondary, 7 by author, 8 images.
-                    Dim FichierInfo As StreamWriter = .OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Export.exp", False)
+                    Dim FichierInfo As StreamWriter = .OpenTextFileWriter(RepImpExp & NomExport.Text & "\" & NomImpExp & ExtImpExp, False)
                     ' Mono ends WriteLine with vbLf: the .exp lines end with vbCrLf as on Windows (the import splits on it).
                     FichierInfo.NewLine = vbCrLf
                     FichierInfo.WriteLine(Msg(234) & " " & My.Application.Info.AssemblyName)
-                    FichierInfo.WriteLine("V.3.0")
+                    FichierInfo.WriteLine(VersionImpExp)
                     FichierInfo.WriteLine(Now)
                     FichierInfo.WriteLine(Msg(172))
                     If OptMessagesRien.Checked = True Then FichierInfo.WriteLine("1   " & Msg(244))
@@ -93,8 +93,8 @@ Friend Class FenExports
                     FichierInfo.Close()
                     ' Each Export routine below adds to the report window's text, which is shown
                     ' once all have run.
-                    FenRapport.Text = Msg(234) & " : ImpExp\" & NomExport.Text & " - V.3.0"
-                    FenRapport.Rapport.Text = Msg(234) & " : ImpExp\" & NomExport.Text & vbCrLf & "V.3.0" & vbCrLf & vbCrLf
+                    FenRapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & " - " & VersionImpExp
+                    FenRapport.Rapport.Text = Msg(234) & " : " & RepImpExp & NomExport.Text & vbCrLf & VersionImpExp & vbCrLf & vbCrLf
                     ExportMessages()
                     ExportParametres()
                     ExportPhases()
@@ -134,7 +134,7 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(172)
             StatusBar.Refresh()
             FenRapport.Rapport.Text &= Msg(172) & vbCrLf
-            Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Messages.exp", False)
+            Dim FichierMessages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages" & ExtImpExp, False)
             FichierMessages.NewLine = vbCrLf ' Mono
             Dim I As Integer
             If OptMessagesTous.Checked = True Then
@@ -160,7 +160,7 @@ Friend Class FenExports
         StatusBar.Items(2).Text = L
         StatusBar.Refresh()
         FenRapport.Rapport.Text &= vbTab & L & vbCrLf
-        Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Messages_" & L & ".exp", False)
+        Dim FichierMessage As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Messages_" & L & ExtImpExp, False)
         FichierMessage.NewLine = vbCrLf ' Mono
         Dim DbColl As New Recordset
         ' L is a column name of Messages taken from the field list at load. Each language is one
@@ -181,26 +181,26 @@ Friend Class FenExports
             StatusBar.Items(0).Text = Msg(44)
             StatusBar.Refresh()
             Dim DbParam As New Recordset
-            Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Parametres.exp", False)
+            Dim FichierParam As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Parametres" & ExtImpExp, False)
             FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Parametres", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(44) & vbTab & DbParam.RecordCount & vbCrLf
             Do Until DbParam.EOF()
                 ' The "²" character separates fields. The order written here is the layout of each
                 ' line in the file.
-                FichierParam.WriteLine(DbParam.Fields("Num").Value.ToString & "²" & DbParam.Fields("Parametre").Value.ToString & "²" & DbParam.Fields("Defaut").Value.ToString & "²" & DbParam.Fields("Commentaire").Value.ToString)
+                FichierParam.WriteLine(DbParam.Fields("Num").Value.ToString & Sep & DbParam.Fields("Parametre").Value.ToString & Sep & DbParam.Fields("Defaut").Value.ToString & Sep & DbParam.Fields("Commentaire").Value.ToString)
                 DbParam.MoveNext()
             Loop
             DbParam.Close()
             FichierParam.Close()
             StatusBar.Items(0).Text = Msg(317)
             StatusBar.Refresh()
-            FichierParam = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Icones.exp", False)
+            FichierParam = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Icones" & ExtImpExp, False)
             FichierParam.NewLine = vbCrLf ' Mono
             DbParam.Open("Select * From Icones", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             FenRapport.Rapport.Text &= Msg(317) & vbTab & vbTab & DbParam.RecordCount & vbCrLf
             Do Until DbParam.EOF()
-                FichierParam.WriteLine(DbParam.Fields("Icone").Value.ToString & "²" & DbParam.Fields("Index").Value.ToString & "²" & DbParam.Fields("Visible").Value.ToString & "²" & DbParam.Fields("IndexDefaut").Value.ToString)
+                FichierParam.WriteLine(DbParam.Fields("Icone").Value.ToString & Sep & DbParam.Fields("Index").Value.ToString & Sep & DbParam.Fields("Visible").Value.ToString & Sep & DbParam.Fields("IndexDefaut").Value.ToString)
                 DbParam.MoveNext()
             Loop
             DbParam.Close()
@@ -213,7 +213,7 @@ Friend Class FenExports
         If OptPhasesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(195)
             StatusBar.Refresh()
-            Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Phases.exp", False)
+            Dim FichierPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Phases" & ExtImpExp, False)
             FichierPhases.NewLine = vbCrLf ' Mono
             Dim DbPhases As Recordset
             Dim NbrImages As Integer
@@ -225,12 +225,12 @@ Friend Class FenExports
                 ProgressBar.Value = 0
                 Do Until DbPhases.EOF()
                     ProgressBar.Value += 1
-                    StatusBar.Items(2).Text = (DbPhases.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
+                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & Sep & DbPhases.Fields("NomImg").Value.ToString & Sep & DbPhases.Fields("DiamLune").Value.ToString & Sep & DbPhases.Fields("MargeHaute").Value.ToString & Sep & DbPhases.Fields("MargeGauche").Value.ToString & Sep & DbPhases.Fields("Phase").Value.ToString & Sep & DbPhases.Fields("LibraX").Value.ToString & Sep & DbPhases.Fields("LibraY").Value.ToString & Sep & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
                     ' The picture is copied under the same name, overwriting any copy already in
                     ' the export folder.
-                    My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
+                    My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbPhases.MoveNext()
                 Loop
                 DbPhases.Close()
@@ -246,10 +246,10 @@ Friend Class FenExports
                     ' at load, e.g. "07 - name" gives 07.
                     DbPhases.Open("Select * From Phases Where Jour = " & Mid(ListePhases.SelectedItems.Item(I).ToString, 1, 2), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ProgressBar.Value = I
-                    StatusBar.Items(2).Text = (DbPhases.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbPhases.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & "²" & DbPhases.Fields("NomImg").Value.ToString & "²" & DbPhases.Fields("DiamLune").Value.ToString & "²" & DbPhases.Fields("MargeHaute").Value.ToString & "²" & DbPhases.Fields("MargeGauche").Value.ToString & "²" & DbPhases.Fields("Phase").Value.ToString & "²" & DbPhases.Fields("LibraX").Value.ToString & "²" & DbPhases.Fields("LibraY").Value.ToString & "²" & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
-                    My.Computer.FileSystem.CopyFile("Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Phases\" & DbPhases.Fields("NomImg").Value.ToString & ".jpg", True)
+                    FichierPhases.WriteLine(DbPhases.Fields("Jour").Value.ToString & Sep & DbPhases.Fields("NomImg").Value.ToString & Sep & DbPhases.Fields("DiamLune").Value.ToString & Sep & DbPhases.Fields("MargeHaute").Value.ToString & Sep & DbPhases.Fields("MargeGauche").Value.ToString & Sep & DbPhases.Fields("Phase").Value.ToString & Sep & DbPhases.Fields("LibraX").Value.ToString & Sep & DbPhases.Fields("LibraY").Value.ToString & Sep & NomAuteur(CInt(DbPhases.Fields("Auteur").Value), 2))
+                    My.Computer.FileSystem.CopyFile(RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepPhases & DbPhases.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbPhases.Close()
                 Next
             End If
@@ -265,7 +265,7 @@ Friend Class FenExports
         If OptTxtPhasesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(195)
             StatusBar.Refresh()
-            Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\TextesPhases.exp", False)
+            Dim FichierTxtPhases As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesPhases" & ExtImpExp, False)
             FichierTxtPhases.NewLine = vbCrLf ' Mono
             Dim DbTxt As New Recordset
             DbTxt.Open("ListeTextesPhases", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -273,7 +273,7 @@ Friend Class FenExports
             Do Until DbTxt.EOF
                 StatusBar.Items(2).Text = NomSite(CInt(DbTxt.Fields("NumSite").Value), 2)
                 StatusBar.Refresh()
-                FichierTxtPhases.WriteLine(DbTxt.Fields("Nom").Value.ToString & "²" & DbTxt.Fields("Type").Value.ToString)
+                FichierTxtPhases.WriteLine(DbTxt.Fields("Nom").Value.ToString & Sep & DbTxt.Fields("Type").Value.ToString)
                 ' As for image texts, each site referred to is added to the site files if not
                 ' already there.
                 If ChkSitesPhases.CheckState = CheckState.Checked Then ExporteSite(CInt(DbTxt.Fields("NumSite").Value))
@@ -289,7 +289,7 @@ Friend Class FenExports
         If OptCartesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(229)
             StatusBar.Refresh()
-            Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Cartes.exp", False)
+            Dim FichierCartes As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Cartes" & ExtImpExp, False)
             FichierCartes.NewLine = vbCrLf ' Mono
             Dim DbCartes As Recordset
             Dim NbrImages As Integer
@@ -301,10 +301,10 @@ Friend Class FenExports
                 ProgressBar.Value = 0
                 Do Until DbCartes.EOF()
                     ProgressBar.Value += 1
-                    StatusBar.Items(2).Text = (DbCartes.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", True)
+                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & Sep & DbCartes.Fields("NomImg").Value.ToString & Sep & DbCartes.Fields("XC").Value.ToString & Sep & DbCartes.Fields("YC").Value.ToString & Sep & DbCartes.Fields("X").Value.ToString & Sep & DbCartes.Fields("Y").Value.ToString & Sep & DbCartes.Fields("Gauche").Value.ToString & Sep & DbCartes.Fields("Droite").Value.ToString & Sep & DbCartes.Fields("Haut").Value.ToString & Sep & DbCartes.Fields("Bas").Value.ToString)
+                    My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbCartes.MoveNext()
                 Loop
                 DbCartes.Close()
@@ -320,10 +320,10 @@ Friend Class FenExports
                     ' load.
                     DbCartes.Open("Select * From Cartes Where Num = " & Mid(ListeCartes.SelectedItems.Item(I).ToString, 1, 2), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ProgressBar.Value = I
-                    StatusBar.Items(2).Text = (DbCartes.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbCartes.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & "²" & DbCartes.Fields("NomImg").Value.ToString & "²" & DbCartes.Fields("XC").Value.ToString & "²" & DbCartes.Fields("YC").Value.ToString & "²" & DbCartes.Fields("X").Value.ToString & "²" & DbCartes.Fields("Y").Value.ToString & "²" & DbCartes.Fields("Gauche").Value.ToString & "²" & DbCartes.Fields("Droite").Value.ToString & "²" & DbCartes.Fields("Haut").Value.ToString & "²" & DbCartes.Fields("Bas").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Cartes\" & DbCartes.Fields("NomImg").Value.ToString & ".jpg")
+                    FichierCartes.WriteLine(DbCartes.Fields("Num").Value.ToString & Sep & DbCartes.Fields("NomImg").Value.ToString & Sep & DbCartes.Fields("XC").Value.ToString & Sep & DbCartes.Fields("YC").Value.ToString & Sep & DbCartes.Fields("X").Value.ToString & Sep & DbCartes.Fields("Y").Value.ToString & Sep & DbCartes.Fields("Gauche").Value.ToString & Sep & DbCartes.Fields("Droite").Value.ToString & Sep & DbCartes.Fields("Haut").Value.ToString & Sep & DbCartes.Fields("Bas").Value.ToString)
+                    My.Computer.FileSystem.CopyFile(RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepCartes & DbCartes.Fields("NomImg").Value.ToString & ExtImages)
                     DbCartes.Close()
                 Next
             End If
@@ -349,9 +349,9 @@ Friend Class FenExports
                 StatusBar.Items(0).Text = Msg(189)
                 StatusBar.Refresh()
                 Dim DbSite As Recordset
-                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", False)
+                Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires" & ExtImpExp, False)
                 FichierSitesPri.NewLine = vbCrLf ' Mono
-                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", False)
+                Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires" & ExtImpExp, False)
                 FichierSitesSec.NewLine = vbCrLf ' Mono
                 ProgressBar.Maximum = ListeSites.SelectedItems.Count
                 ProgressBar.Value = 0
@@ -368,10 +368,10 @@ Friend Class FenExports
                     ' SitePri = 0 puts the site in the primary file and any other value in the
                     ' secondary file. ExportSiteReq splits sites by the same test.
                     If Val(DbSite.Fields("SitePri").Value) = 0 Then
-                        FichierSitesPri.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+                        FichierSitesPri.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
                         NbrSitesPrim += 1
                     Else
-                        FichierSitesSec.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+                        FichierSitesSec.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
                         NbrSitesSec += 1
                     End If
                     DbSite.Close()
@@ -383,9 +383,9 @@ Friend Class FenExports
         ' A site file that the choice above did not write is still created, empty, when either
         ' "sites" box is ticked. ExporteSite reads both files before appending and needs them.
         If ChkSitesImages.CheckState = CheckState.Checked Or ChkSitesPhases.CheckState = CheckState.Checked Then
-            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesPrimaires.exp", True)
+            Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesPrimaires" & ExtImpExp, True)
             FichierSitesPri.Close()
-            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\SitesSecondaires.exp", True)
+            Dim FichierSitesSec As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\SitesSecondaires" & ExtImpExp, True)
             FichierSitesSec.Close()
         End If
     End Sub
@@ -411,17 +411,17 @@ Friend Class FenExports
         ExportSiteReq = DbSite.RecordCount()
         ProgressBar.Maximum = ExportSiteReq
         ProgressBar.Value = 0
-        Dim FichierSitesPri As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\" & NomFich & ".exp", False)
-        FichierSitesPri.NewLine = vbCrLf ' Mono
+        Dim FichierSites As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\" & NomFich & ExtImpExp, False)
+        FichierSites.NewLine = vbCrLf ' Mono
         Do Until DbSite.EOF()
             ProgressBar.Value += 1
             StatusBar.Items(2).Text = NomSiteComplet(DbSite)
             StatusBar.Refresh()
-            FichierSitesPri.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+            FichierSites.WriteLine(DbSite.Fields("Nom").Value.ToString & NomSite(CInt(DbSite.Fields("SitePri").Value), 3) & DbSite.Fields("Type").Value.ToString & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
             DbSite.MoveNext()
         Loop
         DbSite.Close()
-        FichierSitesPri.Close()
+        FichierSites.Close()
     End Function
 
     ' Images
@@ -429,7 +429,7 @@ Friend Class FenExports
         If OptImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(160)
             StatusBar.Refresh()
-            Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\Images.exp", False)
+            Dim FichierImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\Images" & ExtImpExp, False)
             FichierImages.NewLine = vbCrLf ' Mono
             Dim DbImages As Recordset
             Dim NbrImages As Integer
@@ -441,10 +441,10 @@ Friend Class FenExports
                 ProgressBar.Value = 0
                 Do Until DbImages.EOF()
                     ProgressBar.Value += 1
-                    StatusBar.Items(2).Text = (DbImages.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
+                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & Sep & DbImages.Fields("XC").Value.ToString & Sep & DbImages.Fields("YC").Value.ToString & Sep & DbImages.Fields("X").Value.ToString & Sep & DbImages.Fields("Y").Value.ToString & Sep & DbImages.Fields("Phase").Value.ToString & Sep & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & Sep & DbImages.Fields("Remarque").Value.ToString & Sep & DbImages.Fields("EchXA").Value.ToString & Sep & DbImages.Fields("EchXB").Value.ToString & Sep & DbImages.Fields("EchY").Value.ToString & Sep & DbImages.Fields("EchLong").Value.ToString)
+                    My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbImages.MoveNext()
                 Loop
                 DbImages.Close()
@@ -468,10 +468,10 @@ Friend Class FenExports
                     DbImages.Open("Select * From Images Where Num = " & Mid(ListeImages.SelectedItems.Item(I).ToString, ListeImages.SelectedItems.Item(I).ToString.Length - 4), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     ProgressBar.Value = I
-                    StatusBar.Items(2).Text = (DbImages.Fields("NomImg").Value.ToString)
+                    StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                     StatusBar.Refresh()
-                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                    My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", True)
+                    FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & Sep & DbImages.Fields("XC").Value.ToString & Sep & DbImages.Fields("YC").Value.ToString & Sep & DbImages.Fields("X").Value.ToString & Sep & DbImages.Fields("Y").Value.ToString & Sep & DbImages.Fields("Phase").Value.ToString & Sep & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & Sep & DbImages.Fields("Remarque").Value.ToString & Sep & DbImages.Fields("EchXA").Value.ToString & Sep & DbImages.Fields("EchXB").Value.ToString & Sep & DbImages.Fields("EchY").Value.ToString & Sep & DbImages.Fields("EchLong").Value.ToString)
+                    My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, True)
                     DbImages.Close()
                 Next I
             End If
@@ -489,10 +489,10 @@ Friend Class FenExports
                     ProgressBar.Value = 0
                     Do Until DbImages.EOF
                         ProgressBar.Value += 1
-                        StatusBar.Items(2).Text = (DbImages.Fields("NomImg").Value.ToString)
+                        StatusBar.Items(2).Text = DbImages.Fields("NomImg").Value.ToString
                         StatusBar.Refresh()
-                        FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & "²" & DbImages.Fields("XC").Value.ToString & "²" & DbImages.Fields("YC").Value.ToString & "²" & DbImages.Fields("X").Value.ToString & "²" & DbImages.Fields("Y").Value.ToString & "²" & DbImages.Fields("Phase").Value.ToString & "²" & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & "²" & DbImages.Fields("Remarque").Value.ToString & "²" & DbImages.Fields("EchXA").Value.ToString & "²" & DbImages.Fields("EchXB").Value.ToString & "²" & DbImages.Fields("EchY").Value.ToString & "²" & DbImages.Fields("EchLong").Value.ToString)
-                        My.Computer.FileSystem.CopyFile("Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg", "ImpExp\" & NomExport.Text & "\Images\" & DbImages.Fields("NomImg").Value.ToString & ".jpg")
+                        FichierImages.WriteLine(DbImages.Fields("NomImg").Value.ToString & Sep & DbImages.Fields("XC").Value.ToString & Sep & DbImages.Fields("YC").Value.ToString & Sep & DbImages.Fields("X").Value.ToString & Sep & DbImages.Fields("Y").Value.ToString & Sep & DbImages.Fields("Phase").Value.ToString & Sep & NomAuteur(CInt(DbImages.Fields("Auteur").Value), 2) & Sep & DbImages.Fields("Remarque").Value.ToString & Sep & DbImages.Fields("EchXA").Value.ToString & Sep & DbImages.Fields("EchXB").Value.ToString & Sep & DbImages.Fields("EchY").Value.ToString & Sep & DbImages.Fields("EchLong").Value.ToString)
+                        My.Computer.FileSystem.CopyFile(RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages, RepImpExp & NomExport.Text & "\" & RepImages & DbImages.Fields("NomImg").Value.ToString & ExtImages)
                         DbImages.MoveNext()
                     Loop
                     DbImages.Close()
@@ -505,21 +505,21 @@ Friend Class FenExports
 
     ' TxtImages
     Private Sub ExportTxtImages()
-        Dim NbrImages As Integer = 0
+        Dim NbrTextes As Integer = 0
         If OptTxtImagesRien.Checked = False Then
             StatusBar.Items(0).Text = Msg(174) & " / " & Msg(160)
             StatusBar.Refresh()
-            Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & "\TextesImages.exp", False)
+            Dim FichierTxtImages As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & "\TextesImages" & ExtImpExp, False)
             FichierTxtImages.NewLine = vbCrLf ' Mono
             ' "All" exports every row of the ListeImagesParSite query, whatever is chosen in the
             ' image section.
-            If OptTxtImagesTous.Checked = True Then NbrImages = TraitementExportTxtImages("ListeImagesParSite", FichierTxtImages)
+            If OptTxtImagesTous.Checked = True Then NbrTextes = TraitementExportTxtImages("ListeImagesParSite", FichierTxtImages)
             If OptTxtImagesImg.Checked = True Then
                 ' Only images chosen in the image section (all or selection) have their texts
                 ' exported. With "none" there, no image texts are written.
                 If OptImagesSel.Checked = True Or OptImagesTous.Checked = True Then
                     For I As Integer = 0 To ListeImages.SelectedItems.Count - 1
-                        NbrImages += TraitementExportTxtImages("Select * From ListeImagesParSite Where NumImg = " & Mid(ListeImages.SelectedItems.Item(I).ToString, ListeImages.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
+                        NbrTextes += TraitementExportTxtImages("Select * From ListeImagesParSite Where NumImg = " & Mid(ListeImages.SelectedItems.Item(I).ToString, ListeImages.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
                     Next
                 End If
                 ' With the by-author option, texts are picked by author number instead of image
@@ -529,12 +529,12 @@ Friend Class FenExports
                         ' Here the last five characters are taken. With the 50-space padding that
                         ' is two spaces and the three-digit author number, which still reads as a
                         ' number in the query.
-                        NbrImages += TraitementExportTxtImages("Select * From ListeImagesParSite Where Auteur = " & Mid(ListeAuteurs.SelectedItems.Item(I).ToString, ListeAuteurs.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
+                        NbrTextes += TraitementExportTxtImages("Select * From ListeImagesParSite Where Auteur = " & Mid(ListeAuteurs.SelectedItems.Item(I).ToString, ListeAuteurs.SelectedItems.Item(I).ToString.Length - 4), FichierTxtImages)
                     Next
                 End If
             End If
             FichierTxtImages.Close()
-            FenRapport.Rapport.Text &= Msg(174) & " / " & Msg(160) & vbTab & NbrImages & vbCrLf
+            FenRapport.Rapport.Text &= Msg(174) & " / " & Msg(160) & vbTab & NbrTextes & vbCrLf
         End If
     End Sub
 
@@ -545,9 +545,9 @@ Friend Class FenExports
         ProgressBar.Value = 0
         Do While DbTxt.EOF = False
             ProgressBar.Value += 1
-            StatusBar.Items(2).Text = (DbTxt.Fields("NomImg").Value.ToString)
+            StatusBar.Items(2).Text = DbTxt.Fields("NomImg").Value.ToString
             StatusBar.Refresh()
-            Fich.WriteLine(DbTxt.Fields("NomImg").Value.ToString & "²" & DbTxt.Fields("Nom").Value.ToString & NomSite(CInt(DbTxt.Fields("SitePri").Value), 3) & DbTxt.Fields("Type").Value.ToString & "²" & DbTxt.Fields("CoordX").Value.ToString & "²" & DbTxt.Fields("CoordY").Value.ToString)
+            Fich.WriteLine(DbTxt.Fields("NomImg").Value.ToString & Sep & DbTxt.Fields("Nom").Value.ToString & NomSite(CInt(DbTxt.Fields("SitePri").Value), 3) & DbTxt.Fields("Type").Value.ToString & Sep & DbTxt.Fields("CoordX").Value.ToString & Sep & DbTxt.Fields("CoordY").Value.ToString)
             ' Each site referred to by an image text is appended to the site files unless already
             ' present.
             If ChkSitesImages.CheckState = CheckState.Checked Then ExporteSite(CInt(DbTxt.Fields("Site").Value))
@@ -575,7 +575,7 @@ Friend Class FenExports
         ' not written twice, whether it came from ExportSites or from an earlier text. The file
         ' must already exist. ExportSites always creates both site files first when a sites box is
         ' ticked, which is why it runs before the two text exports.
-        Dim Tableau() As String = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & NomExport.Text & F & ".exp"), vbCrLf)
+        Dim Tableau() As String = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & NomExport.Text & F & ExtImpExp), vbCrLf)
         For I As Integer = 0 To Tableau.Length - 1
             If C = Mid(Tableau(I), 1, C.Length) Then
                 Trouve = True
@@ -583,9 +583,9 @@ Friend Class FenExports
             End If
         Next
         If Trouve = False Then
-            Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter("ImpExp\" & NomExport.Text & F & ".exp", True)
+            Dim FSite As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(RepImpExp & NomExport.Text & F & ExtImpExp, True)
             FSite.NewLine = vbCrLf ' Mono
-            FSite.WriteLine(C & "²" & DbSite.Fields("CoordX").Value.ToString & "²" & DbSite.Fields("CoordY").Value.ToString & "²" & DbSite.Fields("Taille").Value.ToString & "²" & DbSite.Fields("AffType").Value.ToString & "²" & DbSite.Fields("Article").Value.ToString)
+            FSite.WriteLine(C & Sep & DbSite.Fields("CoordX").Value.ToString & Sep & DbSite.Fields("CoordY").Value.ToString & Sep & DbSite.Fields("Taille").Value.ToString & Sep & DbSite.Fields("AffType").Value.ToString & Sep & DbSite.Fields("Article").Value.ToString)
             FSite.Close()
             ' Sites added here count in the same totals that BtnExport_Click reports after all
             ' exports, so those report lines include sites pulled in by texts.
@@ -689,7 +689,7 @@ Friend Class FenExports
         ToolTip.SetToolTip(BtnTous, Msg(332))
         ' All export paths are relative ("ImpExp\..."), so they resolve against the current
         ' directory shown here.
-        TxtDossierImpExp.Text = CurDir() & "\ImpExp\"
+        TxtDossierImpExp.Text = CurDir() & "\" & RepImpExp
         ToolTip.SetToolTip(TxtDossierImpExp, Msg(336))
 
         ' Listes
@@ -735,7 +735,7 @@ Friend Class FenExports
         ' Auteurs
         DbInit.Open("Auteurs", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until DbInit.EOF()
-            ListeAuteurs.Items.Add(DbInit.Fields("Nom").Value.ToString & Chr(32) & Mid(DbInit.Fields("Prenom").Value.ToString, 1, 1) & Space(50) & Format(DbInit.Fields("Num").Value, "000"))
+            ListeAuteurs.Items.Add(DbInit.Fields("Nom").Value.ToString & " " & Mid(DbInit.Fields("Prenom").Value.ToString, 1, 1) & Space(50) & Format(DbInit.Fields("Num").Value, "000"))
             DbInit.MoveNext()
         Loop
         DbInit.Close()

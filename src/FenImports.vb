@@ -21,7 +21,7 @@ Friend Class FenImports
 		
 		Compression()
 		
-		My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName & ".mdb", "Recup\" & My.Application.Info.AssemblyName & ".mdb", True)
+		My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName & ".mdb", RepRecup & My.Application.Info.AssemblyName & ".mdb", True)
 		DB.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.AssemblyName & ".mdb")
 		
 		NbrAut = 0
@@ -39,7 +39,7 @@ Friend Class FenImports
 		NbrTPS = 0
 		
 		FenRapport.Text = Msg(242)
-		FenRapport.Rapport.Text = Msg(418) & " Recup\" & My.Application.Info.AssemblyName & ".mdb" & vbCrLf & vbCrLf
+		FenRapport.Rapport.Text = Msg(418) & " " & RepRecup & My.Application.Info.AssemblyName & ".mdb" & vbCrLf & vbCrLf
 		
 		If ChkMessages.CheckState = System.Windows.Forms.CheckState.Checked Then ImportMessages()
 		
@@ -69,22 +69,22 @@ Friend Class FenImports
 		If NbrSS + NbrSPA + NbrSPM + NbrSSM + NbrSSA + NbrSSI > 0 Then
 			TxtRapport.Text = TxtRapport.Text & Msg(189) & vbCrLf
 			If NbrSS > 0 Then TxtRapport.Text = TxtRapport.Text & Esp & NbrSS & vbTab & Msg(271) & vbCrLf
-			If NbrSPA + NbrSPM > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(248) & vbCrLf & "      " & NbrSPM & vbTab & Msg(269) & vbCrLf & "      " & NbrSPA & vbTab & Msg(270) & vbCrLf
-			If NbrSSM + NbrSSA + NbrSSI > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(249) & vbCrLf & "      " & NbrSSM & vbTab & Msg(269) & vbCrLf & "      " & NbrSSA & vbTab & Msg(270) & vbCrLf & "      " & NbrSSI & vbTab & Msg(272) & vbCrLf & vbCrLf
+			If NbrSPA + NbrSPM > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(248) & vbCrLf & Esp & NbrSPM & vbTab & Msg(269) & vbCrLf & Esp & NbrSPA & vbTab & Msg(270) & vbCrLf
+			If NbrSSM + NbrSSA + NbrSSI > 0 Then TxtRapport.Text = TxtRapport.Text & "  " & Msg(249) & vbCrLf & Esp & NbrSSM & vbTab & Msg(269) & vbCrLf & Esp & NbrSSA & vbTab & Msg(270) & vbCrLf & Esp & NbrSSI & vbTab & Msg(272) & vbCrLf & vbCrLf
 		End If
-		If NbrAut > 0 Then TxtRapport.Text = TxtRapport.Text & Msg(157) & vbCrLf & "      " & NbrAut & vbTab & Msg(270) & vbCrLf & vbCrLf
+		If NbrAut > 0 Then TxtRapport.Text = TxtRapport.Text & Msg(157) & vbCrLf & Esp & NbrAut & vbTab & Msg(270) & vbCrLf & vbCrLf
 		
 		ImpStatusBar.Items(0).text = Msg(267)
 		ImpStatusBar.Items(2).text = ""
 		Refresh()
 		ProgressBar.Maximum = 3
-		TxtRapport.Text = TxtRapport.Text & Msg(268) & " Recup\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Msg(268) & " " & RepRecup & vbCrLf
 		ProgressBar.Value = 0
-		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg("Phases\", "Phases") & vbTab & "Phases\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg(RepPhases, "Phases") & vbTab & RepPhases & vbCrLf
 		ProgressBar.Value = 1
-		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg("Cartes\", "Cartes") & vbTab & "Cartes\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg(RepCartes, "Cartes") & vbTab & RepCartes & vbCrLf
 		ProgressBar.Value = 2
-		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg("Images\", "Images") & vbTab & "Images\" & vbCrLf
+		TxtRapport.Text = TxtRapport.Text & Esp & NettoyeImg(RepImages, "Images") & vbTab & RepImages & vbCrLf
 		ProgressBar.Value = 3
 		
 		ImpStatusBar.Items(0).text = Msg(259)
@@ -124,7 +124,7 @@ Friend Class FenImports
 			End If
 		End If
 		
-		SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages.exp"), vbCrLf)
+		SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages" & ExtImpExp), vbCrLf)
 		For iLib = 0 To SrcLibMsg.Length - 2
 			LibMsg = SrcLibMsg(iLib)
 			If TrouveEnListe(ListeLangues, LibMsg) Then
@@ -137,10 +137,10 @@ Friend Class FenImports
 				Else
 					TxtRapport.Text = TxtRapport.Text & vbTab & LibMsg & vbTab & Msg(269) & vbCrLf
 				End If
-				SrcMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages_" & LibMsg & ".exp"), vbCrLf)
+				SrcMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages_" & LibMsg & ExtImpExp), vbCrLf)
 				RecMsg.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                For NumF = 0 To SrcMsg.Length - 2
-                    RecMsg.Fields(LibMsg).Value = SrcMsg(NumF)
+                For i = 0 To SrcMsg.Length - 2
+                    RecMsg.Fields(LibMsg).Value = SrcMsg(i)
 					RecMsg.Update()
 					RecMsg.MoveNext()
 				Next 
@@ -159,7 +159,7 @@ Friend Class FenImports
 		FenConfig.FenConfigInit()
 	End Sub
 
-    Private Sub Liste2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeLangues.SelectedIndexChanged
+    Private Sub ListeLangues_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeLangues.SelectedIndexChanged
         If ListeLangues.SelectedItems.Count > 0 Then
             ChkDelMessages.Enabled = True
         Else
@@ -199,11 +199,11 @@ Friend Class FenImports
 		ImpStatusBar.Items(0).text = Msg(44)
 		DB.Execute("Delete * From Parametres")
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Parametres.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Parametres" & ExtImpExp), vbCrLf)
 			NbrEnr = SrcExport.Length - 1
 			ProgressBar.Maximum = NbrEnr
 			For i = 0 To NbrEnr - 1
-				Parametre = Split(SrcExport(i), "²")
+				Parametre = Split(SrcExport(i), Sep)
 				ImpStatusBar.Items(2).text = Parametre(0)
 				ProgressBar.Value = i
 				Refresh()
@@ -222,7 +222,7 @@ Friend Class FenImports
 		
 		LectureParam()
 		With FenRapport
-            .Rapport.Text = .Rapport.Text & Msg(44) & vbCrLf & "      " & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Msg(44) & vbCrLf & Esp & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
 		End With
 	End Sub
 	
@@ -235,11 +235,11 @@ Friend Class FenImports
         ImpStatusBar.Items(0).text = Msg(317)
         DB.Execute("Delete * From Icones")
         Try
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Icones.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Icones" & ExtImpExp), vbCrLf)
             NbrEnr = SrcExport.Length - 1
             ProgressBar.Maximum = NbrEnr
             For i = 0 To NbrEnr - 1
-                Icone = Split(SrcExport(i), "²")
+                Icone = Split(SrcExport(i), Sep)
                 ImpStatusBar.Items(2).text = Icone(0)
                 ProgressBar.Value = i
                 Refresh()
@@ -258,7 +258,7 @@ Friend Class FenImports
         LectureIcones()
         FenPrincipal.OrgaFenPrincipal()
         With FenRapport
-            .Rapport.Text = .Rapport.Text & Msg(317) & vbCrLf & "      " & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Msg(317) & vbCrLf & Esp & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
         End With
     End Sub
 
@@ -270,21 +270,21 @@ Friend Class FenImports
 
 		ImpStatusBar.Items(0).text = Msg(195)
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Phases.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases" & ExtImpExp), vbCrLf)
 			NbrEnr = 0
 			ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
-                Phase = Split(SrcExport(i), "²")
-                If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier("Phases\", Phase(1) & ".jpg") Then
+                Phase = Split(SrcExport(i), Sep)
+                If TrouveEnListe(ListePhases, Format(CInt(Phase(0)), "00") & " " & Phase(1)) AndAlso DansDossier(RepPhases, Phase(1) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Phase(1)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile("ImpExp\" & LstExports.Text & "\Phases\" & Phase(1) & ".jpg", "Phases\" & Phase(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepPhases & Phase(1) & ExtImages, RepPhases & Phase(1) & ExtImages, True)
                         NbrEnr = NbrEnr + 1
                     Catch excep As Exception
-                        MsgBox("Phases\" & Phase(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepPhases & Phase(1) & ExtImages & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
                     RecImp.Open("Select * From Phases Where Jour = " & CInt(Phase(0)), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     RecImp.Fields("NomImg").Value = Phase(1)
@@ -309,7 +309,7 @@ Friend Class FenImports
 		End Try
 
 		With FenRapport
-			.Rapport.Text = .Rapport.Text & Msg(195) & vbCrLf & "      " & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
+			.Rapport.Text = .Rapport.Text & Msg(195) & vbCrLf & Esp & NbrEnr & " " & Msg(269) & vbCrLf & vbCrLf
 		End With
 	End Sub
 	
@@ -326,7 +326,7 @@ Friend Class FenImports
             If MsgBox(Msg(260), MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 ImpStatusBar.Items(2).text = Msg(338)
                 Refresh()
-                NombreJpg = SupprimeJpg("Cartes", "Cartes\")
+                NombreJpg = SupprimeJpg("Cartes", RepCartes)
                 DB.Execute("Delete * From Cartes")
             End If
         End If
@@ -335,20 +335,20 @@ Friend Class FenImports
         NbrModif = 0
         Try
             RecImp = New ADODB.Recordset
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Cartes.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
-                Carte = Split(SrcExport(i), "²")
+                Carte = Split(SrcExport(i), Sep)
                 NumCarte = CInt(Carte(0))
-                If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier("Cartes\", Carte(1) & ".jpg") Then
+                If TrouveEnListe(ListeCartes, Format(NumCarte, "00") & " " & Carte(1)) AndAlso DansDossier(RepCartes, Carte(1) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Carte(1)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
 					Try
-                        My.Computer.FileSystem.CopyFile("ImpExp\" & LstExports.Text & "\Cartes\" & Carte(1) & ".jpg", "Cartes\" & Carte(1) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepCartes & Carte(1) & ExtImages, RepCartes & Carte(1) & ExtImages, True)
 					Catch excep As Exception 
-                        MsgBox("Cartes\" & Carte(1) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepCartes & Carte(1) & ExtImages & " - " & excep.Message, MsgBoxStyle.OkOnly)
 					End Try
                     RecImp.Open("Select * From Cartes Where Num = " & NumCarte, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If RecImp.RecordCount = 0 Then
@@ -418,13 +418,13 @@ Friend Class FenImports
 		NbrSPA = 0
 		NbrSPM = 0
 		Try
-			If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\SitesPrimaires.exp") Then ' Mono
+			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesPrimaires" & ExtImpExp) Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(248)
-				SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\SitesPrimaires.exp"), vbCrLf)
+				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesPrimaires" & ExtImpExp), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
 				For i = 0 To SrcExport.Length - 2
 					ProgressBar.Value = i
-					Site = Split(SrcExport(i), "²")
+					Site = Split(SrcExport(i), Sep)
 					If Val(Site(0)) > 0 Then
 						NomSite = Msg(CInt(Site(0)))
 					Else
@@ -458,14 +458,14 @@ Friend Class FenImports
 			NbrSSA = 0
 			NbrSSM = 0
 			NbrSSI = 0
-			If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\SitesSecondaires.exp") Then ' Mono
+			If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\SitesSecondaires" & ExtImpExp) Then ' Mono
 				ImpStatusBar.Items(0).text = Msg(189) & "  " & Msg(249)
 				ImpStatusBar.Items(1).text = ""
-				SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\SitesSecondaires.exp"), vbCrLf)
+				SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\SitesSecondaires" & ExtImpExp), vbCrLf)
 				ProgressBar.Maximum = SrcExport.Length
                 For i = 0 To SrcExport.Length - 2
                     ProgressBar.Value = i
-                    Site = Split(SrcExport(i), "²")
+                    Site = Split(SrcExport(i), Sep)
                     If Val(Site(0)) > 0 Then
                         NomSite = Msg(CInt(Site(0)))
                     Else
@@ -526,7 +526,7 @@ Friend Class FenImports
         Dim Image() As String
         Dim RecImp As New ADODB.Recordset
         Dim SrcExport() As String
-        Dim NombreJpg, A3, A4 As Integer
+        Dim NombreJpg, NbrAjout, NbrModif As Integer
 
         ImpStatusBar.Items(0).text = Msg(160)
 
@@ -534,7 +534,7 @@ Friend Class FenImports
             If MsgBox(Msg(263) & vbCrLf & Msg(265), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ImpStatusBar.Items(2).text = Msg(338)
                 Refresh()
-                NombreJpg = SupprimeJpg("Images", "Images\")
+                NombreJpg = SupprimeJpg("Images", RepImages)
                 If NbrTIS = 0 Then
                     RecImp.Open("TextesImages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     NbrTIS = RecImp.RecordCount
@@ -545,31 +545,31 @@ Friend Class FenImports
             End If
         End If
 
-        A3 = 0
-        A4 = 0
+        NbrAjout = 0
+        NbrModif = 0
         Try
-            SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Images.exp"), vbCrLf)
+            SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images" & ExtImpExp), vbCrLf)
             ProgressBar.Maximum = SrcExport.Length
             For i = 0 To SrcExport.Length - 2
-                Image = Split(SrcExport(i), "²")
-                If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier("Images\", Image(0) & ".jpg") Then
+                Image = Split(SrcExport(i), Sep)
+                If TrouveEnListe(ListeImages, Image(0)) AndAlso DansDossier(RepImages, Image(0) & ExtImages) Then
                     ImpStatusBar.Items(2).text = Image(0)
                     ProgressBar.Value = i
                     Refresh()
                     'copier le fichier
                     Try
-                        My.Computer.FileSystem.CopyFile("ImpExp\" & LstExports.Text & "\Images\" & Image(0) & ".jpg", "Images\" & Image(0) & ".jpg", True)
+                        My.Computer.FileSystem.CopyFile(RepImpExp & LstExports.Text & "\" & RepImages & Image(0) & ExtImages, RepImages & Image(0) & ExtImages, True)
                     Catch excep As Exception
-                        MsgBox("Images\" & Image(0) & ".jpg" & " - " & excep.Message, MsgBoxStyle.OkOnly)
+                        MsgBox(RepImages & Image(0) & ExtImages & " - " & excep.Message, MsgBoxStyle.OkOnly)
                     End Try
                     RecImp.Open("Select * From Images Where NomImg = '" & Replace(Image(0), "'", "''") & "'", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If RecImp.RecordCount = 0 Then
                         RecImp.AddNew()
                         RecImp.Fields("Num").Value = RecLibre("Images")
                         RecImp.Fields("NomImg").Value = Image(0)
-                        A3 += 1
+                        NbrAjout += 1
                     Else
-                        A4 = A4 + 1
+                        NbrModif = NbrModif + 1
                     End If
                     RecImp.Fields("XC").Value = Image(1)
                     RecImp.Fields("YC").Value = Image(2)
@@ -597,8 +597,8 @@ Friend Class FenImports
         With FenRapport
             .Rapport.Text = .Rapport.Text & Msg(160) & vbCrLf
             .Rapport.Text = .Rapport.Text & Esp & NombreJpg & vbTab & Msg(271) & vbCrLf
-            .Rapport.Text = .Rapport.Text & Esp & A4 & vbTab & Msg(269) & vbCrLf
-            .Rapport.Text = .Rapport.Text & Esp & A3 & vbTab & Msg(270) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Esp & NbrModif & vbTab & Msg(269) & vbCrLf
+            .Rapport.Text = .Rapport.Text & Esp & NbrAjout & vbTab & Msg(270) & vbCrLf & vbCrLf
         End With
     End Sub
 	
@@ -623,11 +623,11 @@ Friend Class FenImports
 		
 		NbrTPI = 0
 		NbrTPA = 0
-		SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\TextesPhases.exp"), vbCrLf)
+		SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesPhases" & ExtImpExp), vbCrLf)
 
         ProgressBar.Maximum = SrcExport.Length
         For i = 0 To SrcExport.Length - 2
-            Site = Split(SrcExport(i), "²")
+            Site = Split(SrcExport(i), Sep)
             ImpStatusBar.Items(2).text = Site(0)
             ProgressBar.Value = i
             Refresh()
@@ -671,7 +671,7 @@ Friend Class FenImports
 		Dim SitePri As Integer
 		Dim NumImg, SiteA As Integer
 		Dim SrcExport() As String
-        Dim A4 As Integer
+        Dim NbrTII As Integer
         Dim j As Integer
 		Dim RecImp As New ADODB.Recordset
 		
@@ -688,13 +688,13 @@ Friend Class FenImports
 			End If
 		End If
 		
-		A4 = 0
+		NbrTII = 0
 		Try
-			SrcExport = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\TextesImages.exp"), vbCrLf)
+			SrcExport = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\TextesImages" & ExtImpExp), vbCrLf)
 
             ProgressBar.Maximum = SrcExport.Length
             For j = 0 To SrcExport.Length - 2
-                Site = Split(SrcExport(j), "²")
+                Site = Split(SrcExport(j), Sep)
                 ImpStatusBar.Items(2).text = Site(0)
                 ProgressBar.Value = j
                 Refresh()
@@ -707,7 +707,7 @@ Friend Class FenImports
                 RecImp.Close()
 
                 If NumImg = 0 Then
-                    A4 = A4 + 1
+                    NbrTII = NbrTII + 1
                 Else
                     If Site(2) = "0" Then
                         SiteA = CherchePrim(Site(1), Site(4))
@@ -716,7 +716,7 @@ Friend Class FenImports
                         SiteA = ChercheSecond(Site(1), SitePri, CInt(Site(4)))
                     End If
                     If SiteA = 0 Then
-                        A4 = A4 + 1
+                        NbrTII = NbrTII + 1
                     Else
                         MaJTexteImage(NumImg, SiteA, CInt(Site(5)), CInt(Site(6)))
                     End If
@@ -731,7 +731,7 @@ Friend Class FenImports
             .Rapport.Text = .Rapport.Text & Esp & NbrTIS & vbTab & Msg(271) & vbCrLf
             .Rapport.Text = .Rapport.Text & Esp & NbrTIM & vbTab & Msg(269) & vbCrLf
             .Rapport.Text = .Rapport.Text & Esp & NbrTIA & vbTab & Msg(270) & vbCrLf
-            .Rapport.Text = .Rapport.Text & Esp & A4 & vbTab & Msg(272) & vbCrLf & vbCrLf
+            .Rapport.Text = .Rapport.Text & Esp & NbrTII & vbTab & Msg(272) & vbCrLf & vbCrLf
         End With
     End Sub
 
@@ -798,8 +798,8 @@ Friend Class FenImports
 		
 		ListeLangues.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Messages.exp") Then ' Mono
-			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Messages.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Messages" & ExtImpExp) Then ' Mono
+			SrcLibMsg = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Messages" & ExtImpExp), vbCrLf)
             For i = 0 To SrcLibMsg.Length - 2
                 ListeLangues.Items.Add(SrcLibMsg(i))
             Next
@@ -816,10 +816,10 @@ Friend Class FenImports
 		
 		ListePhases.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Phases.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Phases.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Phases" & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Phases" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Phase = Split(SrcRead(i), "²")
+                Phase = Split(SrcRead(i), Sep)
                 ListePhases.Items.Add(Format(CInt(Phase(0)), "00") & " " & Phase(1))
             Next
             For i = ListePhases.Items.Count - 1 To 0 Step -1
@@ -835,10 +835,10 @@ Friend Class FenImports
 		
 		ListeCartes.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Cartes.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Cartes.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Cartes" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Carte = Split(SrcRead(i), "²")
+                Carte = Split(SrcRead(i), Sep)
                 ListeCartes.Items.Add(Format(CInt(Carte(0)), "00") & " " & Carte(1))
             Next
             For i = ListeCartes.Items.Count - 1 To 0 Step -1
@@ -854,10 +854,10 @@ Friend Class FenImports
 		
 		ListeImages.Items.Clear()
 		
-		If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Images.exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & "\Images.exp"), vbCrLf)
+		If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\Images" & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & "\Images" & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Image = Split(SrcRead(i), "²")
+                Image = Split(SrcRead(i), Sep)
                 ListeImages.Items.Add(Image(0))
             Next
             For i = ListeImages.Items.Count - 1 To 0 Step -1
@@ -882,10 +882,10 @@ Friend Class FenImports
         Dim SrcRead() As String
         Dim NomSite, TypePrim As String
         
-        If My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & FichSites & ".exp") Then ' Mono
-            SrcRead = Split(My.Computer.FileSystem.ReadAllText("ImpExp\" & LstExports.Text & FichSites & ".exp"), vbCrLf)
+        If My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & FichSites & ExtImpExp) Then ' Mono
+            SrcRead = Split(My.Computer.FileSystem.ReadAllText(RepImpExp & LstExports.Text & FichSites & ExtImpExp), vbCrLf)
             For i = 0 To SrcRead.Length - 2
-                Site = Split(SrcRead(i), "²")
+                Site = Split(SrcRead(i), Sep)
                 TypePrim = Site(0)
                 If Val(TypePrim) <> 0 Then TypePrim = Msg(CInt(TypePrim))
                 NomSite = Site(1)
@@ -987,7 +987,7 @@ Friend Class FenImports
 		ToolTip.SetToolTip(LstExports, Msg(252))
         TxtExports.Text = Msg(252)
 		
-		TxtDossierImpExp.Text = CurDir() & "\ImpExp\"
+		TxtDossierImpExp.Text = CurDir() & "\" & RepImpExp
 		ToolTip.SetToolTip(TxtDossierImpExp, Msg(336))
 		ToolTip.SetToolTip(BtnOk, Msg(274))
 		BtnImport.text = Msg(242)
@@ -1029,8 +1029,8 @@ Friend Class FenImports
 		TxtTxtImages.text = Msg(174) & "/" & Msg(160)
 		TxtSites.text = Msg(189)
 		
-		For i = 0 To My.Computer.FileSystem.GetDirectories("ImpExp\").Count - 1
-			LstExports.Items.Add(My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetDirectories("ImpExp\")(i)))
+		For i = 0 To My.Computer.FileSystem.GetDirectories(RepImpExp).Count - 1
+			LstExports.Items.Add(My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetDirectories(RepImpExp)(i)))
 		Next 
 		If LstExports.Items.Count > 0 Then
 			LstExports.Text = LstExports.Items(0).ToString
@@ -1043,7 +1043,6 @@ Friend Class FenImports
 	Private Sub LstExports_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstExports.SelectedIndexChanged
 		Dim SrcExport As String
 		Dim FbExport As IO.StreamReader
-		Dim ValCar1 As String
 		
 		TxtDate.Text = ""
 		BtnImport.Enabled = False
@@ -1094,12 +1093,12 @@ Friend Class FenImports
 		TxtListe.text = ""
 		
 		' Mono's FileExists misses a relative path with only \ separators: given from the current folder.
-		If Not My.Computer.FileSystem.FileExists(CurDir() & "\ImpExp\" & LstExports.Text & "\Export.exp") Then
+		If Not My.Computer.FileSystem.FileExists(CurDir() & "\" & RepImpExp & LstExports.Text & "\" & NomImpExp & ExtImpExp) Then
 			MsgBox(Msg(255), MsgBoxStyle.Critical)
 		Else
-			FbExport = My.Computer.FileSystem.OpenTextFileReader("ImpExp\" & LstExports.Text & "\Export.exp")
+			FbExport = My.Computer.FileSystem.OpenTextFileReader(RepImpExp & LstExports.Text & "\" & NomImpExp & ExtImpExp)
 			SrcExport = FbExport.ReadLine
-			If FbExport.ReadLine <> "V.3.0" Then 
+			If FbExport.ReadLine <> VersionImpExp Then 
 				TxtDate.Text = Msg(337)
 				MsgBox(Msg(337), MsgBoxStyle.Critical)
 				FbExport.Close()
@@ -1115,8 +1114,7 @@ Friend Class FenImports
 			ChkMessages.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelMessages.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnMessages.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-			Select Case ValCar1
+			Select Case Mid(SrcExport, 1, 1)
 				Case "1"
 					DefMessages.text = Msg(244)
 				Case "2"
@@ -1129,8 +1127,7 @@ Friend Class FenImports
 			SrcExport = FbExport.ReadLine
 			SrcExport = FbExport.ReadLine
 			ChkParam.Enabled = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefParam.text = Msg(244)
                 Case "2"
@@ -1143,8 +1140,7 @@ Friend Class FenImports
 			ChargeListePhases()
 			ChkPhases.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			BtnPhases.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefPhases.text = Msg(244)
                 Case "2"
@@ -1158,8 +1154,7 @@ Friend Class FenImports
 			SrcExport = FbExport.ReadLine
 			ChkTxtPhases.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelTxtPhases.Enabled = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefTxtPhases.text = Msg(244)
                     SrcExport = FbExport.ReadLine
@@ -1176,8 +1171,7 @@ Friend Class FenImports
 			ChkCartes.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelCartes.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnCartes.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefCartes.text = Msg(244)
                 Case "2"
@@ -1194,8 +1188,7 @@ Friend Class FenImports
 			ChkImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnImages.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefImages.text = Msg(244)
                 Case "2"
@@ -1212,8 +1205,7 @@ Friend Class FenImports
 			SrcExport = FbExport.ReadLine
 			ChkTxtImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelTxtImages.Enabled = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefTxtImages.text = Msg(244)
                     SrcExport = FbExport.ReadLine
@@ -1235,8 +1227,7 @@ Friend Class FenImports
 			ChkSites.Enabled = Mid(SrcExport, 1, 1) <> "1"
 			ChkDelSites.Enabled = Mid(SrcExport, 1, 1) <> "1"
             BtnSites.Visible = Mid(SrcExport, 1, 1) <> "1"
-            ValCar1 = Mid(SrcExport, 1, 1)
-            Select Case ValCar1
+            Select Case Mid(SrcExport, 1, 1)
                 Case "1"
                     DefSites.text = Msg(244)
                 Case "2"
@@ -1292,7 +1283,7 @@ Friend Class FenImports
         Rec.Open(Table, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do While Not Rec.EOF
             Try
-                My.Computer.FileSystem.MoveFile(Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", "Recup\" & Rep & Rec.Fields("NomImg").Value.ToString & ".jpg", True)
+                My.Computer.FileSystem.MoveFile(Rep & Rec.Fields("NomImg").Value.ToString & ExtImages, RepRecup & Rep & Rec.Fields("NomImg").Value.ToString & ExtImages, True)
                 SupprimeJpg = SupprimeJpg + 1
             Catch
             End Try
