@@ -20,7 +20,7 @@ Partial Class FenMessages
     Public WithEvents BtnCreer As System.Windows.Forms.Button
     Public WithEvents BtnRechercher As System.Windows.Forms.Button
     Public WithEvents LstNum As System.Windows.Forms.HScrollBar
-    Public WithEvents XXX As System.Windows.Forms.ColumnHeader
+    Public WithEvents Vide As System.Windows.Forms.ColumnHeader
     Public WithEvents Langage As System.Windows.Forms.ColumnHeader
     Public WithEvents TexteMessage As System.Windows.Forms.ColumnHeader
     Public WithEvents Messages As System.Windows.Forms.ListView
@@ -39,7 +39,7 @@ Partial Class FenMessages
         Me.BtnRechercher = New System.Windows.Forms.Button()
         Me.LstNum = New System.Windows.Forms.HScrollBar()
         Me.Messages = New System.Windows.Forms.ListView()
-        Me.XXX = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.Vide = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Langage = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.TexteMessage = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.BtnModifier = New System.Windows.Forms.Button()
@@ -92,7 +92,7 @@ Partial Class FenMessages
         'Messages
         '
         Me.Messages.BackColor = System.Drawing.SystemColors.Window
-        Me.Messages.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.XXX, Me.Langage, Me.TexteMessage})
+        Me.Messages.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.Vide, Me.Langage, Me.TexteMessage})
         Me.Messages.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Messages.FullRowSelect = True
         Me.Messages.HideSelection = False
@@ -104,10 +104,10 @@ Partial Class FenMessages
         Me.Messages.UseCompatibleStateImageBehavior = False
         Me.Messages.View = System.Windows.Forms.View.Details
         '
-        'XXX
+        'Vide
         '
-        Me.XXX.Text = "xxx"
-        Me.XXX.Width = 0
+        Me.Vide.Text = "xxx"
+        Me.Vide.Width = 0
         '
         'Langage
         '
