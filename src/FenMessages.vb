@@ -39,15 +39,15 @@ Friend Class FenMessages
         Me.Close() : Me.Dispose()
     End Sub
     Private Sub BtnModifier_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnModifier.Click
-        Dim J, K, A As Integer
+        Dim J, K, NbAjouts As Integer
         Dim RM As New ADODB.Recordset
 
         ' Digits after the 8-character prefix give how many rows to add; 0 becomes 1.
         If Mid$(Me.Texte.Text, 1, 8).ToLower = "$$$ajout" Then
-            A = Val(Mid$(Me.Texte.Text, 9, Texte.Text.Length))
-            If A = 0 Then A = 1
+            NbAjouts = Val(Mid$(Me.Texte.Text, 9, Texte.Text.Length))
+            If NbAjouts = 0 Then NbAjouts = 1
             RM.Open("Messages", DB, 3, 3)
-            For J = 1 To A
+            For J = 1 To NbAjouts
                 RM.AddNew()
                 ' New numbers continue after the current last one, assuming Num runs without gaps
                 ' from 1.
@@ -59,8 +59,8 @@ Friend Class FenMessages
                 RM.Update()
             Next
             RM.Close()
-            ' Keeps the reachable top equal to the new count: old top 50 plus A = 3 gives 53.
-            LstNum.Maximum = LstNum.Maximum - LstNum.LargeChange + 1 + A + LstNum.LargeChange - 1
+            ' Keeps the reachable top equal to the new count: old top 50 plus NbAjouts = 3 gives 53.
+            LstNum.Maximum = LstNum.Maximum - LstNum.LargeChange + 1 + NbAjouts + LstNum.LargeChange - 1
             LstNum.Value = LstNum.Maximum - LstNum.LargeChange + 1
         Else
             Me.Messages.FocusedItem.SubItems(2).Text = Me.Texte.Text
