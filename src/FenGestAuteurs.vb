@@ -36,7 +36,7 @@ Partial Friend Class FenGestAuteurs
 			Req = UtiliseAuteur("Phases", Auteurs.FocusedItem.SubItems(1).Text)
 		End If
 		If Req <> "" Then 
-			MsgBox(Msg(171) & Chr(13) & Chr(10) & Msg(151) & " " & Msg(40) & " " & Req & ".jpg", MsgBoxStyle.Exclamation)
+			MsgBox(Msg(171) & Chr(13) & Chr(10) & Msg(151) & " " & Msg(40) & " " & Req & ExtImages, MsgBoxStyle.Exclamation)
 		Else
 			Dim Reponse As ADODB.Recordset
 			Reponse = New ADODB.Recordset
