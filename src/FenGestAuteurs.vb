@@ -25,18 +25,18 @@ Partial Friend Class FenGestAuteurs
 	
 	
 	Private Sub BtnSupprimer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSupprimer.Click
-		Dim Req As String
+		Dim NomImg As String
 		
 		' SubItems(1) holds the author number in a zero-width column, so it never shows in the
 		' list.
-		Req = UtiliseAuteur("Images", Auteurs.FocusedItem.SubItems(1).Text)
+		NomImg = UtiliseAuteur("Images", Auteurs.FocusedItem.SubItems(1).Text)
 		' Phases are only checked when no image uses the author, so the message names at most one
 		' image.
-		If Req = "" Then
-			Req = UtiliseAuteur("Phases", Auteurs.FocusedItem.SubItems(1).Text)
+		If NomImg = "" Then
+			NomImg = UtiliseAuteur("Phases", Auteurs.FocusedItem.SubItems(1).Text)
 		End If
-		If Req <> "" Then 
-			MsgBox(Msg(171) & Chr(13) & Chr(10) & Msg(151) & " " & Msg(40) & " " & Req & ExtImages, MsgBoxStyle.Exclamation)
+		If NomImg <> "" Then 
+			MsgBox(Msg(171) & Chr(13) & Chr(10) & Msg(151) & " " & Msg(40) & " " & NomImg & ExtImages, MsgBoxStyle.Exclamation)
 		Else
 			Dim Reponse As ADODB.Recordset
 			Reponse = New ADODB.Recordset
