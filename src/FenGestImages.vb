@@ -1,4 +1,3 @@
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Catalogue window: each ListView row mirrors one Images record, with column 0 holding its Num and
 ''' the zero-width columns holding values used for saving and sorting.
