@@ -1,6 +1,5 @@
 #Region "Imports"
 
-Imports System.Math
 Imports ADODB
 
 #End Region

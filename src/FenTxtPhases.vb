@@ -1,7 +1,3 @@
-#Region "Imports"
-Imports System.Windows.Forms
-#End Region
-
 Friend Class FenTxtPhases
 	Inherits System.Windows.Forms.Form
 
