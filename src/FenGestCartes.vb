@@ -19,7 +19,7 @@ Partial Friend Class FenGestCartes
 			ItemNewCarte.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, ""))
 			' LstCartes is filled only with *.jpg names, so the last four characters are the
 			' extension. SelectionCarte appends it again.
-			ItemNewCarte.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(".jpg"))))
+			ItemNewCarte.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(ExtImages))))
 			' Visible columns 3, 5, 7 and 9 hold the value followed by its direction label. Hidden
 			' width-0 columns 4, 6, 8 and 10 hold the value that is written to the database.
 			ItemNewCarte.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, FrmStr(XC.Text, 1) & LstXC.Text))
@@ -108,7 +108,7 @@ Partial Friend Class FenGestCartes
 		ItemModifCarte = ListeCartes.SelectedItems(0)
 		
 		With ItemModifCarte
-			.SubItems(2).Text = Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(".jpg"))
+			.SubItems(2).Text = Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(ExtImages))
 			.SubItems(3).Text = FrmStr(XC.Text, 1) & LstXC.Text
 			.SubItems(4).Text = FrmMsg(XC.Text, LstXC.Text, 61)
 			.SubItems(5).Text = FrmStr(YC.Text, 1) & LstYC.Text
@@ -247,8 +247,8 @@ Partial Friend Class FenGestCartes
 		With My.Computer.FileSystem
 			' GetFiles runs again on every pass. The relative "Cartes\" path is resolved against
 			' the current directory.
-			For I = 0 To .GetFiles("Cartes\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-				LstCartes.Items.Add(.GetName(.GetFiles("Cartes\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(I)))
+			For I = 0 To .GetFiles(RepCartes, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages).Count - 1
+				LstCartes.Items.Add(.GetName(.GetFiles(RepCartes, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages)(I)))
 			Next 
 		End With
 		
@@ -416,7 +416,7 @@ Partial Friend Class FenGestCartes
         ' CInt accepts the padded text, for example "007" gives 7.
         CarteAct.Num = CInt(ItemCarte.Text)
 
-        LstCartes.Text = ItemCarte.SubItems(2).Text & ".jpg"
+        LstCartes.Text = ItemCarte.SubItems(2).Text & ExtImages
         XC.Text = ControleDec(ItemCarte.SubItems(3).Text)
         ' Mid from the last position returns only the final character. This matches item 0 only
         ' when that label is a single character. Any other text selects item 1.
