@@ -77,7 +77,7 @@ Friend Class FenGestImages
                 NouveauRecord.Fields("Num").Value = NumMaxi
                 ' Strips the four characters of ".jpg"; LstImg lists only *.jpg files, and the
                 ' load step adds the suffix back.
-                NouveauRecord.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ".jpg".Length)
+                NouveauRecord.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
                 NouveauRecord.Fields("XC").Value = FrmDbl(.SubItems(3).Text)
                 NouveauRecord.Fields("YC").Value = FrmDbl(.SubItems(5).Text)
                 NouveauRecord.Fields("X").Value = FrmDbl(.SubItems(7).Text)
@@ -144,7 +144,7 @@ Friend Class FenGestImages
             RecordImg = New ADODB.Recordset
             ' The record is found by the Num held in column 0 of the row.
             RecordImg.Open("Select * from Images where Num = " & .Text, DB, 3, 3)
-            RecordImg.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ".jpg".Length)
+            RecordImg.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
             RecordImg.Fields("XC").Value = FrmDbl(.SubItems(3).Text)
             RecordImg.Fields("YC").Value = FrmDbl(.SubItems(5).Text)
             RecordImg.Fields("X").Value = FrmDbl(.SubItems(7).Text)
@@ -272,8 +272,8 @@ Friend Class FenGestImages
         With My.Computer.FileSystem             ' constitution de la liste des fichiers présents dans le répertoire Images
             ' The relative "Images\" folder is resolved against the current directory, and only
             ' its top level is listed.
-            For NumIm = 0 To .GetFiles("Images\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-                LstImg.Items.Add(.GetName(.GetFiles("Images\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Item(NumIm)))
+            For NumIm = 0 To .GetFiles(RepImages, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages).Count - 1
+                LstImg.Items.Add(.GetName(.GetFiles(RepImages, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages).Item(NumIm)))
             Next
         End With
         LstXC.Items.Clear()                    ' liste déroulante Est Ouest
@@ -299,7 +299,7 @@ Friend Class FenGestImages
                 .Text = RecImg.Fields("Num").Value.ToString
                 ' The name is stored without its extension, so ".jpg" is added back to match the
                 ' LstImg entries.
-                .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RecImg.Fields("NomImg").Value.ToString & ".jpg"))
+                .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RecImg.Fields("NomImg").Value.ToString & ExtImages))
                 .SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, FrmObj(RecImg.Fields("XC").Value, Msg(60), Msg(61))))
                 .SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, FrmStr(RecImg.Fields("XC").Value.ToString, 2)))
                 .SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, FrmObj(RecImg.Fields("YC").Value, Msg(58), Msg(59))))
