@@ -34,7 +34,7 @@ Friend Class FenGestPhases
             RecPhase.Open("Phases", DB, 3, 3)
             RecPhase.Find("Jour = " & CInt(.Text))
             ' Strips the four characters of ".jpg"; LstImg lists only *.jpg files.
-            RecPhase.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ".jpg".Length)
+            RecPhase.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
             RecPhase.Fields("Phase").Value = Val(.SubItems(2).Text)
             RecPhase.Fields("DiamLune").Value = Val(.SubItems(3).Text)
             RecPhase.Fields("MargeHaute").Value = Val(.SubItems(4).Text)
@@ -84,7 +84,7 @@ Friend Class FenGestPhases
         '
         LstImg.Items.Clear()                   ' liste déroulante des fichiers des phases
         With My.Computer.FileSystem             ' constitution de la liste des fichiers présents dans le répertoire Phases
-            For Each Fichier As String In .GetFiles("Phases\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")
+            For Each Fichier As String In .GetFiles(RepPhases, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages)
                 LstImg.Items.Add(.GetName(Fichier))
             Next
         End With
@@ -99,7 +99,7 @@ Friend Class FenGestPhases
                 .Text = Format(RecPha.Fields("Jour").Value, "00")
                 ' The name is stored without its extension, so ".jpg" is added back to match the
                 ' LstImg entries.
-                .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RecPha.Fields("NomImg").Value.ToString & ".jpg"))
+                .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RecPha.Fields("NomImg").Value.ToString & ExtImages))
                 .SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(RecPha.Fields("Phase").Value, "0") & " %"))
                 .SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(RecPha.Fields("DiamLune").Value, "00")))
                 .SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format(RecPha.Fields("MargeHaute").Value, "00")))
