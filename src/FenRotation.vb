@@ -76,7 +76,7 @@ Public Class FenRotation
         Dim Coin() As Point = {New Point(-X, -Y), New Point(X, -Y), New Point(-X, Y), New Point(X, Y)}
 
         ' transforme en coodonnées polaires
-        Angle = (Degre * 3.141592653589793) / 180
+        Angle = (Degre * Math.PI) / 180
         Dim valX As Integer
         Dim valY As Integer
         Dim DecX As Integer
