@@ -44,7 +44,7 @@ Public Class FenRotation
     ''' </summary>
     Private Sub BtnSauver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSauver.Click
         ' sauvegarde de l'original
-        My.Computer.FileSystem.CopyFile("Images\" & NomImg, "Recup\\Images\" & NomImg, True)
+        My.Computer.FileSystem.CopyFile(RepImages & NomImg, "Recup\\Images\" & NomImg, True)
         ' sauvegarde de la nouvelle image (Path.Combine pour Mono, dont Save ne traduit pas le "\")
         PictImage.Image.Save(IO.Path.Combine("Images", NomImg), Imaging.ImageFormat.Jpeg)
         Modif = False
@@ -156,7 +156,7 @@ Public Class FenRotation
     Private Sub ChargeImage()
         Try
             ' A copy: a picture read from a stream needs the stream as long as it lives.
-            Using FichierStream As New System.IO.FileStream("Images\" & NomImg, IO.FileMode.Open, IO.FileAccess.Read)
+            Using FichierStream As New System.IO.FileStream(RepImages & NomImg, IO.FileMode.Open, IO.FileAccess.Read)
                 PictImage.Image = New Bitmap(System.Drawing.Image.FromStream(FichierStream))
             End Using
             BtnSauver.Enabled = True
