@@ -21,7 +21,7 @@ Friend Class FenGestImages
     End Sub
 
     Private Sub BtnAjouter_Click(eventSender As Object, eventArgs As EventArgs) Handles BtnAjouter.Click
-        Dim NumMaxi, NumFic As Integer
+        Dim NumLibre, NumFic As Integer
         Dim NouveauRecord As ADODB.Recordset
 
         ' The row and the record are created only after the user confirms.
@@ -52,29 +52,29 @@ Friend Class FenGestImages
                 .SubItems.Insert(16, New ListViewItem.ListViewSubItem(Nothing, EY.Text))
                 .SubItems.Insert(17, New ListViewItem.ListViewSubItem(Nothing, ELong.Text & " " & Msg(62)))
                 ' affectation du numéro de l'image
-                NumMaxi = 0
+                NumLibre = 0
                 NumFic = 1
                 NouveauRecord = New ADODB.Recordset
                 NouveauRecord.Open("Images", DB, 3, 3)
                 ' Takes the first gap in the Num sequence, assuming records arrive in ascending
                 ' Num order; for Nums 1, 2, 4 the record 4 is read when NumFic is 3, so 3 is used.
-                Do Until (NouveauRecord.EOF = True) Or (NumMaxi <> 0)
-                    If Val(NouveauRecord.Fields("Num").Value) > NumFic Then NumMaxi = NumFic
+                Do Until (NouveauRecord.EOF = True) Or (NumLibre <> 0)
+                    If Val(NouveauRecord.Fields("Num").Value) > NumFic Then NumLibre = NumFic
                     NumFic = NumFic + 1
                     NouveauRecord.MoveNext()
                 Loop
                 NouveauRecord.Close()
                 ' With no gap, NumFic ends one past the record count; for Nums 1, 2, 3 the new
                 ' number is 4.
-                If NumMaxi = 0 Then NumMaxi = NumFic
-                .Text = CStr(NumMaxi)
+                If NumLibre = 0 Then NumLibre = NumFic
+                .Text = CStr(NumLibre)
                 ' Assigning a new comparer re-sorts the list, so the new row moves to its sorted
                 ' place, its number included.
                 ListeImages.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeImages.Sorting)
                 ' inscription dans la base
                 NouveauRecord.Open("Images", DB, 3, 3)
                 NouveauRecord.AddNew()
-                NouveauRecord.Fields("Num").Value = NumMaxi
+                NouveauRecord.Fields("Num").Value = NumLibre
                 ' Strips the four characters of ".jpg"; LstImg lists only *.jpg files, and the
                 ' load step adds the suffix back.
                 NouveauRecord.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
@@ -98,7 +98,7 @@ Friend Class FenGestImages
             L.Focused = True
             ' The window title shows position, count, the hidden corner value and the number.
             Me.Text = Msg(16) & " - " & Str(ListeImages.FocusedItem.Index + 1) & " / " & Str(ListeImages.Items.Count) & " - " & ListeImages.FocusedItem.SubItems(7).Text & " " & ListeImages.FocusedItem.Text
-            AffichageNumImage(NumMaxi, False)       ' affichage de l'image
+            AffichageNumImage(NumLibre, False)      ' affichage de l'image
             ' Marks the data as changed today.
             DateMajData = Today
         End If
