@@ -7,7 +7,7 @@ Partial Friend Class FenGestCartes
 	Private Sub BtnAjouter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnAjouter.Click
 		
 		Dim ItemNewCarte As ListViewItem
-		Dim NumPosListCartes As Integer
+		Dim NumLibre As Integer
 		Dim numCarte As Integer
 		Dim RepCarte As Integer
         Dim RsCarte As ADODB.Recordset
@@ -36,7 +36,7 @@ Partial Friend Class FenGestCartes
 			ItemNewCarte.SubItems.Insert(12, New ListViewItem.ListViewSubItem(Nothing, FrmStr(Droite.Text, 4)))
 			ItemNewCarte.SubItems.Insert(13, New ListViewItem.ListViewSubItem(Nothing, FrmStr(Haut.Text, 4)))
 			ItemNewCarte.SubItems.Insert(14, New ListViewItem.ListViewSubItem(Nothing, FrmStr(Bas.Text, 4)))
-			NumPosListCartes = 0
+			NumLibre = 0
 			
 			numCarte = 1
 			RsCarte = New Recordset
@@ -44,8 +44,8 @@ Partial Friend Class FenGestCartes
             ' Finds the first gap in the Num sequence, assuming the table returns rows in
             ' ascending Num order. Example: Nums 1, 2, 4 stop at the third row with 3, because 4 >
             ' 3. Nums 1, 2, 3 leave the loop with numCarte = 4, and an empty table leaves it at 1.
-            Do Until RsCarte.EOF Or NumPosListCartes > 0
-                If Val(RsCarte.Fields("Num").Value) > numCarte Then NumPosListCartes = numCarte
+            Do Until RsCarte.EOF Or NumLibre > 0
+                If Val(RsCarte.Fields("Num").Value) > numCarte Then NumLibre = numCarte
                 numCarte = numCarte + 1
                 RsCarte.MoveNext()
             Loop
@@ -53,18 +53,18 @@ Partial Friend Class FenGestCartes
 			
 			' No gap was found, so numCarte is already one past the last row read, which is the
 			' next free number.
-			If NumPosListCartes = 0 Then
-				NumPosListCartes = numCarte
+			If NumLibre = 0 Then
+				NumLibre = numCarte
 			End If
 			' The row text is zero-padded, for example 7 gives "007", so text sorting on column 0
 			' matches numeric order. SubItems(1) keeps the plain number.
-			ItemNewCarte.Text = Format(NumPosListCartes, "000")
+			ItemNewCarte.Text = Format(NumLibre, "000")
 			
-			ItemNewCarte.SubItems.Item(1).Text = NumPosListCartes
+			ItemNewCarte.SubItems.Item(1).Text = NumLibre
 			'écriture dans la base des nouvelles données
             RsCarte.Open("Cartes", DB, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             RsCarte.AddNew()
-            RsCarte.Fields("Num").Value = NumPosListCartes
+            RsCarte.Fields("Num").Value = NumLibre
             RsCarte.Fields("NomImg").Value = ItemNewCarte.SubItems(2).Text
             RsCarte.Fields("XC").Value = FrmDbl(ItemNewCarte.SubItems(4).Text)
             RsCarte.Fields("YC").Value = FrmDbl(ItemNewCarte.SubItems(6).Text)
@@ -85,7 +85,7 @@ Partial Friend Class FenGestCartes
 			ItemNewCarte = Nothing
 			
 			'MAJ de CarteAct
-			CarteAct.Num = NumPosListCartes
+			CarteAct.Num = NumLibre
 			AffichageCarte()
 			
 			' Records that the data changed today.
