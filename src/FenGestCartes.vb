@@ -145,7 +145,7 @@ Partial Friend Class FenGestCartes
 	End Sub
 	Private Sub BtnSupprimer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSupprimer.Click
 		
-		Dim Rep2 As Integer
+		Dim RepCarte As Integer
 		
 		' Refuses to delete the only row, so the list is never emptied. The Load selection loop
 		' reads Items(0) without a count check.
@@ -154,8 +154,8 @@ Partial Friend Class FenGestCartes
 			Exit Sub
 		End If
 		
-		Rep2 = MsgBox(Msg(56) & " """ & ListeCartes.FocusedItem.SubItems(2).Text & """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-		If Rep2 = MsgBoxResult.Yes Then
+		RepCarte = MsgBox(Msg(56) & " """ & ListeCartes.FocusedItem.SubItems(2).Text & """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+		If RepCarte = MsgBoxResult.Yes Then
             ' The database row is deleted before the list row. Afterwards FocusedItem is whichever
             ' row took focus, and its plain number becomes CarteAct.
             DB.Execute("Delete From Cartes Where Num = " & CLng(Val(ListeCartes.FocusedItem.Text)))
