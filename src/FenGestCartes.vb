@@ -377,22 +377,22 @@ Partial Friend Class FenGestCartes
 	
 	
 	Private Sub ListeCartes_ColumnClick(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles ListeCartes.ColumnClick
-        Dim tmp As Integer
+        Dim IndTri As Integer
         Dim ColTrie As ColumnHeader
         ColTrie = ListeCartes.Columns.Item(eventArgs.Column)
         'si colTrie = colonne modif alors on tri sur la colonne à modifier
-        tmp = ColTrie.Index
-        Select Case tmp
+        IndTri = ColTrie.Index
+        Select Case IndTri
             Case 1
-                tmp = 0
+                IndTri = 0
             Case 3
-                tmp = 4
+                IndTri = 4
             Case 5
-                tmp = 6
+                IndTri = 6
             Case 7
-                tmp = 8
+                IndTri = 8
             Case 9
-                tmp = 10
+                IndTri = 10
         End Select
         ' The direction flips on every click, even when a different column is clicked.
         If ListeCartes.Sorting = SortOrder.Ascending Then
@@ -402,7 +402,7 @@ Partial Friend Class FenGestCartes
         End If
 
         ' Crée une instance IComparer et attribue-lui la propriété ListViewItemSorter
-        ListeCartes.ListViewItemSorter = New ListViewItemComparer(tmp, ListeCartes.Sorting)
+        ListeCartes.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeCartes.Sorting)
 
 	End Sub
 	
