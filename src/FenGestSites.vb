@@ -218,37 +218,36 @@ Friend Class FenGestSites
 
     Private Sub BtnSupprimer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSupprimer.Click
         Dim Ret As Integer
-        Dim Liste As System.Windows.Forms.ListView : Liste = ListeSites
         Dim R As New ADODB.Recordset
 
         ' A click beside the rows leaves none selected, and nothing to delete.
-        If Liste.SelectedItems.Count = 0 Then Exit Sub
+        If ListeSites.SelectedItems.Count = 0 Then Exit Sub
         ' A static cursor lets RecordCount give the number of child sites; a forward-only cursor
         ' would report -1.
-        R.Open("Select * from Sites where SitePri = " & Val(Liste.SelectedItems(0).SubItems.Item(10).Text), Db,
+        R.Open("Select * from Sites where SitePri = " & Val(ListeSites.SelectedItems(0).SubItems.Item(10).Text), Db,
                ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Ret = R.RecordCount
         R.Close()
 
         ' Deletion is refused when the site has images (sub-item 13) or is the parent of another
         ' site.
-        If Val(Liste.SelectedItems(0).SubItems.Item(13).Text) > 0 Or Ret > 0 Then
+        If Val(ListeSites.SelectedItems(0).SubItems.Item(13).Text) > 0 Or Ret > 0 Then
             Ret = MsgBox(Msg(194), MsgBoxStyle.Exclamation)
         Else
             Ret = MsgBox(Msg(56) + " """ + Nom.Text + """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If Ret = MsgBoxResult.Yes Then
 
                 ' The same Recordset is reopened on the single record with this Num.
-                R.Open("Select * from Sites where Num = " & Val(Liste.SelectedItems(0).SubItems.Item(10).Text), Db,
+                R.Open("Select * from Sites where Num = " & Val(ListeSites.SelectedItems(0).SubItems.Item(10).Text), Db,
                        ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 R.Delete()
                 R.Close()
                 ' Son texte de phase disparaît avec lui (FenTxtPhases ne sait pas lire un site absent).
                 Db.Execute("Delete From TextesPhases Where NumSite Not In (Select Num From Sites)")
 
-                ListeSites.Items.RemoveAt(Liste.SelectedItems(0).Index)
-                Liste.Items(0).Selected = True
-                Liste.Items(0).Focused = True
+                ListeSites.Items.RemoveAt(ListeSites.SelectedItems(0).Index)
+                ListeSites.Items(0).Selected = True
+                ListeSites.Items(0).Focused = True
 
                 ' The parent list is rebuilt before the site is shown, which sets its parent.
                 MajListeSitesPri()
@@ -258,7 +257,6 @@ Friend Class FenGestSites
                 DateMajData = Today
             End If
         End If
-        Liste = Nothing
     End Sub
 
     Private Sub BtnOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnOk.Click
