@@ -63,7 +63,7 @@ Public Class FenRotation
         Dim X As Integer
         Dim Y As Integer
         Dim i As Integer
-        Dim Angle As Double
+        Dim AngleRad As Double
 
         ChargeImage()
         ' A picture that could not be read has its message, and nothing is rotated.
@@ -76,7 +76,7 @@ Public Class FenRotation
         Dim Coin() As Point = {New Point(-X, -Y), New Point(X, -Y), New Point(-X, Y), New Point(X, Y)}
 
         ' transforme en coodonnées polaires
-        Angle = (Degre * Math.PI) / 180
+        AngleRad = (Degre * Math.PI) / 180
         Dim valX As Integer
         Dim valY As Integer
         Dim DecX As Integer
@@ -86,8 +86,8 @@ Public Class FenRotation
             valX = Coin(i).X
             valY = Coin(i).Y
 
-            Coin(i).X = CInt(valX * Math.Cos(Angle) + valY * Math.Sin(Angle))
-            Coin(i).Y = CInt(-valX * Math.Sin(Angle) + valY * Math.Cos(Angle))
+            Coin(i).X = CInt(valX * Math.Cos(AngleRad) + valY * Math.Sin(AngleRad))
+            Coin(i).Y = CInt(-valX * Math.Sin(AngleRad) + valY * Math.Cos(AngleRad))
         Next
         ' recherche des coordonnés du coin haut gauche
         DecX = Coin(0).X
