@@ -7,7 +7,7 @@ Partial Friend Class FenGestCartes
 	Private Sub BtnAjouter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnAjouter.Click
 		
 		Dim ItemNewCarte As ListViewItem
-		Dim NumPosListCartes As Integer
+		Dim NumLibre As Integer
 		Dim numCarte As Integer
 		Dim RepCarte As Integer
         Dim RsCarte As ADODB.Recordset
@@ -19,7 +19,7 @@ Partial Friend Class FenGestCartes
 			ItemNewCarte.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, ""))
 			' LstCartes is filled only with *.jpg names, so the last four characters are the
 			' extension. SelectionCarte appends it again.
-			ItemNewCarte.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(".jpg"))))
+			ItemNewCarte.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(ExtImages))))
 			' Visible columns 3, 5, 7 and 9 hold the value followed by its direction label. Hidden
 			' width-0 columns 4, 6, 8 and 10 hold the value that is written to the database.
 			ItemNewCarte.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, FrmStr(XC.Text, 1) & LstXC.Text))
@@ -36,7 +36,7 @@ Partial Friend Class FenGestCartes
 			ItemNewCarte.SubItems.Insert(12, New ListViewItem.ListViewSubItem(Nothing, FrmStr(Droite.Text, 4)))
 			ItemNewCarte.SubItems.Insert(13, New ListViewItem.ListViewSubItem(Nothing, FrmStr(Haut.Text, 4)))
 			ItemNewCarte.SubItems.Insert(14, New ListViewItem.ListViewSubItem(Nothing, FrmStr(Bas.Text, 4)))
-			NumPosListCartes = 0
+			NumLibre = 0
 			
 			numCarte = 1
 			RsCarte = New Recordset
@@ -44,8 +44,8 @@ Partial Friend Class FenGestCartes
             ' Finds the first gap in the Num sequence, assuming the table returns rows in
             ' ascending Num order. Example: Nums 1, 2, 4 stop at the third row with 3, because 4 >
             ' 3. Nums 1, 2, 3 leave the loop with numCarte = 4, and an empty table leaves it at 1.
-            Do Until RsCarte.EOF Or NumPosListCartes > 0
-                If Val(RsCarte.Fields("Num").Value) > numCarte Then NumPosListCartes = numCarte
+            Do Until RsCarte.EOF Or NumLibre > 0
+                If Val(RsCarte.Fields("Num").Value) > numCarte Then NumLibre = numCarte
                 numCarte = numCarte + 1
                 RsCarte.MoveNext()
             Loop
@@ -53,18 +53,18 @@ Partial Friend Class FenGestCartes
 			
 			' No gap was found, so numCarte is already one past the last row read, which is the
 			' next free number.
-			If NumPosListCartes = 0 Then
-				NumPosListCartes = numCarte
+			If NumLibre = 0 Then
+				NumLibre = numCarte
 			End If
 			' The row text is zero-padded, for example 7 gives "007", so text sorting on column 0
 			' matches numeric order. SubItems(1) keeps the plain number.
-			ItemNewCarte.Text = Format(NumPosListCartes, "000")
+			ItemNewCarte.Text = Format(NumLibre, "000")
 			
-			ItemNewCarte.SubItems.Item(1).Text = NumPosListCartes
+			ItemNewCarte.SubItems.Item(1).Text = NumLibre
 			'écriture dans la base des nouvelles données
             RsCarte.Open("Cartes", DB, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             RsCarte.AddNew()
-            RsCarte.Fields("Num").Value = NumPosListCartes
+            RsCarte.Fields("Num").Value = NumLibre
             RsCarte.Fields("NomImg").Value = ItemNewCarte.SubItems(2).Text
             RsCarte.Fields("XC").Value = FrmDbl(ItemNewCarte.SubItems(4).Text)
             RsCarte.Fields("YC").Value = FrmDbl(ItemNewCarte.SubItems(6).Text)
@@ -85,7 +85,7 @@ Partial Friend Class FenGestCartes
 			ItemNewCarte = Nothing
 			
 			'MAJ de CarteAct
-			CarteAct.Num = NumPosListCartes
+			CarteAct.Num = NumLibre
 			AffichageCarte()
 			
 			' Records that the data changed today.
@@ -108,7 +108,7 @@ Partial Friend Class FenGestCartes
 		ItemModifCarte = ListeCartes.SelectedItems(0)
 		
 		With ItemModifCarte
-			.SubItems(2).Text = Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(".jpg"))
+			.SubItems(2).Text = Mid(LstCartes.Text, 1, LstCartes.Text.Length - Len(ExtImages))
 			.SubItems(3).Text = FrmStr(XC.Text, 1) & LstXC.Text
 			.SubItems(4).Text = FrmMsg(XC.Text, LstXC.Text, 61)
 			.SubItems(5).Text = FrmStr(YC.Text, 1) & LstYC.Text
@@ -145,7 +145,7 @@ Partial Friend Class FenGestCartes
 	End Sub
 	Private Sub BtnSupprimer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSupprimer.Click
 		
-		Dim Rep2 As Integer
+		Dim RepCarte As Integer
 		
 		' Refuses to delete the only row, so the list is never emptied. The Load selection loop
 		' reads Items(0) without a count check.
@@ -154,8 +154,8 @@ Partial Friend Class FenGestCartes
 			Exit Sub
 		End If
 		
-		Rep2 = MsgBox(Msg(56) & " """ & ListeCartes.FocusedItem.SubItems(2).Text & """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-		If Rep2 = MsgBoxResult.Yes Then
+		RepCarte = MsgBox(Msg(56) & " """ & ListeCartes.FocusedItem.SubItems(2).Text & """ ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+		If RepCarte = MsgBoxResult.Yes Then
             ' The database row is deleted before the list row. Afterwards FocusedItem is whichever
             ' row took focus, and its plain number becomes CarteAct.
             DB.Execute("Delete From Cartes Where Num = " & CLng(Val(ListeCartes.FocusedItem.Text)))
@@ -247,8 +247,8 @@ Partial Friend Class FenGestCartes
 		With My.Computer.FileSystem
 			' GetFiles runs again on every pass. The relative "Cartes\" path is resolved against
 			' the current directory.
-			For I = 0 To .GetFiles("Cartes\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-				LstCartes.Items.Add(.GetName(.GetFiles("Cartes\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(I)))
+			For I = 0 To .GetFiles(RepCartes, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages).Count - 1
+				LstCartes.Items.Add(.GetName(.GetFiles(RepCartes, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages)(I)))
 			Next 
 		End With
 		
@@ -377,22 +377,22 @@ Partial Friend Class FenGestCartes
 	
 	
 	Private Sub ListeCartes_ColumnClick(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles ListeCartes.ColumnClick
-        Dim tmp As Integer
+        Dim IndTri As Integer
         Dim ColTrie As ColumnHeader
         ColTrie = ListeCartes.Columns.Item(eventArgs.Column)
         'si colTrie = colonne modif alors on tri sur la colonne à modifier
-        tmp = ColTrie.Index
-        Select Case tmp
+        IndTri = ColTrie.Index
+        Select Case IndTri
             Case 1
-                tmp = 0
+                IndTri = 0
             Case 3
-                tmp = 4
+                IndTri = 4
             Case 5
-                tmp = 6
+                IndTri = 6
             Case 7
-                tmp = 8
+                IndTri = 8
             Case 9
-                tmp = 10
+                IndTri = 10
         End Select
         ' The direction flips on every click, even when a different column is clicked.
         If ListeCartes.Sorting = SortOrder.Ascending Then
@@ -402,7 +402,7 @@ Partial Friend Class FenGestCartes
         End If
 
         ' Crée une instance IComparer et attribue-lui la propriété ListViewItemSorter
-        ListeCartes.ListViewItemSorter = New ListViewItemComparer(tmp, ListeCartes.Sorting)
+        ListeCartes.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeCartes.Sorting)
 
 	End Sub
 	
@@ -416,7 +416,7 @@ Partial Friend Class FenGestCartes
         ' CInt accepts the padded text, for example "007" gives 7.
         CarteAct.Num = CInt(ItemCarte.Text)
 
-        LstCartes.Text = ItemCarte.SubItems(2).Text & ".jpg"
+        LstCartes.Text = ItemCarte.SubItems(2).Text & ExtImages
         XC.Text = ControleDec(ItemCarte.SubItems(3).Text)
         ' Mid from the last position returns only the final character. This matches item 0 only
         ' when that label is a single character. Any other text selects item 1.

@@ -1,4 +1,3 @@
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Catalogue window: each ListView row mirrors one Images record, with column 0 holding its Num and
 ''' the zero-width columns holding values used for saving and sorting.
@@ -22,7 +21,7 @@ Friend Class FenGestImages
     End Sub
 
     Private Sub BtnAjouter_Click(eventSender As Object, eventArgs As EventArgs) Handles BtnAjouter.Click
-        Dim NumMaxi, NumFic As Integer
+        Dim NumLibre, NumFic As Integer
         Dim NouveauRecord As ADODB.Recordset
 
         ' The row and the record are created only after the user confirms.
@@ -53,32 +52,32 @@ Friend Class FenGestImages
                 .SubItems.Insert(16, New ListViewItem.ListViewSubItem(Nothing, EY.Text))
                 .SubItems.Insert(17, New ListViewItem.ListViewSubItem(Nothing, ELong.Text & " " & Msg(62)))
                 ' affectation du numéro de l'image
-                NumMaxi = 0
+                NumLibre = 0
                 NumFic = 1
                 NouveauRecord = New ADODB.Recordset
                 NouveauRecord.Open("Images", DB, 3, 3)
                 ' Takes the first gap in the Num sequence, assuming records arrive in ascending
                 ' Num order; for Nums 1, 2, 4 the record 4 is read when NumFic is 3, so 3 is used.
-                Do Until (NouveauRecord.EOF = True) Or (NumMaxi <> 0)
-                    If Val(NouveauRecord.Fields("Num").Value) > NumFic Then NumMaxi = NumFic
+                Do Until (NouveauRecord.EOF = True) Or (NumLibre <> 0)
+                    If Val(NouveauRecord.Fields("Num").Value) > NumFic Then NumLibre = NumFic
                     NumFic = NumFic + 1
                     NouveauRecord.MoveNext()
                 Loop
                 NouveauRecord.Close()
                 ' With no gap, NumFic ends one past the record count; for Nums 1, 2, 3 the new
                 ' number is 4.
-                If NumMaxi = 0 Then NumMaxi = NumFic
-                .Text = CStr(NumMaxi)
+                If NumLibre = 0 Then NumLibre = NumFic
+                .Text = CStr(NumLibre)
                 ' Assigning a new comparer re-sorts the list, so the new row moves to its sorted
                 ' place, its number included.
                 ListeImages.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeImages.Sorting)
                 ' inscription dans la base
                 NouveauRecord.Open("Images", DB, 3, 3)
                 NouveauRecord.AddNew()
-                NouveauRecord.Fields("Num").Value = NumMaxi
+                NouveauRecord.Fields("Num").Value = NumLibre
                 ' Strips the four characters of ".jpg"; LstImg lists only *.jpg files, and the
                 ' load step adds the suffix back.
-                NouveauRecord.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ".jpg".Length)
+                NouveauRecord.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
                 NouveauRecord.Fields("XC").Value = FrmDbl(.SubItems(3).Text)
                 NouveauRecord.Fields("YC").Value = FrmDbl(.SubItems(5).Text)
                 NouveauRecord.Fields("X").Value = FrmDbl(.SubItems(7).Text)
@@ -99,7 +98,7 @@ Friend Class FenGestImages
             L.Focused = True
             ' The window title shows position, count, the hidden corner value and the number.
             Me.Text = Msg(16) & " - " & Str(ListeImages.FocusedItem.Index + 1) & " / " & Str(ListeImages.Items.Count) & " - " & ListeImages.FocusedItem.SubItems(7).Text & " " & ListeImages.FocusedItem.Text
-            AffichageNumImage(NumMaxi, False)       ' affichage de l'image
+            AffichageNumImage(NumLibre, False)      ' affichage de l'image
             ' Marks the data as changed today.
             DateMajData = Today
         End If
@@ -145,7 +144,7 @@ Friend Class FenGestImages
             RecordImg = New ADODB.Recordset
             ' The record is found by the Num held in column 0 of the row.
             RecordImg.Open("Select * from Images where Num = " & .Text, DB, 3, 3)
-            RecordImg.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ".jpg".Length)
+            RecordImg.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
             RecordImg.Fields("XC").Value = FrmDbl(.SubItems(3).Text)
             RecordImg.Fields("YC").Value = FrmDbl(.SubItems(5).Text)
             RecordImg.Fields("X").Value = FrmDbl(.SubItems(7).Text)
@@ -273,8 +272,8 @@ Friend Class FenGestImages
         With My.Computer.FileSystem             ' constitution de la liste des fichiers présents dans le répertoire Images
             ' The relative "Images\" folder is resolved against the current directory, and only
             ' its top level is listed.
-            For NumIm = 0 To .GetFiles("Images\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-                LstImg.Items.Add(.GetName(.GetFiles("Images\", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Item(NumIm)))
+            For NumIm = 0 To .GetFiles(RepImages, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages).Count - 1
+                LstImg.Items.Add(.GetName(.GetFiles(RepImages, FileIO.SearchOption.SearchTopLevelOnly, "*" & ExtImages).Item(NumIm)))
             Next
         End With
         LstXC.Items.Clear()                    ' liste déroulante Est Ouest
@@ -300,7 +299,7 @@ Friend Class FenGestImages
                 .Text = RecImg.Fields("Num").Value.ToString
                 ' The name is stored without its extension, so ".jpg" is added back to match the
                 ' LstImg entries.
-                .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RecImg.Fields("NomImg").Value.ToString & ".jpg"))
+                .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RecImg.Fields("NomImg").Value.ToString & ExtImages))
                 .SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, FrmObj(RecImg.Fields("XC").Value, Msg(60), Msg(61))))
                 .SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, FrmStr(RecImg.Fields("XC").Value.ToString, 2)))
                 .SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, FrmObj(RecImg.Fields("YC").Value, Msg(58), Msg(59))))

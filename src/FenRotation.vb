@@ -44,7 +44,7 @@ Public Class FenRotation
     ''' </summary>
     Private Sub BtnSauver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSauver.Click
         ' sauvegarde de l'original
-        My.Computer.FileSystem.CopyFile("Images\" & NomImg, "Recup\\Images\" & NomImg, True)
+        My.Computer.FileSystem.CopyFile(RepImages & NomImg, "Recup\\Images\" & NomImg, True)
         ' sauvegarde de la nouvelle image (Path.Combine pour Mono, dont Save ne traduit pas le "\")
         PictImage.Image.Save(IO.Path.Combine("Images", NomImg), Imaging.ImageFormat.Jpeg)
         Modif = False
@@ -63,7 +63,7 @@ Public Class FenRotation
         Dim X As Integer
         Dim Y As Integer
         Dim i As Integer
-        Dim Angle As Double
+        Dim AngleRad As Double
 
         ChargeImage()
         ' A picture that could not be read has its message, and nothing is rotated.
@@ -76,7 +76,7 @@ Public Class FenRotation
         Dim Coin() As Point = {New Point(-X, -Y), New Point(X, -Y), New Point(-X, Y), New Point(X, Y)}
 
         ' transforme en coodonnées polaires
-        Angle = (Degre * 3.141592653589793) / 180
+        AngleRad = (Degre * Math.PI) / 180
         Dim valX As Integer
         Dim valY As Integer
         Dim DecX As Integer
@@ -86,8 +86,8 @@ Public Class FenRotation
             valX = Coin(i).X
             valY = Coin(i).Y
 
-            Coin(i).X = CInt(valX * Math.Cos(Angle) + valY * Math.Sin(Angle))
-            Coin(i).Y = CInt(-valX * Math.Sin(Angle) + valY * Math.Cos(Angle))
+            Coin(i).X = CInt(valX * Math.Cos(AngleRad) + valY * Math.Sin(AngleRad))
+            Coin(i).Y = CInt(-valX * Math.Sin(AngleRad) + valY * Math.Cos(AngleRad))
         Next
         ' recherche des coordonnés du coin haut gauche
         DecX = Coin(0).X
@@ -156,7 +156,7 @@ Public Class FenRotation
     Private Sub ChargeImage()
         Try
             ' A copy: a picture read from a stream needs the stream as long as it lives.
-            Using FichierStream As New System.IO.FileStream("Images\" & NomImg, IO.FileMode.Open, IO.FileAccess.Read)
+            Using FichierStream As New System.IO.FileStream(RepImages & NomImg, IO.FileMode.Open, IO.FileAccess.Read)
                 PictImage.Image = New Bitmap(System.Drawing.Image.FromStream(FichierStream))
             End Using
             BtnSauver.Enabled = True
