@@ -54,7 +54,7 @@ Partial Friend Class FenVersion
         Process.Start("IExplore.exe", lblLien.Text)
     End Sub
 
-    Private Sub FenCartes_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FenVersion_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is on, so the form gets keys before its controls.
         ActionTouche(eventArgs, Name)
     End Sub
