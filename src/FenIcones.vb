@@ -11,7 +11,7 @@ Public Class FenIcones
     Private Sub Fen_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         BasFonctions.ActionTouche(eventArgs, Name)
     End Sub
-    Private Sub FenCouleurs_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FenIcones_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Left = BasStructures.FenIconesLeft : Top = BasStructures.FenIconesTop
         Text = BasStructures.Msg(316)
         ToolTip.Active = BasStructures.InfoBulles
