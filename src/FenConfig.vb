@@ -58,7 +58,7 @@ Friend Class FenConfig
                 ListeAuteurs.Items.Add(RsAut.Fields("Nom").Value.ToString & " " & RsAut.Fields("Prenom").Value.ToString & Space(50) & Format(RsAut.Fields("Num").Value, "00000"))
             Else
                 ' Number 0 is the catch-all entry. It shows Msg(228) instead of a name and matches
-                ' FiltreAuteur = 0 at 663.
+                ' FiltreAuteur = 0 below.
                 ListeAuteurs.Items.Add(Msg(228) & Space(50) & Format(RsAut.Fields("Num").Value, "00000"))
             End If
             RsAut.MoveNext()
@@ -66,7 +66,7 @@ Friend Class FenConfig
         RsAut.Close()
         If FiltreAuteur <> 0 Then
             ' On a DropDownList, setting Text selects only an item with exactly this text.
-            ' NomAuteur(…, 3) must produce the same name form as 653, or nothing is selected.
+            ' NomAuteur(…, 3) must produce the same name form as the Items.Add above, or nothing is selected.
             ListeAuteurs.Text = NomAuteur(FiltreAuteur, 3) & Space(50) & Format(FiltreAuteur, "00000")
         Else
             ListeAuteurs.Text = Msg(228) & Space(50) & "00000"
@@ -245,7 +245,7 @@ Friend Class FenConfig
         ToolTip.SetToolTip(LstModeMDI, Msg(188))
         ToolTip.SetToolTip(ChkLimitesFen, Msg(438))
         ChkLimitesFen.Text = Msg(437)
-        ' This flag makes the handler at 907 ignore the events raised while the list is refilled
+        ' This flag makes LstModeMDI_SelectedIndexChanged ignore the events raised while the list is refilled
         ' and preselected. Without it, every language change would overwrite ModeMDI and show the
         ' restart message.
         LstModeMDI.Tag = "PasMessage"
@@ -255,7 +255,7 @@ Friend Class FenConfig
         LstModeMDI.Items.Add(Msg(433))
         ' ModeMDI must be 0, 1 or 2, or Items.Item throws.
         LstModeMDI.Text = LstModeMDI.Items.Item(ModeMDI).ToString
-        ' The Tag must end up as a non-null string, because 907 calls Tag.ToString.
+        ' The Tag must end up as a non-null string, because LstModeMDI_SelectedIndexChanged calls Tag.ToString.
         LstModeMDI.Tag = ""
         ZoneCouverture.Text = Msg(183)
         BtnCouverture.Text = Msg(184)
@@ -291,7 +291,7 @@ Friend Class FenConfig
     Private Sub ListeAuteurs_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListeAuteurs.SelectedIndexChanged
         ' Every author entry ends with 50 spaces and a five-digit number, so the last six
         ' characters are a space plus the number. For example "...name" + 50 spaces + "00042"
-        ' gives " 00042", which becomes 42. Any change to the item format at 653, 655, 661 or 663
+        ' gives " 00042", which becomes 42. Any change to the item format in FenConfigInit
         ' must keep this suffix.
         FiltreAuteur = CInt(Mid(ListeAuteurs.Text, Len(ListeAuteurs.Text) - CShort(5)))
         ' With filtering on, the images window is hidden and the sites are reread so that both
@@ -313,7 +313,7 @@ Friend Class FenConfig
         If Langue <> ListeLangues.Text Then
             Langue = ListeLangues.Text
             ChangeLangue()
-            ' The pointer list holds translated texts that 883 compares against Msg, and the
+            ' The pointer list holds translated texts that ListePointeurs_SelectedIndexChanged compares against Msg, and the
             ' author list shows Msg(228). They must therefore be refilled after every language change.
             FenConfigInit()
         End If
