@@ -192,7 +192,7 @@ Friend Class FenConfig
     ''' <summary>
     ''' This runs on every value change, not on focus loss, so DateMajData is updated at once.
     ''' </summary>
-    Private Sub DefDateMajData_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefDateMajData.ValueChanged
+    Private Sub DefDateMajData_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefDateMajData.ValueChanged
         DateMajData = DefDateMajData.Value
     End Sub
     Public Sub InitMsgConfig()
