@@ -293,7 +293,7 @@ Friend Class FenConfig
         ' characters are a space plus the number. For example "...name" + 50 spaces + "00042"
         ' gives " 00042", which becomes 42. Any change to the item format in FenConfigInit
         ' must keep this suffix.
-        FiltreAuteur = CInt(Mid(ListeAuteurs.Text, Len(ListeAuteurs.Text) - CShort(5)))
+        FiltreAuteur = CInt(Mid(ListeAuteurs.Text, Len(ListeAuteurs.Text) - 5))
         ' With filtering on, the images window is hidden and the sites are reread so that both
         ' follow the new author. Otherwise only the main window's author tooltip changes.
         If FiltrageAuteur = True Then
