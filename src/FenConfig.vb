@@ -102,9 +102,9 @@ Friend Class FenConfig
         ' The wait cursor covers the three cleanups. The message then reports the count returned
         ' for each Recup subfolder.
         Cursor.Current = Cursors.WaitCursor
-        NbPhases = NettoyeImg("Phases\", "Phases")
-        NbCartes = NettoyeImg("Cartes\", "Cartes")
-        NbImages = NettoyeImg("Images\", "Images")
+        NbPhases = NettoyeImg(RepPhases, "Phases")
+        NbCartes = NettoyeImg(RepCartes, "Cartes")
+        NbImages = NettoyeImg(RepImages, "Images")
         Cursor.Current = Cursors.Default
         MsgBox(CStr(NbPhases) & " " & Msg(268) & " Recup\Phases\" & vbCrLf & CStr(NbCartes) & " " & Msg(268) & " Recup\Cartes\" & vbCrLf & CStr(NbImages) & " " & Msg(268) & " Recup\Images\", MsgBoxStyle.Exclamation, Msg(266))
     End Sub
