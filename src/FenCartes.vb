@@ -119,7 +119,7 @@ Partial Class FenCartes
 
     Sub PictCarte_Inversion()
         ' The image is reloaded from the Cartes folder by the map name before it is mirrored.
-        PictInversion(PictCarte, "Cartes\" & CarteAct.Nom & ".jpg")
+        PictInversion(PictCarte, RepCartes & CarteAct.Nom & ExtImages)
         RoseDesVents(Me, LibH, LibB, LibD, LibG)
     End Sub
 
