@@ -221,7 +221,7 @@ Partial Class FenCartes
     ''' <summary>
     ''' ShowDialog is modal and blocks this window until the information box closes.
     ''' </summary>
-    Private Sub MenuImageInformations_Click(sender As Object, e As EventArgs) Handles MenuEphemerides.Click
+    Private Sub MenuEphemerides_Click(sender As Object, e As EventArgs) Handles MenuEphemerides.Click
         FenEphemerides.ShowDialog()
     End Sub
 
@@ -229,11 +229,11 @@ Partial Class FenCartes
         FenPrincipal.MasquageFenCartes()
     End Sub
 
-    Private Sub MenuCouleursImages_Click(sender As Object, e As EventArgs) Handles MenuCouleursTextesImages.Click
+    Private Sub MenuCouleursTextesImages_Click(sender As Object, e As EventArgs) Handles MenuCouleursTextesImages.Click
         ChangeCouleur(CouleurTextesImages)
     End Sub
 
-    Private Sub MenuCouleursTextes_Click(sender As Object, e As EventArgs) Handles MenuCouleursTextesPhases.Click
+    Private Sub MenuCouleursTextesPhases_Click(sender As Object, e As EventArgs) Handles MenuCouleursTextesPhases.Click
         ChangeCouleur(CouleurTextesPhases)
     End Sub
 
@@ -257,11 +257,11 @@ Partial Class FenCartes
         ChangeCouleur(CouleurTourLune)
     End Sub
 
-    Private Sub MenuImageMiroirHorizontal_Click(sender As Object, e As EventArgs) Handles MenuMiroirHorizontal.Click
+    Private Sub MenuMiroirHorizontal_Click(sender As Object, e As EventArgs) Handles MenuMiroirHorizontal.Click
         FenPrincipal.InversionHorizontale()
     End Sub
 
-    Private Sub MenuImageMiroirVertical_Click(sender As Object, e As EventArgs) Handles MenuMiroirVertical.Click
+    Private Sub MenuMiroirVertical_Click(sender As Object, e As EventArgs) Handles MenuMiroirVertical.Click
         FenPrincipal.InversionVerticale()
     End Sub
 
