@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Public Class FenCouleurs
 
-    Dim Coul(0 To 9) As RadioButton
+    Dim Coul(0 To NbrCoul) As RadioButton
 
     Private Sub BtnOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnOk.Click
         ' Saved here so that Load reopens the window at the same place.
@@ -35,7 +35,7 @@ Public Class FenCouleurs
 
     Private Sub BtnPalette_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnPalette.Click
         Dim i As Integer
-        For i = 0 To 9
+        For i = 0 To NbrCoul
             If Coul(i).Checked Then Exit For
         Next
         ' Coul(i) is read right after the loop, so one button must be checked. C_0 starts checked
@@ -109,7 +109,7 @@ Public Class FenCouleurs
         ' BtnPalette_Click indexes it.
         Coul(0) = C_0 : Coul(1) = C_1 : Coul(2) = C_2 : Coul(3) = C_3 : Coul(4) = C_4
         Coul(5) = C_5 : Coul(6) = C_6 : Coul(7) = C_7 : Coul(8) = C_8 : Coul(9) = C_9
-        For i = 0 To 9
+        For i = 0 To NbrCoul
             ' Blank text keeps each radio button wide enough to show its BackColor as a colour
             ' bar.
             Coul(i).Text = "       "
