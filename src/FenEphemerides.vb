@@ -167,7 +167,7 @@ Partial Friend Class FenEphemerides
         ' A southern latitude is stored as negative, and the box shows only its size.
         If ListeNS.Text = Msg(59) Then Latitude = -CInt(InfLatitude.Text) Else Latitude = CInt(InfLatitude.Text)
         ' Degrees to radians, 180/π per radian: 45° gives about 0.785.
-        CurLat = Latitude / 57.2957795130823
+        CurLat = Latitude / DegRad
         Basics()
     End Sub
 
@@ -186,7 +186,7 @@ Partial Friend Class FenEphemerides
         If Val(InfLongitude.Text) > 180 Then InfLongitude.Text = "180"
         ' A western longitude is stored as negative.
         If ListeOE.Text = Msg(61) Then Longitude = -CInt(InfLongitude.Text) Else Longitude = CInt(InfLongitude.Text)
-        CurLong = Longitude / 57.2957795130823
+        CurLong = Longitude / DegRad
         Basics()
     End Sub
 
@@ -203,13 +203,13 @@ Partial Friend Class FenEphemerides
 
     Private Sub ListeOE_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListeOE.SelectedIndexChanged
         If ListeOE.Text = Msg(61) Then Longitude = -CInt(InfLongitude.Text) Else Longitude = CInt(InfLongitude.Text)
-        CurLong = Longitude / 57.2957795130823
+        CurLong = Longitude / DegRad
         Basics()
     End Sub
 
     Private Sub ListeNS_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListeNS.SelectedIndexChanged
         If ListeNS.Text = Msg(59) Then Latitude = -CInt(InfLatitude.Text) Else Latitude = CInt(InfLatitude.Text)
-        CurLat = Latitude / 57.2957795130823
+        CurLat = Latitude / DegRad
         Basics()
     End Sub
 End Class
