@@ -51,7 +51,7 @@ Partial Class FenEphemerides
 	Public WithEvents Txt_Date As System.Windows.Forms.Label
 	Public WithEvents Txt_Heure As System.Windows.Forms.Label
 	Public WithEvents Txt_Lat As System.Windows.Forms.Label
-	Public WithEvents Txt_Long2 As System.Windows.Forms.Label
+	Public WithEvents Txt_Lat2 As System.Windows.Forms.Label
 	Public WithEvents Txt_Long As System.Windows.Forms.Label
 	Public WithEvents Txt_Zone As System.Windows.Forms.Label
 	Public WithEvents CadreInfos As System.Windows.Forms.GroupBox
@@ -114,7 +114,7 @@ Partial Class FenEphemerides
 		Me.Txt_Date = New System.Windows.Forms.Label()
 		Me.Txt_Heure = New System.Windows.Forms.Label()
 		Me.Txt_Lat = New System.Windows.Forms.Label()
-		Me.Txt_Long2 = New System.Windows.Forms.Label()
+		Me.Txt_Lat2 = New System.Windows.Forms.Label()
 		Me.Txt_Long = New System.Windows.Forms.Label()
 		Me.Txt_Zone = New System.Windows.Forms.Label()
 		Me.Picture4 = New System.Windows.Forms.PictureBox()
@@ -391,7 +391,7 @@ Partial Class FenEphemerides
 		Me.CadreInfos.Controls.Add(Me.Txt_Date)
 		Me.CadreInfos.Controls.Add(Me.Txt_Heure)
 		Me.CadreInfos.Controls.Add(Me.Txt_Lat)
-		Me.CadreInfos.Controls.Add(Me.Txt_Long2)
+		Me.CadreInfos.Controls.Add(Me.Txt_Lat2)
 		Me.CadreInfos.Controls.Add(Me.Txt_Long)
 		Me.CadreInfos.Controls.Add(Me.Txt_Zone)
 		Me.CadreInfos.ForeColor = System.Drawing.SystemColors.ControlText
@@ -501,15 +501,15 @@ Partial Class FenEphemerides
 		Me.Txt_Lat.TabIndex = 4
 		Me.Txt_Lat.Text = "Label1"
 		Me.Txt_Lat.TextAlign = System.Drawing.ContentAlignment.TopCenter
-		Me.Txt_Long2.BackColor = System.Drawing.SystemColors.Control
-		Me.Txt_Long2.Cursor = System.Windows.Forms.Cursors.Default
-		Me.Txt_Long2.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Txt_Long2.Location = New System.Drawing.Point(224, 32)
-		Me.Txt_Long2.Name = "Txt_Long2"
-		Me.Txt_Long2.Size = New System.Drawing.Size(9, 17)
-		Me.Txt_Long2.TabIndex = 9
-		Me.Txt_Long2.Text = "°"
-		Me.Txt_Long2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+		Me.Txt_Lat2.BackColor = System.Drawing.SystemColors.Control
+		Me.Txt_Lat2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Txt_Lat2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Txt_Lat2.Location = New System.Drawing.Point(224, 32)
+		Me.Txt_Lat2.Name = "Txt_Lat2"
+		Me.Txt_Lat2.Size = New System.Drawing.Size(9, 17)
+		Me.Txt_Lat2.TabIndex = 9
+		Me.Txt_Lat2.Text = "°"
+		Me.Txt_Lat2.TextAlign = System.Drawing.ContentAlignment.TopCenter
 		Me.Txt_Long.BackColor = System.Drawing.SystemColors.Control
 		Me.Txt_Long.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Txt_Long.ForeColor = System.Drawing.SystemColors.ControlText
