@@ -79,7 +79,7 @@ Friend Class FenPrincipal
     FenVersion.ShowDialog()
   End Sub
 
-  Public Sub BtnInfos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnEphemerides.Click
+  Public Sub BtnEphemerides_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnEphemerides.Click
     FenEphemerides.ShowDialog()
   End Sub
 
@@ -233,7 +233,7 @@ Friend Class FenPrincipal
 
   End Sub
 
-  Private Sub BtnCouleursTextesCartes_Click(sender As Object, e As System.EventArgs) Handles BtnCouleurTextesImages.Click
+  Private Sub BtnCouleursTextesImages_Click(sender As Object, e As System.EventArgs) Handles BtnCouleurTextesImages.Click
     ChangeCouleur(CouleurTextesImages)
   End Sub
 
