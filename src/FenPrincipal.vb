@@ -157,15 +157,16 @@ Friend Class FenPrincipal
     Select Case FenActive
 
       Case 1
-        ' 80 is added to the picture height for the window around it, e.g. a 500 px phase image
-        ' gives a height of 580. The sites window has no native size and uses the screen height.
-        ChangeTaillePhase(PhaseAct.TailleImg + 80)
+        ' SupHauteur (80) is added to the picture height for the window around it, e.g. a
+        ' 500 px phase image gives a height of 580. The sites window has no native size and uses
+        ' the screen height.
+        ChangeTaillePhase(PhaseAct.TailleImg + SupHauteur)
       Case 2
-        ChangeTailleImage(ImageAct.HauteurOriZone + 80)
+        ChangeTailleImage(ImageAct.HauteurOriZone + SupHauteur)
       Case 3
         ChangeTailleSites(Screen.PrimaryScreen.Bounds.Height)
       Case 5
-        ChangeTailleCarte(CarteAct.HauteurOriZone + 80)
+        ChangeTailleCarte(CarteAct.HauteurOriZone + SupHauteur)
 
     End Select
 
@@ -184,13 +185,13 @@ Friend Class FenPrincipal
 
       Case 1
         ' Half the picture height plus the same 80, e.g. 500 becomes 330.
-        ChangeTaillePhase((PhaseAct.TailleImg / 2) + 80)
+        ChangeTaillePhase((PhaseAct.TailleImg / 2) + SupHauteur)
       Case 2
-        ChangeTailleImage((ImageAct.HauteurOriZone / 2) + 80)
+        ChangeTailleImage((ImageAct.HauteurOriZone / 2) + SupHauteur)
       Case 3
         ChangeTailleSites((Screen.PrimaryScreen.Bounds.Height / 2))
       Case 5
-        ChangeTailleCarte((CarteAct.HauteurOriZone / 2) + 80)
+        ChangeTailleCarte((CarteAct.HauteurOriZone / 2) + SupHauteur)
 
     End Select
 
