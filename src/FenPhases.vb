@@ -63,7 +63,7 @@ Friend Class FenPhases
                     ' The same shifted date goes to CalcPhase and into the subtraction, so Jour is
                     ' the gap between the two values. Both expressions must change together.
                     ' Mod 30: an age rounded to 30 days is the new moon of day 0 (there is no day 30).
-                    PhaseAct.Jour = CInt(CDbl(CurDate + 2444238.5) - CalcPhase(CDbl(CurDate + 2444238.5), 0)) Mod 30
+                    PhaseAct.Jour = CInt(CurDate + DateInit - CalcPhase(CurDate + DateInit, 0)) Mod 30
                     Call AffichagePhase()
             End Select
         End If
@@ -256,7 +256,7 @@ Friend Class FenPhases
 
         Call InitParamCalc()
         CurDate = NbrJours(CurAnnee, CurMois, CurJour) - CurZone / 24 + (CurHeures + CurMinutes / 60) / 24
-        PhaseAct.Jour = CInt(CDbl(CurDate + 2444238.5) - CalcPhase(CDbl(CurDate + 2444238.5), 0)) Mod 30
+        PhaseAct.Jour = CInt(CurDate + DateInit - CalcPhase(CurDate + DateInit, 0)) Mod 30
         Call AffichagePhase()
 
     End Sub
