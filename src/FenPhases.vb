@@ -168,7 +168,7 @@ Friend Class FenPhases
         Call MasquageTextesPhase(True)
     End Sub
 
-    Private Sub MenuImageInformations_Click(sender As Object, e As EventArgs) Handles MenuEphemerides.Click
+    Private Sub MenuEphemerides_Click(sender As Object, e As EventArgs) Handles MenuEphemerides.Click
         FenEphemerides.ShowDialog()
     End Sub
     Private Sub MenuCouleursImages_Click(sender As Object, e As EventArgs) Handles MenuCouleursTextesImages.Click

@@ -196,7 +196,7 @@ Friend Class FenSites
         FenPrincipal.ChangeTailleMoins()
     End Sub
 
-    Private Sub MenuImageInformations_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuEphemerides.Click
+    Private Sub MenuEphemerides_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuEphemerides.Click
         FenEphemerides.ShowDialog()
     End Sub
 
