@@ -77,32 +77,32 @@ Friend Class FenPhases
 
         Select Case Evt.Button
             Case MouseButtons.Right
-                Dim RsCarte As RecZone, LunXAbs As Integer, LunYAbs As Integer
+                Dim ZoneCarte As RecZone, LunXAbs As Integer, LunYAbs As Integer
                 ' Adding the picture's origin turns the click position into form coordinates,
                 ' which the zone bounds (from TransCoord) use.
                 LunXAbs = Evt.X + ImgLuneLeft
                 LunYAbs = Evt.Y + ImgLuneTop
-                RsCarte = CarteAct
+                ZoneCarte = CarteAct
                 Dim RecS As New ADODB.Recordset
                 RecS.Open("Cartes", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' -1 means no zone was found. The loop stops at the first zone whose inclusive
                 ' bounds contain the point, so where zones overlap, table order decides.
-                RsCarte.Num = -1
-                Do While Not RecS.EOF And RsCarte.Num = -1
-                    RsCarte.X = RecS.Fields("X").Value
-                    RsCarte.Y = RecS.Fields("Y").Value
-                    RsCarte.XC = RecS.Fields("XC").Value
-                    RsCarte.YC = RecS.Fields("YC").Value
-                    Call CalculCoordZone(RsCarte)
-                    If LunXAbs >= RsCarte.CsgX And LunXAbs <= RsCarte.CidX And LunYAbs >= RsCarte.CsgY And LunYAbs <= RsCarte.CidY Then
-                        RsCarte.Num = RecS.Fields("Num").Value
+                ZoneCarte.Num = -1
+                Do While Not RecS.EOF And ZoneCarte.Num = -1
+                    ZoneCarte.X = RecS.Fields("X").Value
+                    ZoneCarte.Y = RecS.Fields("Y").Value
+                    ZoneCarte.XC = RecS.Fields("XC").Value
+                    ZoneCarte.YC = RecS.Fields("YC").Value
+                    Call CalculCoordZone(ZoneCarte)
+                    If LunXAbs >= ZoneCarte.CsgX And LunXAbs <= ZoneCarte.CidX And LunYAbs >= ZoneCarte.CsgY And LunYAbs <= ZoneCarte.CidY Then
+                        ZoneCarte.Num = RecS.Fields("Num").Value
                     End If
                     RecS.MoveNext()
                 Loop
                 RecS.Close()
                 ' A click outside every zone leaves Num at -1: no map is opened and the current
                 ' map stays.
-                If RsCarte.Num >= 0 Then CarteAct.Num = RsCarte.Num : Call AffichageCarte()
+                If ZoneCarte.Num >= 0 Then CarteAct.Num = ZoneCarte.Num : Call AffichageCarte()
             Case MouseButtons.Left
                 Call Proxim()
                 ' The site table is indexed by coordinates scaled by 10 and shifted by 900. For
