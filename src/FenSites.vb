@@ -69,7 +69,7 @@ Friend Class FenSites
     ''' SelectedIndexChanged also fires when the selection is cleared, so the count check is needed
     ''' before SelectedItems(0) is read.
     ''' </summary>
-    Private Sub ListeSites_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListeSites.SelectedIndexChanged
+    Private Sub ListeSites_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListeSites.SelectedIndexChanged
         If Not InitEnCours And ListeSites.SelectedItems.Count > 0 Then
             AfficheSiteSelectionne()
         End If
