@@ -21,10 +21,10 @@ Partial Class FenSites
 	Public WithEvents OptSitesPri As System.Windows.Forms.RadioButton
 	Public WithEvents OptTousSites As System.Windows.Forms.RadioButton
 	Public WithEvents NomSite As System.Windows.Forms.ColumnHeader
-	Public WithEvents LatSite As System.Windows.Forms.ColumnHeader
-	Public WithEvents LatTriSite As System.Windows.Forms.ColumnHeader
 	Public WithEvents LongSite As System.Windows.Forms.ColumnHeader
 	Public WithEvents LongTriSite As System.Windows.Forms.ColumnHeader
+	Public WithEvents LatSite As System.Windows.Forms.ColumnHeader
+	Public WithEvents LatTriSite As System.Windows.Forms.ColumnHeader
 	Public WithEvents TailleSite As System.Windows.Forms.ColumnHeader
 	Public WithEvents TailleTriSite As System.Windows.Forms.ColumnHeader
 	Public WithEvents TypeSite As System.Windows.Forms.ColumnHeader
@@ -45,10 +45,10 @@ Me.OptSitesPri = New System.Windows.Forms.RadioButton()
 Me.OptTousSites = New System.Windows.Forms.RadioButton()
 Me.ListeSites = New System.Windows.Forms.ListView()
 Me.NomSite = New System.Windows.Forms.ColumnHeader()
-Me.LatSite = New System.Windows.Forms.ColumnHeader()
-Me.LatTriSite = New System.Windows.Forms.ColumnHeader()
 Me.LongSite = New System.Windows.Forms.ColumnHeader()
 Me.LongTriSite = New System.Windows.Forms.ColumnHeader()
+Me.LatSite = New System.Windows.Forms.ColumnHeader()
+Me.LatTriSite = New System.Windows.Forms.ColumnHeader()
 Me.TailleSite = New System.Windows.Forms.ColumnHeader()
 Me.TailleTriSite = New System.Windows.Forms.ColumnHeader()
 Me.TypeSite = New System.Windows.Forms.ColumnHeader()
@@ -112,7 +112,7 @@ Me.OptTousSites.UseVisualStyleBackColor = False
 'ListeSites
 '
 Me.ListeSites.BackColor = System.Drawing.SystemColors.Window
-Me.ListeSites.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.NomSite, Me.LatSite, Me.LatTriSite, Me.LongSite, Me.LongTriSite, Me.TailleSite, Me.TailleTriSite, Me.TypeSite, Me.NbImagesSite, Me.IdentSite, Me.SitePrincipal, Me.NomCompletSite})
+Me.ListeSites.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.NomSite, Me.LongSite, Me.LongTriSite, Me.LatSite, Me.LatTriSite, Me.TailleSite, Me.TailleTriSite, Me.TypeSite, Me.NbImagesSite, Me.IdentSite, Me.SitePrincipal, Me.NomCompletSite})
 Me.ListeSites.ForeColor = System.Drawing.SystemColors.WindowText
 Me.ListeSites.FullRowSelect = True
 Me.ListeSites.GridLines = True
@@ -131,18 +131,6 @@ Me.ListeSites.View = System.Windows.Forms.View.Details
 Me.NomSite.Text = "nom"
 Me.NomSite.Width = 100
 '
-'LatSite
-'
-Me.LatSite.Text = "lat."
-Me.LatSite.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-Me.LatSite.Width = 50
-'
-'LatTriSite
-'
-Me.LatTriSite.Text = "X"
-Me.LatTriSite.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-Me.LatTriSite.Width = 0
-'
 'LongSite
 '
 Me.LongSite.Text = "long."
@@ -151,9 +139,21 @@ Me.LongSite.Width = 50
 '
 'LongTriSite
 '
-Me.LongTriSite.Text = "Y"
+Me.LongTriSite.Text = "X"
 Me.LongTriSite.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 Me.LongTriSite.Width = 0
+'
+'LatSite
+'
+Me.LatSite.Text = "lat."
+Me.LatSite.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+Me.LatSite.Width = 50
+'
+'LatTriSite
+'
+Me.LatTriSite.Text = "Y"
+Me.LatTriSite.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+Me.LatTriSite.Width = 0
 '
 'TailleSite
 '

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' Floating list of lunar sites. Hidden zero-width columns 2, 4 and 6 sit next to the visible
-''' latitude, longitude and size columns; sub-item 8 holds the image count and sub-item 9 the site
+''' longitude, latitude and size columns; sub-item 8 holds the image count and sub-item 9 the site
 ''' identifier.
 ''' </summary>
 Friend Class FenSites
