@@ -225,7 +225,7 @@ Friend Class FenImages
 	Public Sub PictImage_Inversion()
 		' The photo path is relative, built as Images\ followed by the trimmed image name and
 		' .jpg.
-		PictInversion(PictImage, ("Images" & "\" & Trim(ImageAct.Nom) & ".jpg"))
+		PictInversion(PictImage, RepImages & Trim(ImageAct.Nom) & ExtImages)
 		' After a flip, the compass labels and the text positions are recomputed to match the
 		' mirrored picture.
 		RoseDesVents(Me, LibH, LibB, LibD, LibG)
