@@ -64,8 +64,7 @@ Friend Class FenImages
 	' changer d'image avec un double clic
 	Private Sub PictImage_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictImage.DoubleClick
 		' The button is read by casting the double click arguments to mouse event arguments.
-		Dim MouseEventArgs As System.Windows.Forms.MouseEventArgs = CType(eventArgs, System.Windows.Forms.MouseEventArgs)
-		ChangeImage(MouseEventArgs.Button)
+		ChangeImage(CType(eventArgs, System.Windows.Forms.MouseEventArgs).Button)
 	End Sub
 
 	' changement d'images par la molette de la souris
