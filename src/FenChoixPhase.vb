@@ -11,7 +11,7 @@ Friend Class FenChoixPhase
         AffichagePhase()
     End Sub
 
-    Private Sub FenChoix_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FenChoixPhase_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles Me.KeyDown
         Select Case eventArgs.KeyCode
             Case Windows.Forms.Keys.Enter
                 AffPhase()
@@ -24,7 +24,7 @@ Friend Class FenChoixPhase
         End Select
     End Sub
 
-    Private Sub FenChoixPhases_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FenChoixPhase_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim rsPhases As ADODB.Recordset
         Dim itmx As ListViewItem
 
