@@ -64,8 +64,7 @@ Friend Class FenImages
 	' changer d'image avec un double clic
 	Private Sub PictImage_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictImage.DoubleClick
 		' The button is read by casting the double click arguments to mouse event arguments.
-		Dim MouseEventArgs As System.Windows.Forms.MouseEventArgs = CType(eventArgs, System.Windows.Forms.MouseEventArgs)
-		ChangeImage(MouseEventArgs.Button)
+		ChangeImage(CType(eventArgs, System.Windows.Forms.MouseEventArgs).Button)
 	End Sub
 
 	' changement d'images par la molette de la souris
@@ -225,7 +224,7 @@ Friend Class FenImages
 	Public Sub PictImage_Inversion()
 		' The photo path is relative, built as Images\ followed by the trimmed image name and
 		' .jpg.
-		PictInversion(PictImage, ("Images" & "\" & Trim(ImageAct.Nom) & ".jpg"))
+		PictInversion(PictImage, RepImages & Trim(ImageAct.Nom) & ExtImages)
 		' After a flip, the compass labels and the text positions are recomputed to match the
 		' mirrored picture.
 		RoseDesVents(Me, LibH, LibB, LibD, LibG)

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' Floating list of lunar sites. Hidden zero-width columns 2, 4 and 6 sit next to the visible
-''' latitude, longitude and size columns; sub-item 8 holds the image count and sub-item 9 the site
+''' longitude, latitude and size columns; sub-item 8 holds the image count and sub-item 9 the site
 ''' identifier.
 ''' </summary>
 Friend Class FenSites
@@ -69,7 +69,7 @@ Friend Class FenSites
     ''' SelectedIndexChanged also fires when the selection is cleared, so the count check is needed
     ''' before SelectedItems(0) is read.
     ''' </summary>
-    Private Sub ListeSites_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListeSites.SelectedIndexChanged
+    Private Sub ListeSites_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListeSites.SelectedIndexChanged
         If Not InitEnCours And ListeSites.SelectedItems.Count > 0 Then
             AfficheSiteSelectionne()
         End If
@@ -196,7 +196,7 @@ Friend Class FenSites
         FenPrincipal.ChangeTailleMoins()
     End Sub
 
-    Private Sub MenuImageInformations_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuEphemerides.Click
+    Private Sub MenuEphemerides_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuEphemerides.Click
         FenEphemerides.ShowDialog()
     End Sub
 
