@@ -9,20 +9,20 @@ Module BasFonctions
     Public Sub Initialisations()
         'Création des répertoires si nécessaire (sauf pour Recup\ et ImpExp\ créés par l'installation)
         With My.Computer.FileSystem
-            If Not .DirectoryExists("ImpExp\") Then
-                .CreateDirectory("ImpExp\")
+            If Not .DirectoryExists(RepImpExp) Then
+                .CreateDirectory(RepImpExp)
             End If
-            If Not .DirectoryExists("Recup\") Then
-                .CreateDirectory("Recup\")
+            If Not .DirectoryExists(RepRecup) Then
+                .CreateDirectory(RepRecup)
             End If
-            If Not .DirectoryExists("Recup\\Phases\") Then
-                .CreateDirectory("Recup\\Phases\")
+            If Not .DirectoryExists(RepRecup + RepPhases) Then
+                .CreateDirectory(RepRecup + RepPhases)
             End If
-            If Not .DirectoryExists("Recup\\Images\") Then
-                .CreateDirectory("Recup\\Images\")
+            If Not .DirectoryExists(RepRecup + RepImages) Then
+                .CreateDirectory(RepRecup + RepImages)
             End If
-            If Not .DirectoryExists("Recup\\Cartes\") Then
-                .CreateDirectory("Recup\\Cartes\")
+            If Not .DirectoryExists(RepRecup + RepCartes) Then
+                .CreateDirectory(RepRecup + RepCartes)
             End If
         End With
         ' Origin of the moon picture inside FenPhases, taken before any resize. TransCoord and
@@ -853,11 +853,11 @@ Module BasFonctions
         ' from the box just after.
         FenCartes.PictCarte.SizeMode = PictureBoxSizeMode.AutoSize
         Try
-            Using FluxJPEG As New FileStream("Cartes\" + CarteAct.Nom + ".jpg", FileMode.Open, FileAccess.Read)
+            Using FluxJPEG As New FileStream(RepCartes + CarteAct.Nom + ExtImages, FileMode.Open, FileAccess.Read)
                 FenCartes.PictCarte.Image = Image.FromStream(FluxJPEG)
             End Using
         Catch
-            MsgBox(Msg(26) + " ' Cartes\" + CarteAct.Nom + ".jpg ' " + Msg(27), vbCritical)
+            MsgBox(Msg(26) + " ' " + RepCartes + CarteAct.Nom + ExtImages + " ' " + Msg(27), vbCritical)
             FenCartes.PictCarte.Image = Nothing
         End Try
         'Mise à jour des dimensions d'origine de la zone
@@ -951,11 +951,11 @@ Module BasFonctions
         FenImages.PictImage.SizeMode = PictureBoxSizeMode.AutoSize
         CalculCoordZone(ImageAct)
         Try
-            Using FluxJPEG As New FileStream("Images\" + Trim(ImageAct.Nom) + ".jpg", FileMode.Open, FileAccess.Read)
+            Using FluxJPEG As New FileStream(RepImages + Trim(ImageAct.Nom) + ExtImages, FileMode.Open, FileAccess.Read)
                 FenImages.PictImage.Image = Image.FromStream(FluxJPEG)
             End Using
         Catch
-            MsgBox(Msg(26) + " ' Images\" + Trim(ImageAct.Nom) + ".jpg ' " + Msg(27), vbCritical)
+            MsgBox(Msg(26) + " ' " + RepImages + Trim(ImageAct.Nom) + ExtImages + " ' " + Msg(27), vbCritical)
             FenImages.PictImage.Image = Nothing
         End Try
         'Mise à jour des dimensions d'origine de la zone
@@ -1207,11 +1207,11 @@ Module BasFonctions
         ' No AutoSize here, for Mono: the box shrunk to the file and grown back gets a late repaint
         ' that wipes the overlays drawn after it. PreferredSize gives the file's size all the same.
         Try
-            Using FluxJPEG As New FileStream("Phases\" + PhaseAct.NomPhase + ".jpg", FileMode.Open, FileAccess.Read)
+            Using FluxJPEG As New FileStream(RepPhases + PhaseAct.NomPhase + ExtImages, FileMode.Open, FileAccess.Read)
                 FenPhases.ImgLune.Image = Image.FromStream(FluxJPEG)
             End Using
         Catch
-            MsgBox(Msg(26) + " ' Phases\" + PhaseAct.NomPhase + ".jpg ' " + Msg(27), vbCritical)
+            MsgBox(Msg(26) + " ' " + RepPhases + PhaseAct.NomPhase + ExtImages + " ' " + Msg(27), vbCritical)
             FenPhases.ImgLune.Image = Nothing
         End Try
         'Recup de la dimension d'origine de la zone (duplicata pour AutoSize)
@@ -1780,12 +1780,12 @@ Module BasFonctions
         Dim RecImages As New ADODB.Recordset
         RecImages.Open(Table, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         NettoyeImg = 0
-        For I As Integer = 0 To My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-            NomImage = My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(I))
+        For I As Integer = 0 To My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*" + ExtImages).Count - 1
+            NomImage = My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*" + ExtImages)(I))
             RecImages.MoveFirst()
             Trouve = False
             While Not (RecImages.EOF) And Not (Trouve)
-                If (RecImages.Fields("NomImg").Value.ToString + ".jpg") = NomImage Then
+                If (RecImages.Fields("NomImg").Value.ToString + ExtImages) = NomImage Then
                     Trouve = True
                 End If
                 RecImages.MoveNext()
@@ -1803,7 +1803,7 @@ Module BasFonctions
                 Try
                     ' Overwrites an older copy in Recup. A failed move is skipped but still
                     ' counted.
-                    My.Computer.FileSystem.MoveFile(Rep + TabCh(I), "Recup\" + Rep + TabCh(I), True)
+                    My.Computer.FileSystem.MoveFile(Rep + TabCh(I), RepRecup + Rep + TabCh(I), True)
                 Catch ex As Exception
                 End Try
             Next
@@ -2093,7 +2093,7 @@ Module BasFonctions
             End If
             Compression()
             ' Backup of the compacted file, replacing the previous one.
-            My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName + ".mdb", "Recup\" + My.Application.Info.AssemblyName + ".mdb", True)
+            My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName + ".mdb", RepRecup + My.Application.Info.AssemblyName + ".mdb", True)
             ' End stops the process even if forms are still open. Application.Exit is not called:
             ' under Mono it disposes FenPrincipal, whose Disposed would run Quitter again.
             End
