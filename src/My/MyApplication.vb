@@ -9,7 +9,7 @@ Partial Friend Class MyApplication
         MsgBox(e.Exception.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "LunAtlas - " & Msg(429))
         ' False overwrites the file, so only the last crash is kept. The next Startup reads it
         ' from the working directory.
-        My.Computer.FileSystem.WriteAllText("LunAtlas.Err", Now.ToString & vbCrLf & e.Exception.Message, False)
+        My.Computer.FileSystem.WriteAllText(LunAtlasErr, Now.ToString & vbCrLf & e.Exception.Message, False)
 
         End
     End Sub
@@ -31,8 +31,8 @@ Partial Friend Class MyApplication
             End
         End Try
 
-        If My.Computer.FileSystem.FileExists("LunAtlas.Err") Then
-            Dim Err As String = My.Computer.FileSystem.ReadAllText("LunAtlas.Err")
+        If My.Computer.FileSystem.FileExists(LunAtlasErr) Then
+            Dim Err As String = My.Computer.FileSystem.ReadAllText(LunAtlasErr)
             Dim Fr As String = "L'exécution précédente s'est terminée incorrectement !" & vbCrLf & "Voulez-vous essayer de corriger le problème ?"
             Dim En As String = "The previous runtime was completed incorrectly !" & vbCrLf & "Would you try to correct the problem ?"
 
@@ -50,7 +50,7 @@ Partial Friend Class MyApplication
                         DB.Close()
                         ' If the copy fails, the current database is kept and reopened.
                         Try
-                            My.Computer.FileSystem.CopyFile("Recup\" & Application.Info.AssemblyName & ".mdb", Application.Info.AssemblyName & ".mdb", True)
+                            My.Computer.FileSystem.CopyFile(RepRecup & Application.Info.AssemblyName & ".mdb", Application.Info.AssemblyName & ".mdb", True)
                         Catch
                         End Try
                         DB.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.Info.AssemblyName & ".mdb")
@@ -59,7 +59,7 @@ Partial Friend Class MyApplication
             End If
             ' Deleting the log here means each crash is offered for repair only once, whatever the
             ' answers were.
-            My.Computer.FileSystem.DeleteFile("LunAtlas.Err")
+            My.Computer.FileSystem.DeleteFile(LunAtlasErr)
         End If
 
         ' 3000 ms keeps the splash visible for at least 3 seconds.
