@@ -234,7 +234,7 @@ Module BasFonctions
         CouleurTextesPhases = LectParamI(RecParam, 154)
         CouleurTraits = LectParamI(RecParam, 155)
         CouleurTourLune = LectParamI(RecParam, 156)
-        For J As Integer = 0 To 9
+        For J As Integer = 0 To NbrCoul
             Couleurs(J) = LectParamI(RecParam, 160 + J)
         Next
         ' Couleurs has to be loaded first, since the CouleurXxx values are indices into this
@@ -1068,18 +1068,18 @@ Module BasFonctions
                     End If
                 End If
                 If Val(RecSites.Fields("CoordX").Value) < 0 Then
-                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordX").Value), "00.0") + "° " + Msg(61)))
+                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordX").Value), Frm1Dec) + "° " + Msg(61)))
                 Else
-                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value), "00.0") + "° " + Msg(60)))
+                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value), Frm1Dec) + "° " + Msg(60)))
                 End If
                 ' Shifted by +90 and padded to "000.0" so that text order equals numeric order
                 ' over -90..90, and LectureTableSites can index on it. Example: -12.3 becomes
                 ' "077.7".
                 Item.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value) + 90, "000.0")))
                 If Val(RecSites.Fields("CoordY").Value) < 0 Then
-                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordY").Value), "00.0") + "° " + Msg(59)))
+                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordY").Value), Frm1Dec) + "° " + Msg(59)))
                 Else
-                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value), "00.0") + "° " + Msg(58)))
+                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value), Frm1Dec) + "° " + Msg(58)))
                 End If
                 Item.SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value) + 90, "000.0")))
                 If CInt(RecSites.Fields("Taille").Value) <> 0 Then
@@ -1239,7 +1239,7 @@ Module BasFonctions
             Case 1
                 If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Prenom").Value.ToString + " " + RecAuteurs.Fields("Nom").Value.ToString Else NomAuteur = Msg(228)
             Case 2
-                If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Nom").Value.ToString + "²" + RecAuteurs.Fields("Prenom").Value.ToString Else NomAuteur = "0²0"
+                If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Nom").Value.ToString + Sep + RecAuteurs.Fields("Prenom").Value.ToString Else NomAuteur = "0²0"
             Case 3
                 If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Nom").Value.ToString + " " + RecAuteurs.Fields("Prenom").Value.ToString Else NomAuteur = Msg(228)
         End Select
@@ -1510,7 +1510,7 @@ Module BasFonctions
         EcrisParam(RecParam, 154, CouleurTextesPhases)
         EcrisParam(RecParam, 155, CouleurTraits)
         EcrisParam(RecParam, 156, CouleurTourLune)
-        For I = 0 To 9
+        For I = 0 To NbrCoul
             EcrisParam(RecParam, 160 + I, Couleurs(I))
         Next
         'Ne pas reprendre les couleurs Flash et Masque
@@ -1678,7 +1678,7 @@ Module BasFonctions
                 Else
                     RecSites.Open("Select * From Sites Where Num = " & Num, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ' The code form uses ² as separator around the raw Nom and Type values.
-                    NomSite = "²" + RecSites.Fields("Nom").Value.ToString + "²" + RecSites.Fields("Type").Value.ToString + "²"
+                    NomSite = Sep + RecSites.Fields("Nom").Value.ToString + Sep + RecSites.Fields("Type").Value.ToString + Sep
                     RecSites.Close()
                 End If
             Case 4
@@ -1791,12 +1791,12 @@ Module BasFonctions
                 RecImages.MoveNext()
             End While
             If Not (Trouve) Then
-                ImgDel += NomImage + "²"
+                ImgDel += NomImage + Sep
             End If
         Next
         RecImages.Close()
         If ImgDel <> "" Then
-            Dim TabCh As String() = Split(ImgDel, "²")
+            Dim TabCh As String() = Split(ImgDel, Sep)
             ' The trailing ² leaves an empty last element after Split, hence Length - 1.
             NettoyeImg = TabCh.Length - 1
             For I As Integer = 0 To NettoyeImg - 1
@@ -1847,7 +1847,7 @@ Module BasFonctions
                     End If
                 End If
         End Select
-        Return Format(ValCoord, "00.0")
+        Return Format(ValCoord, Frm1Dec)
     End Function
 #End Region
 
@@ -1930,7 +1930,7 @@ Module BasFonctions
         Dim TmpVal As Double = Val(Tmp)
         ' Values outside (0, 90], unreadable text included, become "00.0".
         If TmpVal <= 0 Or TmpVal > 90 Then TmpVal = 0
-        Return Format(TmpVal, "00.0")
+        Return Format(TmpVal, Frm1Dec)
     End Function
     'Controle de la frappe
     Public Function ControleNum(ByRef Key As Integer) As Integer
