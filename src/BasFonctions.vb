@@ -1265,13 +1265,13 @@ Module BasFonctions
             End If
             If Hauteur < 300 Then Hauteur = 300
             .Height = Hauteur
-            .PictImage.Height = Hauteur - 80
+            .PictImage.Height = Hauteur - SupHauteur
             .PictImage.Width = (.PictImage.Height * ImageAct.LargeurOriZone) / ImageAct.HauteurOriZone
-            If .PictImage.Width + 37 > Screen.PrimaryScreen.Bounds.Width Then
-                .PictImage.Width = Screen.PrimaryScreen.Bounds.Width - 37
+            If .PictImage.Width + SupLargeur > Screen.PrimaryScreen.Bounds.Width Then
+                .PictImage.Width = Screen.PrimaryScreen.Bounds.Width - SupLargeur
                 .PictImage.Height = .PictImage.Width / (ImageAct.LargeurOriZone / ImageAct.HauteurOriZone)
             End If
-            .Width = .PictImage.Width + 37
+            .Width = .PictImage.Width + SupLargeur
             ControlePosFen(FenImages)
             'affichage des barres d'outils
             GraphImages = .PictImage.CreateGraphics()
@@ -1293,13 +1293,13 @@ Module BasFonctions
             End If
             If Hauteur < 300 Then Hauteur = 300
             .Height = Hauteur
-            .PictCarte.Height = Hauteur - 80
+            .PictCarte.Height = Hauteur - SupHauteur
             .PictCarte.Width = (.PictCarte.Height * CarteAct.LargeurOriZone) / CarteAct.HauteurOriZone
-            If .PictCarte.Width + 37 > Screen.PrimaryScreen.Bounds.Width Then
-                .PictCarte.Width = Screen.PrimaryScreen.Bounds.Width - 37
+            If .PictCarte.Width + SupLargeur > Screen.PrimaryScreen.Bounds.Width Then
+                .PictCarte.Width = Screen.PrimaryScreen.Bounds.Width - SupLargeur
                 .PictCarte.Height = .PictCarte.Width / (CarteAct.LargeurOriZone / CarteAct.HauteurOriZone)
             End If
-            .Width = .PictCarte.Width + 37
+            .Width = .PictCarte.Width + SupLargeur
             ControlePosFen(FenCartes)
             'affichage des barres d'outils
             GraphCartes = .PictCarte.CreateGraphics()
@@ -1326,9 +1326,9 @@ Module BasFonctions
                 .Top = Screen.PrimaryScreen.Bounds.Height - Hauteur
             End If
             .Height = Hauteur
-            .ImgLune.Height = Hauteur - 80
+            .ImgLune.Height = Hauteur - SupHauteur
             .ImgLune.Width = .ImgLune.Height
-            .Width = .ImgLune.Width + 37
+            .Width = .ImgLune.Width + SupLargeur
             ControlePosFen(FenPhases)
             .ImgLune.Visible = True
             .BarrEtatPhases.Items(3).Text = Format((CDbl(.ImgLune.Width) / CDbl(PhaseAct.TailleImg)) * 100, "0") + "%"
@@ -1351,7 +1351,7 @@ Module BasFonctions
         End If
         If Hauteur > 100 Then
             FenSites.Height = Hauteur
-            FenSites.ListeSites.Height = Hauteur - 63
+            FenSites.ListeSites.Height = Hauteur - SitSupHauteur
         End If
     End Sub
 #End Region
