@@ -1827,23 +1827,23 @@ Module BasFonctions
             Case 1, 3
                 If Liste.Text = Msg(TypeCoord) Then
                     If ValCoord <= 0 Then
-                        ValCoord = 0.1
+                        ValCoord = PasDep
                         Liste.Text = Msg(TypeCoord + 1)
                     Else
-                        ValCoord -= 0.1
+                        ValCoord -= PasDep
                     End If
                 Else
-                    If ValCoord < 90 Then ValCoord += 0.1
+                    If ValCoord < 90 Then ValCoord += PasDep
                 End If
             Case 2, 4
                 If Liste.Text = Msg(TypeCoord) Then
-                    If ValCoord < 90 Then ValCoord += 0.1
+                    If ValCoord < 90 Then ValCoord += PasDep
                 Else
                     If ValCoord <= 0 Then
-                        ValCoord = 0.1
+                        ValCoord = PasDep
                         Liste.Text = Msg(TypeCoord)
                     Else
-                        ValCoord -= 0.1
+                        ValCoord -= PasDep
                     End If
                 End If
         End Select
