@@ -1732,7 +1732,7 @@ Module BasFonctions
         Dim RecAut As New ADODB.Recordset
         Dim I As Integer
         LstAuteurs.Items.Clear()                ' constitution des listes déroulantes auteurs
-        RecAut.Open("Auteurs", DB, 3, 3)
+        RecAut.Open("Auteurs", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         While RecAut.EOF = False
             If Val(RecAut.Fields("Num").Value) <> 0 Then
                 LstAuteurs.Items.Add(RecAut.Fields("Nom").Value.ToString & " " & RecAut.Fields("Prenom").Value.ToString & Format(RecAut.Fields("Num").Value, "000"))
