@@ -1220,7 +1220,7 @@ Module BasFonctions
         FenPhases.ImgLune.SizeMode = PictureBoxSizeMode.StretchImage
         ChangeTaillePhase(I)
         ' Abs drops the sign of PctPhase in the title.
-        FenPhases.Text = Msg(34) + " " + CStr(Val(CStr(PhaseAct.Jour))) + " " + Msg(35) + " " + CStr(Math.Abs(PhaseAct.PctPhase)) + " %"
+        FenPhases.Text = Msg(34) + " " + CStr(PhaseAct.Jour) + " " + Msg(35) + " " + CStr(Math.Abs(PhaseAct.PctPhase)) + " %"
     End Sub
 #End Region
 
@@ -1278,7 +1278,7 @@ Module BasFonctions
             .PictImage_Inversion()
             .BarrEtatImages.Items(2).Text = ""         'remarque
             ' Zoom is shown width over original width.
-            .BarrEtatImages.Items(3).Text = Format((CInt(.PictImage.Width) / ImageAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
+            .BarrEtatImages.Items(3).Text = Format((.PictImage.Width / ImageAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
             .PictImage.Visible = True
         End With
         FenTmp = Nothing
@@ -1305,7 +1305,7 @@ Module BasFonctions
             GraphCartes = .PictCarte.CreateGraphics()
             .PictCarte_Inversion()
             .BarrEtatCartes.Items(2).Text = ""         'remarque
-            .BarrEtatCartes.Items(3).Text = Format((CDbl(.PictCarte.Width) / CarteAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
+            .BarrEtatCartes.Items(3).Text = Format((.PictCarte.Width / CarteAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
             .PictCarte.Visible = True
         End With
         FenTmp = Nothing
@@ -1331,7 +1331,7 @@ Module BasFonctions
             .Width = .ImgLune.Width + SupLargeur
             ControlePosFen(FenPhases)
             .ImgLune.Visible = True
-            .BarrEtatPhases.Items(3).Text = Format((CDbl(.ImgLune.Width) / CDbl(PhaseAct.TailleImg)) * 100, "0") + "%"
+            .BarrEtatPhases.Items(3).Text = Format((.ImgLune.Width / PhaseAct.TailleImg) * 100, "0") + "%"
             GraphPhases = .ImgLune.CreateGraphics()
         End With
         FenTmp = Nothing
@@ -1926,15 +1926,14 @@ Module BasFonctions
 #Region "Contrôle de la saisie d'une coordonnée en degrés décimaux"
     'Controle du formatage des valeurs en décimal
     Public Function ControleDec(Valeur As String) As String
-        Dim Tmp As String = Valeur.Replace(",", ".")
-        Dim TmpVal As Double = Val(Tmp)
+        Dim TmpVal As Double = Val(Valeur.Replace(",", "."))
         ' Values outside (0, 90], unreadable text included, become "00.0".
         If TmpVal <= 0 Or TmpVal > 90 Then TmpVal = 0
         Return Format(TmpVal, Frm1Dec)
     End Function
     'Controle de la frappe
     Public Function ControleNum(ByRef Key As Integer) As Integer
-        Dim TmpCar As String = CStr(Chr(Key))
+        Dim TmpCar As String = Chr(Key)
         ' Allows digits, backspace (Chr(8)), '.' and ','. Anything else becomes 0, which is
         ' also written back through ByRef.
         If (TmpCar >= "0" And TmpCar <= "9") Or TmpCar = Chr(8) Or TmpCar = "." Or TmpCar = "," Then
