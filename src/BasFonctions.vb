@@ -191,7 +191,7 @@ Module BasFonctions
         ' Nums. A new setting therefore needs a row in Parametres and an entry in both
         ' methods.
         Dim RecParam As New ADODB.Recordset
-        Dim I As Integer
+        Dim FenActiveSauvee As Integer
         RecParam.Open("Parametres", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         ModeMDI = LectParamI(RecParam, 5)
         ' MdiParent is set before any form is shown.
@@ -220,7 +220,7 @@ Module BasFonctions
         NumImgLst = LectParamI(RecParam, 60)
         SiteAct.NumLigne = LectParamI(RecParam, 70)
         FenActive = LectParamI(RecParam, 80)
-        I = FenActive
+        FenActiveSauvee = FenActive
         FenPrincipal.Width = LectParamI(RecParam, 90)
         AfficheTextesPhase = LectParamB(RecParam, 100)
         AfficheTextesImage = LectParamB(RecParam, 110)
@@ -329,7 +329,7 @@ Module BasFonctions
         FenRotationLeft = LectParamI(RecParam, 781)
         PasRotation = LectParamS(RecParam, 790)
         RecParam.Close()
-        Return I
+        Return FenActiveSauvee
     End Function
     'Inversion de l'état des infos bulles
     Public Sub InvInfoBulles()
@@ -829,7 +829,7 @@ Module BasFonctions
         ' Same loading sequence as for images, for map CarteAct.Num. An unknown number leaves
         ' everything unchanged.
         Dim RecCarte As New ADODB.Recordset
-        Dim I As Integer
+        Dim Hauteur As Integer
         RecCarte.Open("Select * From Cartes Where Num = " & CarteAct.Num, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If RecCarte.RecordCount = 0 Then RecCarte.Close() : Exit Sub
         With CarteAct
@@ -845,7 +845,7 @@ Module BasFonctions
         End With
         CalculCoordZone(CarteAct)
         RecCarte.Close()
-        I = FenCartes.Height
+        Hauteur = FenCartes.Height
 
         'chargement JpegImage
         FenCartes.PictCarte.Visible = False
@@ -869,7 +869,7 @@ Module BasFonctions
         FenCartes.BarrEtatCartes.Items(0).Text = ""         'Coordonnées
         FenCartes.BarrEtatCartes.Items(1).Text = ""         'Site
         FenCartes.BarrEtatCartes.Items(4).Text = CarteAct.Num.ToString
-        ChangeTailleCarte(I)
+        ChangeTailleCarte(Hauteur)
         If Not FenCartes.Visible Then
             FenCartes.Show()
         End If
@@ -917,7 +917,7 @@ Module BasFonctions
         ' Loads image NumImage into ImageAct and FenImages, then refreshes its labels and its
         ' frame on the moon picture. With AffNum False the n/total counter stays empty.
         Dim RecImage As New ADODB.Recordset
-        Dim I As Integer
+        Dim Hauteur As Integer
         Dim T As String
         RecImage.Open("Select * From Images Where Num = " & NumImage, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         With ImageAct
@@ -942,7 +942,7 @@ Module BasFonctions
         RecImage.Close()
         ' Window height taken before loading, since ChangeTailleImage rebuilds the layout from
         ' it.
-        I = FenImages.Height
+        Hauteur = FenImages.Height
 
         'chargement JpegImage
         FenImages.PictImage.Visible = False
@@ -968,7 +968,7 @@ Module BasFonctions
         ' 250.
         TailleDetKm = Val(ImageAct.EchLong / (ImageAct.EchXB - ImageAct.EchXA) * ImageAct.LargeurOriZone)
         InitTextesImage()
-        ChangeTailleImage(I)
+        ChangeTailleImage(Hauteur)
         'Image
         FenImages.BarrEtatImages.Items(0).Text = ""         'Coordonnées
         FenImages.BarrEtatImages.Items(1).Text = ""         'Site
@@ -1190,7 +1190,7 @@ Module BasFonctions
         ' Loads the phase of day PhaseAct.Jour and its picture. The record must exist, because
         ' the fields are read without an EOF check.
         Dim RecPhases As New ADODB.Recordset
-        Dim I As Integer
+        Dim Hauteur As Integer
         RecPhases.Open("Select * From Phases Where Jour = " & PhaseAct.Jour, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         PhaseAct.Auteur = NomAuteur(CInt(RecPhases.Fields("Auteur").Value), 1)
         PhaseAct.LibraX = Val(RecPhases.Fields("LibraX").Value)
@@ -1201,7 +1201,7 @@ Module BasFonctions
         PhaseAct.PctPhase = CInt(RecPhases.Fields("Phase").Value)
         PhaseAct.DiamLune = CInt(RecPhases.Fields("DiamLune").Value)
         RecPhases.Close()
-        I = FenPhases.Height
+        Hauteur = FenPhases.Height
 
         'chargement JpegImage
         ' No AutoSize here, for Mono: the box shrunk to the file and grown back gets a late repaint
@@ -1218,7 +1218,7 @@ Module BasFonctions
         PhaseAct.TailleImg = FenPhases.ImgLune.PreferredSize.Height
         'Zoom avec AutoSize sur stretch
         FenPhases.ImgLune.SizeMode = PictureBoxSizeMode.StretchImage
-        ChangeTaillePhase(I)
+        ChangeTaillePhase(Hauteur)
         ' Abs drops the sign of PctPhase in the title.
         FenPhases.Text = Msg(34) + " " + CStr(PhaseAct.Jour) + " " + Msg(35) + " " + CStr(Math.Abs(PhaseAct.PctPhase)) + " %"
     End Sub
