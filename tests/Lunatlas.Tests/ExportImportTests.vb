@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports Lunatlas
-
 ' Jobs 24 and 25: export to ImpExp\name and import back, from the configuration window.
 Public Class ExportImportTests
 

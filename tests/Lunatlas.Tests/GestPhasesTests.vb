@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports System.Windows.Forms
-
 ' Job 18: the phases management window, opened from the configuration window.
 Public Class GestPhasesTests
 

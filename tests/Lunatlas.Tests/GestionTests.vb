@@ -1,7 +1,4 @@
-Imports System.Drawing
 Imports System.Threading.Tasks
-Imports System.Windows.Forms
-Imports Lunatlas
 
 ' Jobs 14 to 17, 19 and 20: the management windows opened by FenConfig's buttons and used as a
 ' user does, then the refusals they rest on. A row seeded after a gap checks the first free number.

@@ -1,7 +1,5 @@
-Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Threading
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' Test helpers: a program folder of its own (the build output and a database made from

@@ -1,7 +1,3 @@
-Imports System.Diagnostics
-Imports System.Drawing
-Imports System.Windows.Forms
-Imports Lunatlas
 Imports Fen = Lunatlas.My.MyProject
 
 ' Jobs 12, 13, 21, 22, 23 and 26: the About window and the language, the configuration window

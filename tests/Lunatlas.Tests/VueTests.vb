@@ -1,5 +1,3 @@
-Imports System.Drawing
-Imports System.Windows.Forms
 Imports Lunatlas.My.MyProject
 
 ' Jobs 5 to 11 (phase window, phase choice, sites list, image and map windows, toolbar display
