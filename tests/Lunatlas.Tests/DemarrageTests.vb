@@ -2,8 +2,7 @@ Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Jobs 1 to 4: start, quit and save, crash recovery, single instance; the program run as its
-' users run it.
+' Start, quit and save, crash recovery, single instance; the program run as its users run it.
 Public Class DemarrageTests
     Private Const Toolbar As String = "LunAtlas"
     Private Const FenetrePhase As String = ".* 0 .* %"

@@ -1,4 +1,4 @@
-' Jobs 24 and 25: export to ImpExp\name and import back, from the configuration window.
+' Export to ImpExp\name and import back, from the configuration window.
 Public Class ExportImportTests
 
     ' Data added as the management windows add it: an author, a primary and a secondary site,

@@ -1,4 +1,4 @@
-' Job 18: the phases management window, opened from the configuration window.
+' The phases management window, opened from the configuration window.
 Public Class GestPhasesTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports System.Threading.Tasks
 
-' Jobs 14 to 17, 19 and 20: the management windows opened by FenConfig's buttons and used as a
+' The management windows opened by FenConfig's buttons and used as a
 ' user does, then the refusals they rest on. A row seeded after a gap checks the first free number.
 Public Class GestionTests
     Implements IDisposable
@@ -96,7 +96,7 @@ Public Class GestionTests
     End Function
 
     <Fact>
-    Public Sub Job14_AuthorsTakeTheFirstFreeNumbersResortAndAreDeletedWhenUnused()
+    Public Sub AuthorsTakeTheFirstFreeNumbersResortAndAreDeletedWhenUnused()
         Sqlite(Base, "Insert Into Auteurs Values (2, 'Dupont', 'Jean'); Update Images Set Auteur = 2;")
         Demarre(Dossier)
         Ouvre(Of FenGestAuteurs)(Function(C) C.BtnAuteurs,
@@ -121,7 +121,7 @@ Public Class GestionTests
     End Sub
 
     <Fact>
-    Public Sub Job15_SitesAreAddedUnderTheirPrimaryMovedNudgedAndDeleted()
+    Public Sub SitesAreAddedUnderTheirPrimaryMovedNudgedAndDeleted()
         Sqlite(Base, "Insert Into Sites (Num, Nom, Type) Values (9, 'Z', 28);")
         Demarre(Dossier)
         Ouvre(Of FenGestSites)(Function(C) C.BtnSites,
@@ -163,7 +163,7 @@ Public Class GestionTests
     End Sub
 
     <Fact>
-    Public Sub Job16_ImagesAreAddedFramedModifiedRotatedAndDeleted()
+    Public Sub ImagesAreAddedFramedModifiedRotatedAndDeleted()
         Sqlite(Base, "Insert Into Images (Num, NomImg) Values (3, 'Image1');")
         Demarre(Dossier)
         Ouvre(Of FenGestImages)(Function(C) C.BtnImages,
@@ -235,7 +235,7 @@ Public Class GestionTests
     End Sub
 
     <Fact>
-    Public Sub Job17_MapsAreAddedSortedModifiedDeletedAndTheirNeighboursFollowed()
+    Public Sub MapsAreAddedSortedModifiedDeletedAndTheirNeighboursFollowed()
         Sqlite(Base, "Insert Into Cartes (Num, NomImg) Values (3, 'Carte1');")
         Demarre(Dossier)
         Dim Suivies As New List(Of Integer)
@@ -271,7 +271,7 @@ Public Class GestionTests
     End Sub
 
     <Fact>
-    Public Sub Job19_ImageLabelsAreAddedMovedByTheBarsRemovedAndCountedPerSite()
+    Public Sub ImageLabelsAreAddedMovedByTheBarsRemovedAndCountedPerSite()
         Demarre(Dossier)
         ' No image shown when the window opens, none after its OK.
         SurUI(Sub() Fen.FenPrincipal.MasquageFenImages())
@@ -308,7 +308,7 @@ Public Class GestionTests
     End Sub
 
     <Fact>
-    Public Sub Job20_PhaseLabelsOfPrimarySitesAreAddedAndRemoved()
+    Public Sub PhaseLabelsOfPrimarySitesAreAddedAndRemoved()
         Demarre(Dossier)
         Ouvre(Of FenTxtPhases)(Function(C) C.BtnTxtPhases,
             Sub(F)

@@ -1,4 +1,4 @@
-' Jobs 12 and 13: the language list of the About window and of the configuration window switch
+' The language list of the About window and of the configuration window switch
 ' every text of the program (the Messages table read in the chosen column).
 Public Class LangueTests
 

@@ -1,6 +1,6 @@
 Imports Fen = Lunatlas.My.MyProject
 
-' Jobs 12, 13, 21, 22, 23 and 26: the About window and the language, the configuration window
+' The About window and the language, the configuration window
 ' and the window modes, the messages editor, colours and fonts, the toolbar icons, help.
 Public Class ReglagesTests
 

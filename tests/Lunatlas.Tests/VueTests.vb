@@ -1,7 +1,7 @@
 Imports Lunatlas.My.MyProject
 
-' Jobs 5 to 11 (phase window, phase choice, sites list, image and map windows, toolbar display
-' controls, ephemerides) through the program's own code, then the rules they rest on.
+' The phase window, phase choice, sites list, image and map windows, toolbar display controls and
+' ephemerides through the program's own code, then the rules they rest on.
 Public Class VueTests
 
     ' The starting data with texts for the letters and the unit, three more primary sites, a
@@ -129,7 +129,7 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         Assert.InRange(Gris, 2, 40)
     End Sub
 
-    ' Job 1 restores the image window as saved: open at start, it shows the site's first image.
+    ' The start restores the image window as saved: open at start, it shows the site's first image.
     <Fact>
     Public Sub StartWithTheImageWindowSavedOpenShowsItsImage()
         Arrete()
@@ -202,7 +202,7 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         End Sub)
     End Sub
 
-    ' Job 2: the site chosen in the list sorted by name is the one selected and titled at the next start.
+    ' The site chosen in the list sorted by name is the one selected and titled at the next start.
     <Fact>
     Public Sub TheSiteChosenInTheSortedListComesBackAtTheNextStart()
         Dim D As String = Demarre(Dossier())
