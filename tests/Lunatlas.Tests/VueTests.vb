@@ -26,7 +26,7 @@ UPDATE Cartes SET Droite = 2 WHERE Num = 1;")
         Return D
     End Function
 
-    ' Raises a control's event as Windows Forms does (OnKeyDown, OnMouseMove, ...).
+    ' The arguments of a mouse event at P.
     Private Shared Function Souris(B As MouseButtons, P As PointF, Optional Clics As Integer = 1, Optional Delta As Integer = 0) As MouseEventArgs
         Return New MouseEventArgs(B, Clics, CInt(P.X), CInt(P.Y), Delta)
     End Function
