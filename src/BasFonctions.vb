@@ -9,20 +9,20 @@ Module BasFonctions
     Public Sub Initialisations()
         'Création des répertoires si nécessaire (sauf pour Recup\ et ImpExp\ créés par l'installation)
         With My.Computer.FileSystem
-            If Not .DirectoryExists("ImpExp\") Then
-                .CreateDirectory("ImpExp\")
+            If Not .DirectoryExists(RepImpExp) Then
+                .CreateDirectory(RepImpExp)
             End If
-            If Not .DirectoryExists("Recup\") Then
-                .CreateDirectory("Recup\")
+            If Not .DirectoryExists(RepRecup) Then
+                .CreateDirectory(RepRecup)
             End If
-            If Not .DirectoryExists("Recup\\Phases\") Then
-                .CreateDirectory("Recup\\Phases\")
+            If Not .DirectoryExists(RepRecup + RepPhases) Then
+                .CreateDirectory(RepRecup + RepPhases)
             End If
-            If Not .DirectoryExists("Recup\\Images\") Then
-                .CreateDirectory("Recup\\Images\")
+            If Not .DirectoryExists(RepRecup + RepImages) Then
+                .CreateDirectory(RepRecup + RepImages)
             End If
-            If Not .DirectoryExists("Recup\\Cartes\") Then
-                .CreateDirectory("Recup\\Cartes\")
+            If Not .DirectoryExists(RepRecup + RepCartes) Then
+                .CreateDirectory(RepRecup + RepCartes)
             End If
         End With
         ' Origin of the moon picture inside FenPhases, taken before any resize. TransCoord and
@@ -191,7 +191,7 @@ Module BasFonctions
         ' Nums. A new setting therefore needs a row in Parametres and an entry in both
         ' methods.
         Dim RecParam As New ADODB.Recordset
-        Dim I As Integer
+        Dim FenActiveSauvee As Integer
         RecParam.Open("Parametres", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         ModeMDI = LectParamI(RecParam, 5)
         ' MdiParent is set before any form is shown.
@@ -220,7 +220,7 @@ Module BasFonctions
         NumImgLst = LectParamI(RecParam, 60)
         SiteAct.NumLigne = LectParamI(RecParam, 70)
         FenActive = LectParamI(RecParam, 80)
-        I = FenActive
+        FenActiveSauvee = FenActive
         FenPrincipal.Width = LectParamI(RecParam, 90)
         AfficheTextesPhase = LectParamB(RecParam, 100)
         AfficheTextesImage = LectParamB(RecParam, 110)
@@ -234,7 +234,7 @@ Module BasFonctions
         CouleurTextesPhases = LectParamI(RecParam, 154)
         CouleurTraits = LectParamI(RecParam, 155)
         CouleurTourLune = LectParamI(RecParam, 156)
-        For J As Integer = 0 To 9
+        For J As Integer = 0 To NbrCoul
             Couleurs(J) = LectParamI(RecParam, 160 + J)
         Next
         ' Couleurs has to be loaded first, since the CouleurXxx values are indices into this
@@ -329,7 +329,7 @@ Module BasFonctions
         FenRotationLeft = LectParamI(RecParam, 781)
         PasRotation = LectParamS(RecParam, 790)
         RecParam.Close()
-        Return I
+        Return FenActiveSauvee
     End Function
     'Inversion de l'état des infos bulles
     Public Sub InvInfoBulles()
@@ -829,7 +829,7 @@ Module BasFonctions
         ' Same loading sequence as for images, for map CarteAct.Num. An unknown number leaves
         ' everything unchanged.
         Dim RecCarte As New ADODB.Recordset
-        Dim I As Integer
+        Dim Hauteur As Integer
         RecCarte.Open("Select * From Cartes Where Num = " & CarteAct.Num, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If RecCarte.RecordCount = 0 Then RecCarte.Close() : Exit Sub
         With CarteAct
@@ -845,7 +845,7 @@ Module BasFonctions
         End With
         CalculCoordZone(CarteAct)
         RecCarte.Close()
-        I = FenCartes.Height
+        Hauteur = FenCartes.Height
 
         'chargement JpegImage
         FenCartes.PictCarte.Visible = False
@@ -853,11 +853,11 @@ Module BasFonctions
         ' from the box just after.
         FenCartes.PictCarte.SizeMode = PictureBoxSizeMode.AutoSize
         Try
-            Using FluxJPEG As New FileStream("Cartes\" + CarteAct.Nom + ".jpg", FileMode.Open, FileAccess.Read)
+            Using FluxJPEG As New FileStream(RepCartes + CarteAct.Nom + ExtImages, FileMode.Open, FileAccess.Read)
                 FenCartes.PictCarte.Image = Image.FromStream(FluxJPEG)
             End Using
         Catch
-            MsgBox(Msg(26) + " ' Cartes\" + CarteAct.Nom + ".jpg ' " + Msg(27), vbCritical)
+            MsgBox(Msg(26) + " ' " + RepCartes + CarteAct.Nom + ExtImages + " ' " + Msg(27), vbCritical)
             FenCartes.PictCarte.Image = Nothing
         End Try
         'Mise à jour des dimensions d'origine de la zone
@@ -869,7 +869,7 @@ Module BasFonctions
         FenCartes.BarrEtatCartes.Items(0).Text = ""         'Coordonnées
         FenCartes.BarrEtatCartes.Items(1).Text = ""         'Site
         FenCartes.BarrEtatCartes.Items(4).Text = CarteAct.Num.ToString
-        ChangeTailleCarte(I)
+        ChangeTailleCarte(Hauteur)
         If Not FenCartes.Visible Then
             FenCartes.Show()
         End If
@@ -917,7 +917,7 @@ Module BasFonctions
         ' Loads image NumImage into ImageAct and FenImages, then refreshes its labels and its
         ' frame on the moon picture. With AffNum False the n/total counter stays empty.
         Dim RecImage As New ADODB.Recordset
-        Dim I As Integer
+        Dim Hauteur As Integer
         Dim T As String
         RecImage.Open("Select * From Images Where Num = " & NumImage, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         With ImageAct
@@ -942,7 +942,7 @@ Module BasFonctions
         RecImage.Close()
         ' Window height taken before loading, since ChangeTailleImage rebuilds the layout from
         ' it.
-        I = FenImages.Height
+        Hauteur = FenImages.Height
 
         'chargement JpegImage
         FenImages.PictImage.Visible = False
@@ -951,11 +951,11 @@ Module BasFonctions
         FenImages.PictImage.SizeMode = PictureBoxSizeMode.AutoSize
         CalculCoordZone(ImageAct)
         Try
-            Using FluxJPEG As New FileStream("Images\" + Trim(ImageAct.Nom) + ".jpg", FileMode.Open, FileAccess.Read)
+            Using FluxJPEG As New FileStream(RepImages + Trim(ImageAct.Nom) + ExtImages, FileMode.Open, FileAccess.Read)
                 FenImages.PictImage.Image = Image.FromStream(FluxJPEG)
             End Using
         Catch
-            MsgBox(Msg(26) + " ' Images\" + Trim(ImageAct.Nom) + ".jpg ' " + Msg(27), vbCritical)
+            MsgBox(Msg(26) + " ' " + RepImages + Trim(ImageAct.Nom) + ExtImages + " ' " + Msg(27), vbCritical)
             FenImages.PictImage.Image = Nothing
         End Try
         'Mise à jour des dimensions d'origine de la zone
@@ -968,7 +968,7 @@ Module BasFonctions
         ' 250.
         TailleDetKm = Val(ImageAct.EchLong / (ImageAct.EchXB - ImageAct.EchXA) * ImageAct.LargeurOriZone)
         InitTextesImage()
-        ChangeTailleImage(I)
+        ChangeTailleImage(Hauteur)
         'Image
         FenImages.BarrEtatImages.Items(0).Text = ""         'Coordonnées
         FenImages.BarrEtatImages.Items(1).Text = ""         'Site
@@ -1068,18 +1068,18 @@ Module BasFonctions
                     End If
                 End If
                 If Val(RecSites.Fields("CoordX").Value) < 0 Then
-                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordX").Value), "00.0") + "° " + Msg(61)))
+                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordX").Value), Frm1Dec) + "° " + Msg(61)))
                 Else
-                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value), "00.0") + "° " + Msg(60)))
+                    Item.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value), Frm1Dec) + "° " + Msg(60)))
                 End If
                 ' Shifted by +90 and padded to "000.0" so that text order equals numeric order
                 ' over -90..90, and LectureTableSites can index on it. Example: -12.3 becomes
                 ' "077.7".
                 Item.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordX").Value) + 90, "000.0")))
                 If Val(RecSites.Fields("CoordY").Value) < 0 Then
-                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordY").Value), "00.0") + "° " + Msg(59)))
+                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(-Val(RecSites.Fields("CoordY").Value), Frm1Dec) + "° " + Msg(59)))
                 Else
-                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value), "00.0") + "° " + Msg(58)))
+                    Item.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value), Frm1Dec) + "° " + Msg(58)))
                 End If
                 Item.SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format(Val(RecSites.Fields("CoordY").Value) + 90, "000.0")))
                 If CInt(RecSites.Fields("Taille").Value) <> 0 Then
@@ -1190,7 +1190,7 @@ Module BasFonctions
         ' Loads the phase of day PhaseAct.Jour and its picture. The record must exist, because
         ' the fields are read without an EOF check.
         Dim RecPhases As New ADODB.Recordset
-        Dim I As Integer
+        Dim Hauteur As Integer
         RecPhases.Open("Select * From Phases Where Jour = " & PhaseAct.Jour, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         PhaseAct.Auteur = NomAuteur(CInt(RecPhases.Fields("Auteur").Value), 1)
         PhaseAct.LibraX = Val(RecPhases.Fields("LibraX").Value)
@@ -1201,26 +1201,26 @@ Module BasFonctions
         PhaseAct.PctPhase = CInt(RecPhases.Fields("Phase").Value)
         PhaseAct.DiamLune = CInt(RecPhases.Fields("DiamLune").Value)
         RecPhases.Close()
-        I = FenPhases.Height
+        Hauteur = FenPhases.Height
 
         'chargement JpegImage
         ' No AutoSize here, for Mono: the box shrunk to the file and grown back gets a late repaint
         ' that wipes the overlays drawn after it. PreferredSize gives the file's size all the same.
         Try
-            Using FluxJPEG As New FileStream("Phases\" + PhaseAct.NomPhase + ".jpg", FileMode.Open, FileAccess.Read)
+            Using FluxJPEG As New FileStream(RepPhases + PhaseAct.NomPhase + ExtImages, FileMode.Open, FileAccess.Read)
                 FenPhases.ImgLune.Image = Image.FromStream(FluxJPEG)
             End Using
         Catch
-            MsgBox(Msg(26) + " ' Phases\" + PhaseAct.NomPhase + ".jpg ' " + Msg(27), vbCritical)
+            MsgBox(Msg(26) + " ' " + RepPhases + PhaseAct.NomPhase + ExtImages + " ' " + Msg(27), vbCritical)
             FenPhases.ImgLune.Image = Nothing
         End Try
         'Recup de la dimension d'origine de la zone (duplicata pour AutoSize)
         PhaseAct.TailleImg = FenPhases.ImgLune.PreferredSize.Height
         'Zoom avec AutoSize sur stretch
         FenPhases.ImgLune.SizeMode = PictureBoxSizeMode.StretchImage
-        ChangeTaillePhase(I)
+        ChangeTaillePhase(Hauteur)
         ' Abs drops the sign of PctPhase in the title.
-        FenPhases.Text = Msg(34) + " " + CStr(Val(CStr(PhaseAct.Jour))) + " " + Msg(35) + " " + CStr(Math.Abs(PhaseAct.PctPhase)) + " %"
+        FenPhases.Text = Msg(34) + " " + CStr(PhaseAct.Jour) + " " + Msg(35) + " " + CStr(Math.Abs(PhaseAct.PctPhase)) + " %"
     End Sub
 #End Region
 
@@ -1239,7 +1239,7 @@ Module BasFonctions
             Case 1
                 If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Prenom").Value.ToString + " " + RecAuteurs.Fields("Nom").Value.ToString Else NomAuteur = Msg(228)
             Case 2
-                If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Nom").Value.ToString + "²" + RecAuteurs.Fields("Prenom").Value.ToString Else NomAuteur = "0²0"
+                If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Nom").Value.ToString + Sep + RecAuteurs.Fields("Prenom").Value.ToString Else NomAuteur = "0²0"
             Case 3
                 If Num <> 0 Then NomAuteur = RecAuteurs.Fields("Nom").Value.ToString + " " + RecAuteurs.Fields("Prenom").Value.ToString Else NomAuteur = Msg(228)
         End Select
@@ -1265,20 +1265,20 @@ Module BasFonctions
             End If
             If Hauteur < 300 Then Hauteur = 300
             .Height = Hauteur
-            .PictImage.Height = Hauteur - 80
+            .PictImage.Height = Hauteur - SupHauteur
             .PictImage.Width = (.PictImage.Height * ImageAct.LargeurOriZone) / ImageAct.HauteurOriZone
-            If .PictImage.Width + 37 > Screen.PrimaryScreen.Bounds.Width Then
-                .PictImage.Width = Screen.PrimaryScreen.Bounds.Width - 37
+            If .PictImage.Width + SupLargeur > Screen.PrimaryScreen.Bounds.Width Then
+                .PictImage.Width = Screen.PrimaryScreen.Bounds.Width - SupLargeur
                 .PictImage.Height = .PictImage.Width / (ImageAct.LargeurOriZone / ImageAct.HauteurOriZone)
             End If
-            .Width = .PictImage.Width + 37
+            .Width = .PictImage.Width + SupLargeur
             ControlePosFen(FenImages)
             'affichage des barres d'outils
             GraphImages = .PictImage.CreateGraphics()
             .PictImage_Inversion()
             .BarrEtatImages.Items(2).Text = ""         'remarque
             ' Zoom is shown width over original width.
-            .BarrEtatImages.Items(3).Text = Format((CInt(.PictImage.Width) / ImageAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
+            .BarrEtatImages.Items(3).Text = Format((.PictImage.Width / ImageAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
             .PictImage.Visible = True
         End With
         FenTmp = Nothing
@@ -1293,19 +1293,19 @@ Module BasFonctions
             End If
             If Hauteur < 300 Then Hauteur = 300
             .Height = Hauteur
-            .PictCarte.Height = Hauteur - 80
+            .PictCarte.Height = Hauteur - SupHauteur
             .PictCarte.Width = (.PictCarte.Height * CarteAct.LargeurOriZone) / CarteAct.HauteurOriZone
-            If .PictCarte.Width + 37 > Screen.PrimaryScreen.Bounds.Width Then
-                .PictCarte.Width = Screen.PrimaryScreen.Bounds.Width - 37
+            If .PictCarte.Width + SupLargeur > Screen.PrimaryScreen.Bounds.Width Then
+                .PictCarte.Width = Screen.PrimaryScreen.Bounds.Width - SupLargeur
                 .PictCarte.Height = .PictCarte.Width / (CarteAct.LargeurOriZone / CarteAct.HauteurOriZone)
             End If
-            .Width = .PictCarte.Width + 37
+            .Width = .PictCarte.Width + SupLargeur
             ControlePosFen(FenCartes)
             'affichage des barres d'outils
             GraphCartes = .PictCarte.CreateGraphics()
             .PictCarte_Inversion()
             .BarrEtatCartes.Items(2).Text = ""         'remarque
-            .BarrEtatCartes.Items(3).Text = Format((CDbl(.PictCarte.Width) / CarteAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
+            .BarrEtatCartes.Items(3).Text = Format((.PictCarte.Width / CarteAct.LargeurOriZone) * 100, "0") + "%"  'pourcentage
             .PictCarte.Visible = True
         End With
         FenTmp = Nothing
@@ -1326,12 +1326,12 @@ Module BasFonctions
                 .Top = Screen.PrimaryScreen.Bounds.Height - Hauteur
             End If
             .Height = Hauteur
-            .ImgLune.Height = Hauteur - 80
+            .ImgLune.Height = Hauteur - SupHauteur
             .ImgLune.Width = .ImgLune.Height
-            .Width = .ImgLune.Width + 37
+            .Width = .ImgLune.Width + SupLargeur
             ControlePosFen(FenPhases)
             .ImgLune.Visible = True
-            .BarrEtatPhases.Items(3).Text = Format((CDbl(.ImgLune.Width) / CDbl(PhaseAct.TailleImg)) * 100, "0") + "%"
+            .BarrEtatPhases.Items(3).Text = Format((.ImgLune.Width / PhaseAct.TailleImg) * 100, "0") + "%"
             GraphPhases = .ImgLune.CreateGraphics()
         End With
         FenTmp = Nothing
@@ -1351,7 +1351,7 @@ Module BasFonctions
         End If
         If Hauteur > 100 Then
             FenSites.Height = Hauteur
-            FenSites.ListeSites.Height = Hauteur - 63
+            FenSites.ListeSites.Height = Hauteur - SitSupHauteur
         End If
     End Sub
 #End Region
@@ -1510,7 +1510,7 @@ Module BasFonctions
         EcrisParam(RecParam, 154, CouleurTextesPhases)
         EcrisParam(RecParam, 155, CouleurTraits)
         EcrisParam(RecParam, 156, CouleurTourLune)
-        For I = 0 To 9
+        For I = 0 To NbrCoul
             EcrisParam(RecParam, 160 + I, Couleurs(I))
         Next
         'Ne pas reprendre les couleurs Flash et Masque
@@ -1678,7 +1678,7 @@ Module BasFonctions
                 Else
                     RecSites.Open("Select * From Sites Where Num = " & Num, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ' The code form uses ² as separator around the raw Nom and Type values.
-                    NomSite = "²" + RecSites.Fields("Nom").Value.ToString + "²" + RecSites.Fields("Type").Value.ToString + "²"
+                    NomSite = Sep + RecSites.Fields("Nom").Value.ToString + Sep + RecSites.Fields("Type").Value.ToString + Sep
                     RecSites.Close()
                 End If
             Case 4
@@ -1732,7 +1732,7 @@ Module BasFonctions
         Dim RecAut As New ADODB.Recordset
         Dim I As Integer
         LstAuteurs.Items.Clear()                ' constitution des listes déroulantes auteurs
-        RecAut.Open("Auteurs", DB, 3, 3)
+        RecAut.Open("Auteurs", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         While RecAut.EOF = False
             If Val(RecAut.Fields("Num").Value) <> 0 Then
                 LstAuteurs.Items.Add(RecAut.Fields("Nom").Value.ToString & " " & RecAut.Fields("Prenom").Value.ToString & Format(RecAut.Fields("Num").Value, "000"))
@@ -1780,30 +1780,30 @@ Module BasFonctions
         Dim RecImages As New ADODB.Recordset
         RecImages.Open(Table, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         NettoyeImg = 0
-        For I As Integer = 0 To My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.jpg").Count - 1
-            NomImage = My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")(I))
+        For I As Integer = 0 To My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*" + ExtImages).Count - 1
+            NomImage = My.Computer.FileSystem.GetName(My.Computer.FileSystem.GetFiles(Rep, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*" + ExtImages)(I))
             RecImages.MoveFirst()
             Trouve = False
             While Not (RecImages.EOF) And Not (Trouve)
-                If (RecImages.Fields("NomImg").Value.ToString + ".jpg") = NomImage Then
+                If (RecImages.Fields("NomImg").Value.ToString + ExtImages) = NomImage Then
                     Trouve = True
                 End If
                 RecImages.MoveNext()
             End While
             If Not (Trouve) Then
-                ImgDel += NomImage + "²"
+                ImgDel += NomImage + Sep
             End If
         Next
         RecImages.Close()
         If ImgDel <> "" Then
-            Dim TabCh As String() = Split(ImgDel, "²")
+            Dim TabCh As String() = Split(ImgDel, Sep)
             ' The trailing ² leaves an empty last element after Split, hence Length - 1.
             NettoyeImg = TabCh.Length - 1
             For I As Integer = 0 To NettoyeImg - 1
                 Try
                     ' Overwrites an older copy in Recup. A failed move is skipped but still
                     ' counted.
-                    My.Computer.FileSystem.MoveFile(Rep + TabCh(I), "Recup\" + Rep + TabCh(I), True)
+                    My.Computer.FileSystem.MoveFile(Rep + TabCh(I), RepRecup + Rep + TabCh(I), True)
                 Catch ex As Exception
                 End Try
             Next
@@ -1827,27 +1827,27 @@ Module BasFonctions
             Case 1, 3
                 If Liste.Text = Msg(TypeCoord) Then
                     If ValCoord <= 0 Then
-                        ValCoord = 0.1
+                        ValCoord = PasDep
                         Liste.Text = Msg(TypeCoord + 1)
                     Else
-                        ValCoord -= 0.1
+                        ValCoord -= PasDep
                     End If
                 Else
-                    If ValCoord < 90 Then ValCoord += 0.1
+                    If ValCoord < 90 Then ValCoord += PasDep
                 End If
             Case 2, 4
                 If Liste.Text = Msg(TypeCoord) Then
-                    If ValCoord < 90 Then ValCoord += 0.1
+                    If ValCoord < 90 Then ValCoord += PasDep
                 Else
                     If ValCoord <= 0 Then
-                        ValCoord = 0.1
+                        ValCoord = PasDep
                         Liste.Text = Msg(TypeCoord)
                     Else
-                        ValCoord -= 0.1
+                        ValCoord -= PasDep
                     End If
                 End If
         End Select
-        Return Format(ValCoord, "00.0")
+        Return Format(ValCoord, Frm1Dec)
     End Function
 #End Region
 
@@ -1926,15 +1926,14 @@ Module BasFonctions
 #Region "Contrôle de la saisie d'une coordonnée en degrés décimaux"
     'Controle du formatage des valeurs en décimal
     Public Function ControleDec(Valeur As String) As String
-        Dim Tmp As String = Valeur.Replace(",", ".")
-        Dim TmpVal As Double = Val(Tmp)
+        Dim TmpVal As Double = Val(Valeur.Replace(",", "."))
         ' Values outside (0, 90], unreadable text included, become "00.0".
         If TmpVal <= 0 Or TmpVal > 90 Then TmpVal = 0
-        Return Format(TmpVal, "00.0")
+        Return Format(TmpVal, Frm1Dec)
     End Function
     'Controle de la frappe
     Public Function ControleNum(ByRef Key As Integer) As Integer
-        Dim TmpCar As String = CStr(Chr(Key))
+        Dim TmpCar As String = Chr(Key)
         ' Allows digits, backspace (Chr(8)), '.' and ','. Anything else becomes 0, which is
         ' also written back through ByRef.
         If (TmpCar >= "0" And TmpCar <= "9") Or TmpCar = Chr(8) Or TmpCar = "." Or TmpCar = "," Then
@@ -2093,7 +2092,7 @@ Module BasFonctions
             End If
             Compression()
             ' Backup of the compacted file, replacing the previous one.
-            My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName + ".mdb", "Recup\" + My.Application.Info.AssemblyName + ".mdb", True)
+            My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName + ".mdb", RepRecup + My.Application.Info.AssemblyName + ".mdb", True)
             ' End stops the process even if forms are still open. Application.Exit is not called:
             ' under Mono it disposes FenPrincipal, whose Disposed would run Quitter again.
             End

@@ -1,7 +1,4 @@
-Imports System.Drawing
-Imports System.Windows.Forms
-
-' Job 18: the phases management window, opened from the configuration window.
+' The phases management window, opened from the configuration window.
 Public Class GestPhasesTests
 
     <Fact>
