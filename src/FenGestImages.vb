@@ -55,7 +55,7 @@ Friend Class FenGestImages
                 NumLibre = 0
                 NumFic = 1
                 NouveauRecord = New ADODB.Recordset
-                NouveauRecord.Open("Images", DB, 3, 3)
+                NouveauRecord.Open("Images", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Takes the first gap in the Num sequence, assuming records arrive in ascending
                 ' Num order; for Nums 1, 2, 4 the record 4 is read when NumFic is 3, so 3 is used.
                 Do Until (NouveauRecord.EOF = True) Or (NumLibre <> 0)
@@ -72,7 +72,7 @@ Friend Class FenGestImages
                 ' place, its number included.
                 ListeImages.ListViewItemSorter = New ListViewItemComparer(IndTri, ListeImages.Sorting)
                 ' inscription dans la base
-                NouveauRecord.Open("Images", DB, 3, 3)
+                NouveauRecord.Open("Images", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 NouveauRecord.AddNew()
                 NouveauRecord.Fields("Num").Value = NumLibre
                 ' Strips the four characters of ".jpg"; LstImg lists only *.jpg files, and the
@@ -143,7 +143,7 @@ Friend Class FenGestImages
             ' modification dans la base
             RecordImg = New ADODB.Recordset
             ' The record is found by the Num held in column 0 of the row.
-            RecordImg.Open("Select * from Images where Num = " & .Text, DB, 3, 3)
+            RecordImg.Open("Select * from Images where Num = " & .Text, DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             RecordImg.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
             RecordImg.Fields("XC").Value = FrmDbl(.SubItems(3).Text)
             RecordImg.Fields("YC").Value = FrmDbl(.SubItems(5).Text)
@@ -293,7 +293,7 @@ Friend Class FenGestImages
         RecImg = New ADODB.Recordset
         '
         ListeImages.Items.Clear()              ' lecture des images dans la base
-        RecImg.Open("Images", DB, 3, 3)
+        RecImg.Open("Images", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         While RecImg.EOF = False
             With ListeImages.Items.Add("")
                 .Text = RecImg.Fields("Num").Value.ToString

@@ -31,7 +31,7 @@ Friend Class FenGestPhases
             .SubItems(9).Text = LstNumAuteurs.Items(LstAuteurs.SelectedIndex).ToString
             ' modification dans la base
             RecPhase = New ADODB.Recordset
-            RecPhase.Open("Phases", DB, 3, 3)
+            RecPhase.Open("Phases", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             RecPhase.Find("Jour = " & CInt(.Text))
             ' Strips the four characters of ".jpg"; LstImg lists only *.jpg files.
             RecPhase.Fields("NomImg").Value = Mid(LstImg.Text, 1, LstImg.Text.Length - ExtImages.Length)
@@ -93,7 +93,7 @@ Friend Class FenGestPhases
         '
         RecPha = New ADODB.Recordset
         ListePhases.Items.Clear()              ' lecture des phases dans la base
-        RecPha.Open("Phases", DB, 3, 3)
+        RecPha.Open("Phases", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         While RecPha.EOF = False
             With ListePhases.Items.Add("")
                 .Text = Format(RecPha.Fields("Jour").Value, "00")

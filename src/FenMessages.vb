@@ -46,7 +46,7 @@ Friend Class FenMessages
         If Mid$(Me.Texte.Text, 1, 8).ToLower = "$$$ajout" Then
             NbAjouts = Val(Mid$(Me.Texte.Text, 9, Texte.Text.Length))
             If NbAjouts = 0 Then NbAjouts = 1
-            RM.Open("Messages", DB, 3, 3)
+            RM.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             For J = 1 To NbAjouts
                 RM.AddNew()
                 ' New numbers continue after the current last one, assuming Num runs without gaps
@@ -64,7 +64,7 @@ Friend Class FenMessages
             LstNum.Value = LstNum.Maximum - LstNum.LargeChange + 1
         Else
             Me.Messages.FocusedItem.SubItems(2).Text = Me.Texte.Text
-            RM.Open("Select * From Messages Where Num = " & CStr(LstNum.Value), DB, 3, 3)
+            RM.Open("Select * From Messages Where Num = " & CStr(LstNum.Value), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Offset by one because list row 0 is field 1.
             RM.Fields(Messages.FocusedItem.Index + 1).Value = Texte.Text
             RM.Update()
@@ -82,7 +82,7 @@ Friend Class FenMessages
         ' Lowercased in the box itself so the match ignores case.
         Texte.Text = Texte.Text.ToLower
         Dim RM As New ADODB.Recordset
-        RM.Open("Messages", DB, 3, 3)
+        RM.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' Checks at most count - 1 messages, so the current one is not searched again.
         Do While PosLangue = -1 And NbL < LstNum.Maximum - LstNum.LargeChange + 1
@@ -144,7 +144,7 @@ Friend Class FenMessages
         Dim I As ListViewItem
         Dim J As Integer
 
-        RM.Open("Messages", DB, 3, 3)
+        RM.Open("Messages", DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         ' A scrollbar's highest reachable Value is Maximum - LargeChange + 1, so adding
         ' LargeChange - 1 makes the last reachable value equal the row count. With 50 rows and
         ' LargeChange 10, Maximum is 59 and the top value is 50.
@@ -163,7 +163,7 @@ Friend Class FenMessages
         Dim J As Integer
         Dim RM As New ADODB.Recordset
 
-        RM.Open("Select * From Messages Where Num = " & CStr(LstNum.Value), DB, 3, 3)
+        RM.Open("Select * From Messages Where Num = " & CStr(LstNum.Value), DB, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         For J = 1 To RM.Fields.Count - 1
             Me.Messages.Items.Item(J - 1).SubItems(2).Text = RM.Fields(J).Value.ToString
         Next
