@@ -151,14 +151,14 @@ Friend Class FenGestSites
 
         End If
         ' The "00.0" format pads single digits, so 5 becomes "05.0".
-        Reg.SubItems.Item(1).Text = Format(CDbl(ControleDec(Latit.Text)), "00.0") + "° " + LstEO.Text
+        Reg.SubItems.Item(1).Text = Format(CDbl(ControleDec(Latit.Text)), Frm1Dec) + "° " + LstEO.Text
         If LstEO.Text = Msg(61) Then
             Reg.SubItems.Item(2).Text = Format(90 - ControleDec(Latit.Text), "000.0")
         Else
             Reg.SubItems.Item(2).Text = Format(90 + ControleDec(Latit.Text), "000.0")
         End If
 
-        Reg.SubItems.Item(3).Text = Format(CDbl(ControleDec(Longit.Text)), "00.0") + "° " + LstNS.Text
+        Reg.SubItems.Item(3).Text = Format(CDbl(ControleDec(Longit.Text)), Frm1Dec) + "° " + LstNS.Text
         If LstNS.Text = Msg(59) Then
             Reg.SubItems.Item(4).Text = Format(90 - ControleDec(Longit.Text), "000.0")
         Else

@@ -44,7 +44,7 @@ Public Class FenRotation
     ''' </summary>
     Private Sub BtnSauver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSauver.Click
         ' sauvegarde de l'original
-        My.Computer.FileSystem.CopyFile(RepImages & NomImg, "Recup\\Images\" & NomImg, True)
+        My.Computer.FileSystem.CopyFile(RepImages & NomImg, RepRecup & RepImages & NomImg, True)
         ' sauvegarde de la nouvelle image (Path.Combine pour Mono, dont Save ne traduit pas le "\")
         PictImage.Image.Save(IO.Path.Combine("Images", NomImg), Imaging.ImageFormat.Jpeg)
         Modif = False
