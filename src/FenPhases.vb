@@ -55,16 +55,7 @@ Friend Class FenPhases
                     End If
                     Call AffichagePhase()
                 Case System.Windows.Forms.Keys.Down
-                    Call InitParamCalc()
-                    ' The time zone offset and the time of day are folded into CurDate as
-                    ' fractions of a day. For example, CurZone = 2 at 14:30 adds -2/24 + 14.5/24 =
-                    ' 0.5 day.
-                    CurDate = NbrJours(CurAnnee, CurMois, CurJour) - CurZone / 24 + (CurHeures + CurMinutes / 60) / 24
-                    ' The same shifted date goes to CalcPhase and into the subtraction, so Jour is
-                    ' the gap between the two values. Both expressions must change together.
-                    ' Mod 30: an age rounded to 30 days is the new moon of day 0 (there is no day 30).
-                    PhaseAct.Jour = CInt(CurDate + DateInit - CalcPhase(CurDate + DateInit, 0)) Mod 30
-                    Call AffichagePhase()
+                    Call PhaseDuJour()
             End Select
         End If
 
@@ -249,13 +240,13 @@ Friend Class FenPhases
     Private Sub MenuPhasesDuJour_Click(sender As Object, e As EventArgs) Handles MenuPhasesDuJour.Click
         Call PhaseDuJour()
     End Sub
-    ''' <summary>
-    ''' This must match the Down-key calculation in FenPhases_KeyDown.
-    ''' </summary>
     Public Sub PhaseDuJour()
 
         Call InitParamCalc()
+        ' The time zone offset and the time of day are folded into CurDate as fractions of a day.
+        ' For example, CurZone = 2 at 14:30 adds -2/24 + 14.5/24 = 0.5 day.
         CurDate = NbrJours(CurAnnee, CurMois, CurJour) - CurZone / 24 + (CurHeures + CurMinutes / 60) / 24
+        ' Mod 30: an age rounded to 30 days is the new moon of day 0 (there is no day 30).
         PhaseAct.Jour = CInt(CurDate + DateInit - CalcPhase(CurDate + DateInit, 0)) Mod 30
         Call AffichagePhase()
 
